@@ -1,0 +1,1994 @@
+Namespace DataSetTableAdapters
+    
+    '''<summary>
+    '''Represents the connection and commands used to retrieve and save data.
+    '''</summary>
+    <Global.System.ComponentModel.DesignerCategoryAttribute("code"),  _
+     Global.System.ComponentModel.ToolboxItem(true),  _
+     Global.System.ComponentModel.DataObjectAttribute(true),  _
+     Global.System.ComponentModel.DesignerAttribute("Microsoft.VSDesigner.DataSource.Design.TableAdapterDesigner, Microsoft.VSDesigner"& _ 
+        ", Version=10.0.0.0, Culture=neutral, PublicKeyToken=b03f5f7f11d50a3a"),  _
+     Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter")>  _
+    Public Class Comando_TableAdapter
+        Inherits Global.System.ComponentModel.Component
+        
+        Private WithEvents _adapter As Global.System.Data.SQLite.SQLiteDataAdapter
+        
+        Private _connection As Global.System.Data.SQLite.SQLiteConnection
+        
+        Private _transaction As Global.System.Data.SQLite.SQLiteTransaction
+        
+        Private _commandCollection() As Global.System.Data.SQLite.SQLiteCommand
+        
+        Private _clearBeforeFill As Boolean
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub New()
+            MyBase.New
+            Me.ClearBeforeFill = true
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Protected Friend ReadOnly Property Adapter() As Global.System.Data.SQLite.SQLiteDataAdapter
+            Get
+                If (Me._adapter Is Nothing) Then
+                    Me.InitAdapter
+                End If
+                Return Me._adapter
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Friend Property Connection() As Global.System.Data.SQLite.SQLiteConnection
+            Get
+                If (Me._connection Is Nothing) Then
+                    Me.InitConnection
+                End If
+                Return Me._connection
+            End Get
+            Set
+                Me._connection = value
+                If (Not (Me.Adapter.InsertCommand) Is Nothing) Then
+                    Me.Adapter.InsertCommand.Connection = value
+                End If
+                If (Not (Me.Adapter.DeleteCommand) Is Nothing) Then
+                    Me.Adapter.DeleteCommand.Connection = value
+                End If
+                If (Not (Me.Adapter.UpdateCommand) Is Nothing) Then
+                    Me.Adapter.UpdateCommand.Connection = value
+                End If
+                Dim i As Integer = 0
+                Do While (i < Me.CommandCollection.Length)
+                    If (Not (Me.CommandCollection(i)) Is Nothing) Then
+                        CType(Me.CommandCollection(i),Global.System.Data.SQLite.SQLiteCommand).Connection = value
+                    End If
+                    i = (i + 1)
+                Loop
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Friend Property Transaction() As Global.System.Data.SQLite.SQLiteTransaction
+            Get
+                Return Me._transaction
+            End Get
+            Set
+                Me._transaction = value
+                Dim i As Integer = 0
+                Do While (i < Me.CommandCollection.Length)
+                    Me.CommandCollection(i).Transaction = Me._transaction
+                    i = (i + 1)
+                Loop
+                If ((Not (Me.Adapter) Is Nothing)  _
+                            AndAlso (Not (Me.Adapter.DeleteCommand) Is Nothing)) Then
+                    Me.Adapter.DeleteCommand.Transaction = Me._transaction
+                End If
+                If ((Not (Me.Adapter) Is Nothing)  _
+                            AndAlso (Not (Me.Adapter.InsertCommand) Is Nothing)) Then
+                    Me.Adapter.InsertCommand.Transaction = Me._transaction
+                End If
+                If ((Not (Me.Adapter) Is Nothing)  _
+                            AndAlso (Not (Me.Adapter.UpdateCommand) Is Nothing)) Then
+                    Me.Adapter.UpdateCommand.Transaction = Me._transaction
+                End If
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Protected ReadOnly Property CommandCollection() As Global.System.Data.SQLite.SQLiteCommand()
+            Get
+                If (Me._commandCollection Is Nothing) Then
+                    Me.InitCommandCollection
+                End If
+                Return Me._commandCollection
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property ClearBeforeFill() As Boolean
+            Get
+                Return Me._clearBeforeFill
+            End Get
+            Set
+                Me._clearBeforeFill = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Private Sub InitAdapter()
+            Me._adapter = New Global.System.Data.SQLite.SQLiteDataAdapter()
+            Dim tableMapping As Global.System.Data.Common.DataTableMapping = New Global.System.Data.Common.DataTableMapping()
+            tableMapping.SourceTable = "Table"
+            tableMapping.DataSetTable = "Comando"
+            tableMapping.ColumnMappings.Add("IdModelloComando", "IdModelloComando")
+            tableMapping.ColumnMappings.Add("IdFamiglia", "IdFamiglia")
+            tableMapping.ColumnMappings.Add("CodiceModello", "CodiceModello")
+            tableMapping.ColumnMappings.Add("IdModello", "IdModello")
+            tableMapping.ColumnMappings.Add("IdComando", "IdComando")
+            tableMapping.ColumnMappings.Add("IdIndirizzoComando", "IdIndirizzoComando")
+            tableMapping.ColumnMappings.Add("IndirizzoModbus", "IndirizzoModbus")
+            tableMapping.ColumnMappings.Add("Valore", "Valore")
+            tableMapping.ColumnMappings.Add("IdDizionario", "IdDizionario")
+            tableMapping.ColumnMappings.Add("Classe", "Classe")
+            tableMapping.ColumnMappings.Add("it", "it")
+            tableMapping.ColumnMappings.Add("en", "en")
+            tableMapping.ColumnMappings.Add("fr", "fr")
+            tableMapping.ColumnMappings.Add("pl", "pl")
+            tableMapping.ColumnMappings.Add("es", "es")
+            tableMapping.ColumnMappings.Add("ru", "ru")
+            tableMapping.ColumnMappings.Add("vi", "vi")
+            tableMapping.ColumnMappings.Add("Psw", "Psw")
+            tableMapping.ColumnMappings.Add("cs", "cs")
+            tableMapping.ColumnMappings.Add("de", "de")
+            tableMapping.ColumnMappings.Add("zh", "zh")
+            tableMapping.ColumnMappings.Add("tr", "tr")
+            tableMapping.ColumnMappings.Add("ro", "ro")
+            tableMapping.ColumnMappings.Add("pt", "pt")
+            tableMapping.ColumnMappings.Add("hu", "hu")
+            tableMapping.ColumnMappings.Add("el", "el")
+            tableMapping.ColumnMappings.Add("ind", "ind")
+            tableMapping.ColumnMappings.Add("th", "th")
+            Me._adapter.TableMappings.Add(tableMapping)
+            Me._adapter.DeleteCommand = New Global.System.Data.SQLite.SQLiteCommand()
+            Me._adapter.DeleteCommand.Connection = Me.Connection
+            Me._adapter.DeleteCommand.CommandText = "DELETE FROM [main].[sqlite_default_schema].[Comando] WHERE (([IdModelloComando] ="& _ 
+                " @Original_IdModelloComando) AND ((@IsNull_IdFamiglia = 1 AND [IdFamiglia] IS NU"& _ 
+                "LL) OR ([IdFamiglia] = @Original_IdFamiglia)) AND ((@IsNull_CodiceModello = 1 AN"& _ 
+                "D [CodiceModello] IS NULL) OR ([CodiceModello] = @Original_CodiceModello)) AND (("& _ 
+                "@IsNull_IdModello = 1 AND [IdModello] IS NULL) OR ([IdModello] = @Original_IdMo"& _ 
+                "dello)) AND ([IdComando] = @Original_IdComando) AND ([IdIndirizzoComando] = @Orig"& _ 
+                "inal_IdIndirizzoComando) AND ([IndirizzoModbus] = @Original_IndirizzoModbus) AND "& _ 
+                "([Valore] = @Original_Valore) AND ([IdDizionario] = @Original_IdDizionario) AND ("& _ 
+                "[Classe] = @Original_Classe) AND ([it] = @Original_it) AND ([en] = @Original_en)"& _ 
+                " AND ((@IsNull_fr = 1 AND [fr] IS NULL) OR ([fr] = @Original_fr)) AND ((@IsNull_"& _ 
+                "pl = 1 AND [pl] IS NULL) OR ([pl] = @Original_pl)) AND ((@IsNull_es = 1 AND [es]"& _ 
+                " IS NULL) OR ([es] = @Original_es)) AND ((@IsNull_ru = 1 AND [ru] IS NULL) OR ("& _ 
+                "[ru] = @Original_ru)) AND ((@IsNull_vi = 1 AND [vi] IS NULL) OR ([vi] = @Origina"& _ 
+                "l_vi)) AND ((@IsNull_cs = 1 AND [cs] IS NULL) OR ([cs] = @Original_cs)) AND ((@I"& _ 
+                "sNull_de = 1 AND [de] IS NULL) OR ([de] = @Original_de)) AND ((@IsNull_zh = 1 AN"& _ 
+                "D [zh] IS NULL) OR ([zh] = @Original_zh)) AND ((@IsNull_tr = 1 AND [tr] IS NULL)"& _ 
+                " OR ([tr] = @Original_tr)) AND ((@IsNull_ro = 1 AND [ro] IS NULL) OR ([ro] = @Or"& _ 
+                "iginal_ro)) AND ((@IsNull_pt = 1 AND [pt] IS NULL) OR ([pt] = @Original_pt)) AND"& _ 
+                " ((@IsNull_hu = 1 AND [hu] IS NULL) OR ([hu] = @Original_hu)) AND ((@IsNull_el ="& _ 
+                " 1 AND [el] IS NULL) OR ([el] = @Original_el)) AND ((@IsNull_ind = 1 AND [ind] I"& _ 
+                "S NULL) OR ([ind] = @Original_ind)) AND ((@IsNull_th = 1 AND [th] IS NULL) OR ([t"& _ 
+                "h] = @Original_th)) AND ((@IsNull_Psw = 1 AND [Psw] IS NULL) OR ([Psw] = @Origin"& _ 
+                "al_Psw)))"
+            Me._adapter.DeleteCommand.CommandType = Global.System.Data.CommandType.Text
+            Dim param As Global.System.Data.SQLite.SQLiteParameter = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@Original_IdModelloComando"
+            param.DbType = Global.System.Data.DbType.Int64
+            param.DbType = Global.System.Data.DbType.Int64
+            param.SourceColumn = "IdModelloComando"
+            param.SourceVersion = Global.System.Data.DataRowVersion.Original
+            Me._adapter.DeleteCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@IsNull_IdFamiglia"
+            param.DbType = Global.System.Data.DbType.Int32
+            param.DbType = Global.System.Data.DbType.Int32
+            param.SourceColumn = "IdFamiglia"
+            param.SourceVersion = Global.System.Data.DataRowVersion.Original
+            param.SourceColumnNullMapping = true
+            Me._adapter.DeleteCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@Original_IdFamiglia"
+            param.DbType = Global.System.Data.DbType.Int64
+            param.DbType = Global.System.Data.DbType.Int64
+            param.SourceColumn = "IdFamiglia"
+            param.SourceVersion = Global.System.Data.DataRowVersion.Original
+            Me._adapter.DeleteCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@IsNull_CodiceModello"
+            param.DbType = Global.System.Data.DbType.Int32
+            param.DbType = Global.System.Data.DbType.Int32
+            param.SourceColumn = "CodiceModello"
+            param.SourceVersion = Global.System.Data.DataRowVersion.Original
+            param.SourceColumnNullMapping = true
+            Me._adapter.DeleteCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@Original_CodiceModello"
+            param.DbType = Global.System.Data.DbType.[String]
+            param.SourceColumn = "CodiceModello"
+            param.SourceVersion = Global.System.Data.DataRowVersion.Original
+            Me._adapter.DeleteCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@IsNull_IdModello"
+            param.DbType = Global.System.Data.DbType.Int32
+            param.DbType = Global.System.Data.DbType.Int32
+            param.SourceColumn = "IdModello"
+            param.SourceVersion = Global.System.Data.DataRowVersion.Original
+            param.SourceColumnNullMapping = true
+            Me._adapter.DeleteCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@Original_IdModello"
+            param.DbType = Global.System.Data.DbType.Int64
+            param.DbType = Global.System.Data.DbType.Int64
+            param.SourceColumn = "IdModello"
+            param.SourceVersion = Global.System.Data.DataRowVersion.Original
+            Me._adapter.DeleteCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@Original_IdComando"
+            param.DbType = Global.System.Data.DbType.Int64
+            param.DbType = Global.System.Data.DbType.Int64
+            param.SourceColumn = "IdComando"
+            param.SourceVersion = Global.System.Data.DataRowVersion.Original
+            Me._adapter.DeleteCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@Original_IdIndirizzoComando"
+            param.DbType = Global.System.Data.DbType.Int64
+            param.DbType = Global.System.Data.DbType.Int64
+            param.SourceColumn = "IdIndirizzoComando"
+            param.SourceVersion = Global.System.Data.DataRowVersion.Original
+            Me._adapter.DeleteCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@Original_IndirizzoModbus"
+            param.DbType = Global.System.Data.DbType.[String]
+            param.SourceColumn = "IndirizzoModbus"
+            param.SourceVersion = Global.System.Data.DataRowVersion.Original
+            Me._adapter.DeleteCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@Original_Valore"
+            param.DbType = Global.System.Data.DbType.Int64
+            param.DbType = Global.System.Data.DbType.Int64
+            param.SourceColumn = "Valore"
+            param.SourceVersion = Global.System.Data.DataRowVersion.Original
+            Me._adapter.DeleteCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@Original_IdDizionario"
+            param.DbType = Global.System.Data.DbType.[String]
+            param.SourceColumn = "IdDizionario"
+            param.SourceVersion = Global.System.Data.DataRowVersion.Original
+            Me._adapter.DeleteCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@Original_Classe"
+            param.DbType = Global.System.Data.DbType.[String]
+            param.SourceColumn = "Classe"
+            param.SourceVersion = Global.System.Data.DataRowVersion.Original
+            Me._adapter.DeleteCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@Original_it"
+            param.DbType = Global.System.Data.DbType.[String]
+            param.SourceColumn = "it"
+            param.SourceVersion = Global.System.Data.DataRowVersion.Original
+            Me._adapter.DeleteCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@Original_en"
+            param.DbType = Global.System.Data.DbType.[String]
+            param.SourceColumn = "en"
+            param.SourceVersion = Global.System.Data.DataRowVersion.Original
+            Me._adapter.DeleteCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@IsNull_fr"
+            param.DbType = Global.System.Data.DbType.Int32
+            param.DbType = Global.System.Data.DbType.Int32
+            param.SourceColumn = "fr"
+            param.SourceVersion = Global.System.Data.DataRowVersion.Original
+            param.SourceColumnNullMapping = true
+            Me._adapter.DeleteCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@Original_fr"
+            param.DbType = Global.System.Data.DbType.[String]
+            param.SourceColumn = "fr"
+            param.SourceVersion = Global.System.Data.DataRowVersion.Original
+            Me._adapter.DeleteCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@IsNull_pl"
+            param.DbType = Global.System.Data.DbType.Int32
+            param.DbType = Global.System.Data.DbType.Int32
+            param.SourceColumn = "pl"
+            param.SourceVersion = Global.System.Data.DataRowVersion.Original
+            param.SourceColumnNullMapping = true
+            Me._adapter.DeleteCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@Original_pl"
+            param.DbType = Global.System.Data.DbType.[String]
+            param.SourceColumn = "pl"
+            param.SourceVersion = Global.System.Data.DataRowVersion.Original
+            Me._adapter.DeleteCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@IsNull_es"
+            param.DbType = Global.System.Data.DbType.Int32
+            param.DbType = Global.System.Data.DbType.Int32
+            param.SourceColumn = "es"
+            param.SourceVersion = Global.System.Data.DataRowVersion.Original
+            param.SourceColumnNullMapping = true
+            Me._adapter.DeleteCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@Original_es"
+            param.DbType = Global.System.Data.DbType.[String]
+            param.SourceColumn = "es"
+            param.SourceVersion = Global.System.Data.DataRowVersion.Original
+            Me._adapter.DeleteCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@IsNull_ru"
+            param.DbType = Global.System.Data.DbType.Int32
+            param.DbType = Global.System.Data.DbType.Int32
+            param.SourceColumn = "ru"
+            param.SourceVersion = Global.System.Data.DataRowVersion.Original
+            param.SourceColumnNullMapping = true
+            Me._adapter.DeleteCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@Original_ru"
+            param.DbType = Global.System.Data.DbType.[String]
+            param.SourceColumn = "ru"
+            param.SourceVersion = Global.System.Data.DataRowVersion.Original
+            Me._adapter.DeleteCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@IsNull_vi"
+            param.DbType = Global.System.Data.DbType.Int32
+            param.DbType = Global.System.Data.DbType.Int32
+            param.SourceColumn = "vi"
+            param.SourceVersion = Global.System.Data.DataRowVersion.Original
+            param.SourceColumnNullMapping = true
+            Me._adapter.DeleteCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@Original_vi"
+            param.DbType = Global.System.Data.DbType.[String]
+            param.SourceColumn = "vi"
+            param.SourceVersion = Global.System.Data.DataRowVersion.Original
+            Me._adapter.DeleteCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@IsNull_cs"
+            param.DbType = Global.System.Data.DbType.Int32
+            param.DbType = Global.System.Data.DbType.Int32
+            param.SourceColumn = "cs"
+            param.SourceVersion = Global.System.Data.DataRowVersion.Original
+            param.SourceColumnNullMapping = true
+            Me._adapter.DeleteCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@Original_cs"
+            param.DbType = Global.System.Data.DbType.[String]
+            param.SourceColumn = "cs"
+            param.SourceVersion = Global.System.Data.DataRowVersion.Original
+            Me._adapter.DeleteCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@IsNull_de"
+            param.DbType = Global.System.Data.DbType.Int32
+            param.DbType = Global.System.Data.DbType.Int32
+            param.SourceColumn = "de"
+            param.SourceVersion = Global.System.Data.DataRowVersion.Original
+            param.SourceColumnNullMapping = true
+            Me._adapter.DeleteCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@Original_de"
+            param.DbType = Global.System.Data.DbType.[String]
+            param.SourceColumn = "de"
+            param.SourceVersion = Global.System.Data.DataRowVersion.Original
+            Me._adapter.DeleteCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@IsNull_zh"
+            param.DbType = Global.System.Data.DbType.Int32
+            param.DbType = Global.System.Data.DbType.Int32
+            param.SourceColumn = "zh"
+            param.SourceVersion = Global.System.Data.DataRowVersion.Original
+            param.SourceColumnNullMapping = true
+            Me._adapter.DeleteCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@Original_zh"
+            param.DbType = Global.System.Data.DbType.[String]
+            param.SourceColumn = "zh"
+            param.SourceVersion = Global.System.Data.DataRowVersion.Original
+            Me._adapter.DeleteCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@IsNull_tr"
+            param.DbType = Global.System.Data.DbType.Int32
+            param.DbType = Global.System.Data.DbType.Int32
+            param.SourceColumn = "tr"
+            param.SourceVersion = Global.System.Data.DataRowVersion.Original
+            param.SourceColumnNullMapping = true
+            Me._adapter.DeleteCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@Original_tr"
+            param.DbType = Global.System.Data.DbType.[String]
+            param.SourceColumn = "tr"
+            param.SourceVersion = Global.System.Data.DataRowVersion.Original
+            Me._adapter.DeleteCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@IsNull_ro"
+            param.DbType = Global.System.Data.DbType.Int32
+            param.DbType = Global.System.Data.DbType.Int32
+            param.SourceColumn = "ro"
+            param.SourceVersion = Global.System.Data.DataRowVersion.Original
+            param.SourceColumnNullMapping = true
+            Me._adapter.DeleteCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@Original_ro"
+            param.DbType = Global.System.Data.DbType.[String]
+            param.SourceColumn = "ro"
+            param.SourceVersion = Global.System.Data.DataRowVersion.Original
+            Me._adapter.DeleteCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@IsNull_pt"
+            param.DbType = Global.System.Data.DbType.Int32
+            param.DbType = Global.System.Data.DbType.Int32
+            param.SourceColumn = "pt"
+            param.SourceVersion = Global.System.Data.DataRowVersion.Original
+            param.SourceColumnNullMapping = true
+            Me._adapter.DeleteCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@Original_pt"
+            param.DbType = Global.System.Data.DbType.[String]
+            param.SourceColumn = "pt"
+            param.SourceVersion = Global.System.Data.DataRowVersion.Original
+            Me._adapter.DeleteCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@IsNull_hu"
+            param.DbType = Global.System.Data.DbType.Int32
+            param.DbType = Global.System.Data.DbType.Int32
+            param.SourceColumn = "hu"
+            param.SourceVersion = Global.System.Data.DataRowVersion.Original
+            param.SourceColumnNullMapping = true
+            Me._adapter.DeleteCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@Original_hu"
+            param.DbType = Global.System.Data.DbType.[String]
+            param.SourceColumn = "hu"
+            param.SourceVersion = Global.System.Data.DataRowVersion.Original
+            Me._adapter.DeleteCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@IsNull_el"
+            param.DbType = Global.System.Data.DbType.Int32
+            param.DbType = Global.System.Data.DbType.Int32
+            param.SourceColumn = "el"
+            param.SourceVersion = Global.System.Data.DataRowVersion.Original
+            param.SourceColumnNullMapping = true
+            Me._adapter.DeleteCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@Original_el"
+            param.DbType = Global.System.Data.DbType.[String]
+            param.SourceColumn = "el"
+            param.SourceVersion = Global.System.Data.DataRowVersion.Original
+            Me._adapter.DeleteCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@IsNull_ind"
+            param.DbType = Global.System.Data.DbType.Int32
+            param.DbType = Global.System.Data.DbType.Int32
+            param.SourceColumn = "ind"
+            param.SourceVersion = Global.System.Data.DataRowVersion.Original
+            param.SourceColumnNullMapping = true
+            Me._adapter.DeleteCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@Original_ind"
+            param.DbType = Global.System.Data.DbType.[String]
+            param.SourceColumn = "ind"
+            param.SourceVersion = Global.System.Data.DataRowVersion.Original
+            Me._adapter.DeleteCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@IsNull_th"
+            param.DbType = Global.System.Data.DbType.Int32
+            param.DbType = Global.System.Data.DbType.Int32
+            param.SourceColumn = "th"
+            param.SourceVersion = Global.System.Data.DataRowVersion.Original
+            param.SourceColumnNullMapping = true
+            Me._adapter.DeleteCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@Original_th"
+            param.DbType = Global.System.Data.DbType.[String]
+            param.SourceColumn = "th"
+            param.SourceVersion = Global.System.Data.DataRowVersion.Original
+            Me._adapter.DeleteCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@IsNull_Psw"
+            param.DbType = Global.System.Data.DbType.Int32
+            param.DbType = Global.System.Data.DbType.Int32
+            param.SourceColumn = "Psw"
+            param.SourceVersion = Global.System.Data.DataRowVersion.Original
+            param.SourceColumnNullMapping = true
+            Me._adapter.DeleteCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@Original_Psw"
+            param.DbType = Global.System.Data.DbType.Int64
+            param.DbType = Global.System.Data.DbType.Int64
+            param.SourceColumn = "Psw"
+            param.SourceVersion = Global.System.Data.DataRowVersion.Original
+            Me._adapter.DeleteCommand.Parameters.Add(param)
+            Me._adapter.InsertCommand = New Global.System.Data.SQLite.SQLiteCommand()
+            Me._adapter.InsertCommand.Connection = Me.Connection
+            Me._adapter.InsertCommand.CommandText = "INSERT INTO [main].[sqlite_default_schema].[Comando] ([IdModelloComando], [IdFamig"& _ 
+                "lia], [CodiceModello], [IdModello], [IdComando], [IdIndirizzoComando], [Indirizz"& _ 
+                "oModbus], [Valore], [IdDizionario], [Classe], [it], [en], [fr], [pl], [es], [ru]"& _ 
+                ", [vi], [cs], [de], [zh], [tr], [ro], [pt], [hu], [el], [ind], [th], [Psw]) VALU"& _ 
+                "ES (@IdModelloComando, @IdFamiglia, @CodiceModello, @IdModello, @IdComando, @IdI"& _ 
+                "ndirizzoComando, @IndirizzoModbus, @Valore, @IdDizionario, @Classe, @it, @en, @f"& _ 
+                "r, @pl, @es, @ru, @vi, @cs, @de, @zh, @tr, @ro, @pt, @hu, @el, @ind, @th, @Psw)"
+            Me._adapter.InsertCommand.CommandType = Global.System.Data.CommandType.Text
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@IdModelloComando"
+            param.DbType = Global.System.Data.DbType.Int64
+            param.DbType = Global.System.Data.DbType.Int64
+            param.SourceColumn = "IdModelloComando"
+            Me._adapter.InsertCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@IdFamiglia"
+            param.DbType = Global.System.Data.DbType.Int64
+            param.DbType = Global.System.Data.DbType.Int64
+            param.SourceColumn = "IdFamiglia"
+            Me._adapter.InsertCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@CodiceModello"
+            param.DbType = Global.System.Data.DbType.[String]
+            param.SourceColumn = "CodiceModello"
+            Me._adapter.InsertCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@IdModello"
+            param.DbType = Global.System.Data.DbType.Int64
+            param.DbType = Global.System.Data.DbType.Int64
+            param.SourceColumn = "IdModello"
+            Me._adapter.InsertCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@IdComando"
+            param.DbType = Global.System.Data.DbType.Int64
+            param.DbType = Global.System.Data.DbType.Int64
+            param.SourceColumn = "IdComando"
+            Me._adapter.InsertCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@IdIndirizzoComando"
+            param.DbType = Global.System.Data.DbType.Int64
+            param.DbType = Global.System.Data.DbType.Int64
+            param.SourceColumn = "IdIndirizzoComando"
+            Me._adapter.InsertCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@IndirizzoModbus"
+            param.DbType = Global.System.Data.DbType.[String]
+            param.SourceColumn = "IndirizzoModbus"
+            Me._adapter.InsertCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@Valore"
+            param.DbType = Global.System.Data.DbType.Int64
+            param.DbType = Global.System.Data.DbType.Int64
+            param.SourceColumn = "Valore"
+            Me._adapter.InsertCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@IdDizionario"
+            param.DbType = Global.System.Data.DbType.[String]
+            param.SourceColumn = "IdDizionario"
+            Me._adapter.InsertCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@Classe"
+            param.DbType = Global.System.Data.DbType.[String]
+            param.SourceColumn = "Classe"
+            Me._adapter.InsertCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@it"
+            param.DbType = Global.System.Data.DbType.[String]
+            param.SourceColumn = "it"
+            Me._adapter.InsertCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@en"
+            param.DbType = Global.System.Data.DbType.[String]
+            param.SourceColumn = "en"
+            Me._adapter.InsertCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@fr"
+            param.DbType = Global.System.Data.DbType.[String]
+            param.SourceColumn = "fr"
+            Me._adapter.InsertCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@pl"
+            param.DbType = Global.System.Data.DbType.[String]
+            param.SourceColumn = "pl"
+            Me._adapter.InsertCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@es"
+            param.DbType = Global.System.Data.DbType.[String]
+            param.SourceColumn = "es"
+            Me._adapter.InsertCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@ru"
+            param.DbType = Global.System.Data.DbType.[String]
+            param.SourceColumn = "ru"
+            Me._adapter.InsertCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@vi"
+            param.DbType = Global.System.Data.DbType.[String]
+            param.SourceColumn = "vi"
+            Me._adapter.InsertCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@cs"
+            param.DbType = Global.System.Data.DbType.[String]
+            param.SourceColumn = "cs"
+            Me._adapter.InsertCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@de"
+            param.DbType = Global.System.Data.DbType.[String]
+            param.SourceColumn = "de"
+            Me._adapter.InsertCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@zh"
+            param.DbType = Global.System.Data.DbType.[String]
+            param.SourceColumn = "zh"
+            Me._adapter.InsertCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@tr"
+            param.DbType = Global.System.Data.DbType.[String]
+            param.SourceColumn = "tr"
+            Me._adapter.InsertCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@ro"
+            param.DbType = Global.System.Data.DbType.[String]
+            param.SourceColumn = "ro"
+            Me._adapter.InsertCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@pt"
+            param.DbType = Global.System.Data.DbType.[String]
+            param.SourceColumn = "pt"
+            Me._adapter.InsertCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@hu"
+            param.DbType = Global.System.Data.DbType.[String]
+            param.SourceColumn = "hu"
+            Me._adapter.InsertCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@el"
+            param.DbType = Global.System.Data.DbType.[String]
+            param.SourceColumn = "el"
+            Me._adapter.InsertCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@ind"
+            param.DbType = Global.System.Data.DbType.[String]
+            param.SourceColumn = "ind"
+            Me._adapter.InsertCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@th"
+            param.DbType = Global.System.Data.DbType.[String]
+            param.SourceColumn = "th"
+            Me._adapter.InsertCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@Psw"
+            param.DbType = Global.System.Data.DbType.Int64
+            param.DbType = Global.System.Data.DbType.Int64
+            param.SourceColumn = "Psw"
+            Me._adapter.InsertCommand.Parameters.Add(param)
+            Me._adapter.UpdateCommand = New Global.System.Data.SQLite.SQLiteCommand()
+            Me._adapter.UpdateCommand.Connection = Me.Connection
+            Me._adapter.UpdateCommand.CommandText = "UPDATE [main].[sqlite_default_schema].[Comando] SET [IdModelloComando] = @IdModell"& _ 
+                "oComando, [IdFamiglia] = @IdFamiglia, [CodiceModello] = @CodiceModello, [IdModel"& _ 
+                "lo] = @IdModello, [IdComando] = @IdComando, [IdIndirizzoComando] = @IdIndirizzoC"& _ 
+                "omando, [IndirizzoModbus] = @IndirizzoModbus, [Valore] = @Valore, [IdDizionario]"& _ 
+                " = @IdDizionario, [Classe] = @Classe, [it] = @it, [en] = @en, [fr] = @fr, [pl] ="& _ 
+                " @pl, [es] = @es, [ru] = @ru, [vi] = @vi, [cs] = @cs, [de] = @de, [zh] = @zh, [t"& _ 
+                "r] = @tr, [ro] = @ro, [pt] = @pt, [hu] = @hu, [el] = @el, [ind] = @ind, [th] = @"& _ 
+                "th, [Psw] = @Psw WHERE (([IdModelloComando] = @Original_IdModelloComando) AND (("& _ 
+                "@IsNull_IdFamiglia = 1 AND [IdFamiglia] IS NULL) OR ([IdFamiglia] = @Original_Id"& _ 
+                "Famiglia)) AND ((@IsNull_CodiceModello = 1 AND [CodiceModello] IS NULL) OR ([Cod"& _ 
+                "iceModello] = @Original_CodiceModello)) AND ((@IsNull_IdModello = 1 AND [IdModel"& _ 
+                "lo] IS NULL) OR ([IdModello] = @Original_IdModello)) AND ([IdComando] = @Origina"& _ 
+                "l_IdComando) AND ([IdIndirizzoComando] = @Original_IdIndirizzoComando) AND ([Indi"& _ 
+                "rizzoModbus] = @Original_IndirizzoModbus) AND ([Valore] = @Original_Valore) AND "& _ 
+                "([IdDizionario] = @Original_IdDizionario) AND ([Classe] = @Original_Classe) AND "& _ 
+                "([it] = @Original_it) AND ([en] = @Original_en) AND ((@IsNull_fr = 1 AND [fr] IS"& _ 
+                " NULL) OR ([fr] = @Original_fr)) AND ((@IsNull_pl = 1 AND [pl] IS NULL) OR ([pl]"& _ 
+                " = @Original_pl)) AND ((@IsNull_es = 1 AND [es] IS NULL) OR ([es] = @Original_es"& _ 
+                ")) AND ((@IsNull_ru = 1 AND [ru] IS NULL) OR ([ru] = @Original_ru)) AND ((@IsNul"& _ 
+                "l_vi = 1 AND [vi] IS NULL) OR ([vi] = @Original_vi)) AND ((@IsNull_cs = 1 AND [c"& _ 
+                "s] IS NULL) OR ([cs] = @Original_cs)) AND ((@IsNull_de = 1 AND [de] IS NULL) OR "& _ 
+                "([de] = @Original_de)) AND ((@IsNull_zh = 1 AND [zh] IS NULL) OR ([zh] = @Origina"& _ 
+                "l_zh)) AND ((@IsNull_tr = 1 AND [tr] IS NULL) OR ([tr] = @Original_tr)) AND ((@Is"& _ 
+                "Null_ro = 1 AND [ro] IS NULL) OR ([ro] = @Original_ro)) AND ((@IsNull_pt = 1 AND"& _ 
+                " [pt] IS NULL) OR ([pt] = @Original_pt)) AND ((@IsNull_hu = 1 AND [hu] IS NULL) "& _ 
+                "OR ([hu] = @Original_hu)) AND ((@IsNull_el = 1 AND [el] IS NULL) OR ([el] = @Ori"& _ 
+                "ginal_el)) AND ((@IsNull_ind = 1 AND [ind] IS NULL) OR ([ind] = @Original_ind)) A"& _ 
+                "ND ((@IsNull_th = 1 AND [th] IS NULL) OR ([th] = @Original_th)) AND ((@IsNull_Ps"& _ 
+                "w = 1 AND [Psw] IS NULL) OR ([Psw] = @Original_Psw)))"
+            Me._adapter.UpdateCommand.CommandType = Global.System.Data.CommandType.Text
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@IdModelloComando"
+            param.DbType = Global.System.Data.DbType.Int64
+            param.DbType = Global.System.Data.DbType.Int64
+            param.SourceColumn = "IdModelloComando"
+            Me._adapter.UpdateCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@IdFamiglia"
+            param.DbType = Global.System.Data.DbType.Int64
+            param.DbType = Global.System.Data.DbType.Int64
+            param.SourceColumn = "IdFamiglia"
+            Me._adapter.UpdateCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@CodiceModello"
+            param.DbType = Global.System.Data.DbType.[String]
+            param.SourceColumn = "CodiceModello"
+            Me._adapter.UpdateCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@IdModello"
+            param.DbType = Global.System.Data.DbType.Int64
+            param.DbType = Global.System.Data.DbType.Int64
+            param.SourceColumn = "IdModello"
+            Me._adapter.UpdateCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@IdComando"
+            param.DbType = Global.System.Data.DbType.Int64
+            param.DbType = Global.System.Data.DbType.Int64
+            param.SourceColumn = "IdComando"
+            Me._adapter.UpdateCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@IdIndirizzoComando"
+            param.DbType = Global.System.Data.DbType.Int64
+            param.DbType = Global.System.Data.DbType.Int64
+            param.SourceColumn = "IdIndirizzoComando"
+            Me._adapter.UpdateCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@IndirizzoModbus"
+            param.DbType = Global.System.Data.DbType.[String]
+            param.SourceColumn = "IndirizzoModbus"
+            Me._adapter.UpdateCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@Valore"
+            param.DbType = Global.System.Data.DbType.Int64
+            param.DbType = Global.System.Data.DbType.Int64
+            param.SourceColumn = "Valore"
+            Me._adapter.UpdateCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@IdDizionario"
+            param.DbType = Global.System.Data.DbType.[String]
+            param.SourceColumn = "IdDizionario"
+            Me._adapter.UpdateCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@Classe"
+            param.DbType = Global.System.Data.DbType.[String]
+            param.SourceColumn = "Classe"
+            Me._adapter.UpdateCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@it"
+            param.DbType = Global.System.Data.DbType.[String]
+            param.SourceColumn = "it"
+            Me._adapter.UpdateCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@en"
+            param.DbType = Global.System.Data.DbType.[String]
+            param.SourceColumn = "en"
+            Me._adapter.UpdateCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@fr"
+            param.DbType = Global.System.Data.DbType.[String]
+            param.SourceColumn = "fr"
+            Me._adapter.UpdateCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@pl"
+            param.DbType = Global.System.Data.DbType.[String]
+            param.SourceColumn = "pl"
+            Me._adapter.UpdateCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@es"
+            param.DbType = Global.System.Data.DbType.[String]
+            param.SourceColumn = "es"
+            Me._adapter.UpdateCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@ru"
+            param.DbType = Global.System.Data.DbType.[String]
+            param.SourceColumn = "ru"
+            Me._adapter.UpdateCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@vi"
+            param.DbType = Global.System.Data.DbType.[String]
+            param.SourceColumn = "vi"
+            Me._adapter.UpdateCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@cs"
+            param.DbType = Global.System.Data.DbType.[String]
+            param.SourceColumn = "cs"
+            Me._adapter.UpdateCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@de"
+            param.DbType = Global.System.Data.DbType.[String]
+            param.SourceColumn = "de"
+            Me._adapter.UpdateCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@zh"
+            param.DbType = Global.System.Data.DbType.[String]
+            param.SourceColumn = "zh"
+            Me._adapter.UpdateCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@tr"
+            param.DbType = Global.System.Data.DbType.[String]
+            param.SourceColumn = "tr"
+            Me._adapter.UpdateCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@ro"
+            param.DbType = Global.System.Data.DbType.[String]
+            param.SourceColumn = "ro"
+            Me._adapter.UpdateCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@pt"
+            param.DbType = Global.System.Data.DbType.[String]
+            param.SourceColumn = "pt"
+            Me._adapter.UpdateCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@hu"
+            param.DbType = Global.System.Data.DbType.[String]
+            param.SourceColumn = "hu"
+            Me._adapter.UpdateCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@el"
+            param.DbType = Global.System.Data.DbType.[String]
+            param.SourceColumn = "el"
+            Me._adapter.UpdateCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@ind"
+            param.DbType = Global.System.Data.DbType.[String]
+            param.SourceColumn = "ind"
+            Me._adapter.UpdateCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@th"
+            param.DbType = Global.System.Data.DbType.[String]
+            param.SourceColumn = "th"
+            Me._adapter.UpdateCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@Psw"
+            param.DbType = Global.System.Data.DbType.Int64
+            param.DbType = Global.System.Data.DbType.Int64
+            param.SourceColumn = "Psw"
+            Me._adapter.UpdateCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@Original_IdModelloComando"
+            param.DbType = Global.System.Data.DbType.Int64
+            param.DbType = Global.System.Data.DbType.Int64
+            param.SourceColumn = "IdModelloComando"
+            param.SourceVersion = Global.System.Data.DataRowVersion.Original
+            Me._adapter.UpdateCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@IsNull_IdFamiglia"
+            param.DbType = Global.System.Data.DbType.Int32
+            param.DbType = Global.System.Data.DbType.Int32
+            param.SourceColumn = "IdFamiglia"
+            param.SourceVersion = Global.System.Data.DataRowVersion.Original
+            param.SourceColumnNullMapping = true
+            Me._adapter.UpdateCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@Original_IdFamiglia"
+            param.DbType = Global.System.Data.DbType.Int64
+            param.DbType = Global.System.Data.DbType.Int64
+            param.SourceColumn = "IdFamiglia"
+            param.SourceVersion = Global.System.Data.DataRowVersion.Original
+            Me._adapter.UpdateCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@IsNull_CodiceModello"
+            param.DbType = Global.System.Data.DbType.Int32
+            param.DbType = Global.System.Data.DbType.Int32
+            param.SourceColumn = "CodiceModello"
+            param.SourceVersion = Global.System.Data.DataRowVersion.Original
+            param.SourceColumnNullMapping = true
+            Me._adapter.UpdateCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@Original_CodiceModello"
+            param.DbType = Global.System.Data.DbType.[String]
+            param.SourceColumn = "CodiceModello"
+            param.SourceVersion = Global.System.Data.DataRowVersion.Original
+            Me._adapter.UpdateCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@IsNull_IdModello"
+            param.DbType = Global.System.Data.DbType.Int32
+            param.DbType = Global.System.Data.DbType.Int32
+            param.SourceColumn = "IdModello"
+            param.SourceVersion = Global.System.Data.DataRowVersion.Original
+            param.SourceColumnNullMapping = true
+            Me._adapter.UpdateCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@Original_IdModello"
+            param.DbType = Global.System.Data.DbType.Int64
+            param.DbType = Global.System.Data.DbType.Int64
+            param.SourceColumn = "IdModello"
+            param.SourceVersion = Global.System.Data.DataRowVersion.Original
+            Me._adapter.UpdateCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@Original_IdComando"
+            param.DbType = Global.System.Data.DbType.Int64
+            param.DbType = Global.System.Data.DbType.Int64
+            param.SourceColumn = "IdComando"
+            param.SourceVersion = Global.System.Data.DataRowVersion.Original
+            Me._adapter.UpdateCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@Original_IdIndirizzoComando"
+            param.DbType = Global.System.Data.DbType.Int64
+            param.DbType = Global.System.Data.DbType.Int64
+            param.SourceColumn = "IdIndirizzoComando"
+            param.SourceVersion = Global.System.Data.DataRowVersion.Original
+            Me._adapter.UpdateCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@Original_IndirizzoModbus"
+            param.DbType = Global.System.Data.DbType.[String]
+            param.SourceColumn = "IndirizzoModbus"
+            param.SourceVersion = Global.System.Data.DataRowVersion.Original
+            Me._adapter.UpdateCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@Original_Valore"
+            param.DbType = Global.System.Data.DbType.Int64
+            param.DbType = Global.System.Data.DbType.Int64
+            param.SourceColumn = "Valore"
+            param.SourceVersion = Global.System.Data.DataRowVersion.Original
+            Me._adapter.UpdateCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@Original_IdDizionario"
+            param.DbType = Global.System.Data.DbType.[String]
+            param.SourceColumn = "IdDizionario"
+            param.SourceVersion = Global.System.Data.DataRowVersion.Original
+            Me._adapter.UpdateCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@Original_Classe"
+            param.DbType = Global.System.Data.DbType.[String]
+            param.SourceColumn = "Classe"
+            param.SourceVersion = Global.System.Data.DataRowVersion.Original
+            Me._adapter.UpdateCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@Original_it"
+            param.DbType = Global.System.Data.DbType.[String]
+            param.SourceColumn = "it"
+            param.SourceVersion = Global.System.Data.DataRowVersion.Original
+            Me._adapter.UpdateCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@Original_en"
+            param.DbType = Global.System.Data.DbType.[String]
+            param.SourceColumn = "en"
+            param.SourceVersion = Global.System.Data.DataRowVersion.Original
+            Me._adapter.UpdateCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@IsNull_fr"
+            param.DbType = Global.System.Data.DbType.Int32
+            param.DbType = Global.System.Data.DbType.Int32
+            param.SourceColumn = "fr"
+            param.SourceVersion = Global.System.Data.DataRowVersion.Original
+            param.SourceColumnNullMapping = true
+            Me._adapter.UpdateCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@Original_fr"
+            param.DbType = Global.System.Data.DbType.[String]
+            param.SourceColumn = "fr"
+            param.SourceVersion = Global.System.Data.DataRowVersion.Original
+            Me._adapter.UpdateCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@IsNull_pl"
+            param.DbType = Global.System.Data.DbType.Int32
+            param.DbType = Global.System.Data.DbType.Int32
+            param.SourceColumn = "pl"
+            param.SourceVersion = Global.System.Data.DataRowVersion.Original
+            param.SourceColumnNullMapping = true
+            Me._adapter.UpdateCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@Original_pl"
+            param.DbType = Global.System.Data.DbType.[String]
+            param.SourceColumn = "pl"
+            param.SourceVersion = Global.System.Data.DataRowVersion.Original
+            Me._adapter.UpdateCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@IsNull_es"
+            param.DbType = Global.System.Data.DbType.Int32
+            param.DbType = Global.System.Data.DbType.Int32
+            param.SourceColumn = "es"
+            param.SourceVersion = Global.System.Data.DataRowVersion.Original
+            param.SourceColumnNullMapping = true
+            Me._adapter.UpdateCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@Original_es"
+            param.DbType = Global.System.Data.DbType.[String]
+            param.SourceColumn = "es"
+            param.SourceVersion = Global.System.Data.DataRowVersion.Original
+            Me._adapter.UpdateCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@IsNull_ru"
+            param.DbType = Global.System.Data.DbType.Int32
+            param.DbType = Global.System.Data.DbType.Int32
+            param.SourceColumn = "ru"
+            param.SourceVersion = Global.System.Data.DataRowVersion.Original
+            param.SourceColumnNullMapping = true
+            Me._adapter.UpdateCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@Original_ru"
+            param.DbType = Global.System.Data.DbType.[String]
+            param.SourceColumn = "ru"
+            param.SourceVersion = Global.System.Data.DataRowVersion.Original
+            Me._adapter.UpdateCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@IsNull_vi"
+            param.DbType = Global.System.Data.DbType.Int32
+            param.DbType = Global.System.Data.DbType.Int32
+            param.SourceColumn = "vi"
+            param.SourceVersion = Global.System.Data.DataRowVersion.Original
+            param.SourceColumnNullMapping = true
+            Me._adapter.UpdateCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@Original_vi"
+            param.DbType = Global.System.Data.DbType.[String]
+            param.SourceColumn = "vi"
+            param.SourceVersion = Global.System.Data.DataRowVersion.Original
+            Me._adapter.UpdateCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@IsNull_cs"
+            param.DbType = Global.System.Data.DbType.Int32
+            param.DbType = Global.System.Data.DbType.Int32
+            param.SourceColumn = "cs"
+            param.SourceVersion = Global.System.Data.DataRowVersion.Original
+            param.SourceColumnNullMapping = true
+            Me._adapter.UpdateCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@Original_cs"
+            param.DbType = Global.System.Data.DbType.[String]
+            param.SourceColumn = "cs"
+            param.SourceVersion = Global.System.Data.DataRowVersion.Original
+            Me._adapter.UpdateCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@IsNull_de"
+            param.DbType = Global.System.Data.DbType.Int32
+            param.DbType = Global.System.Data.DbType.Int32
+            param.SourceColumn = "de"
+            param.SourceVersion = Global.System.Data.DataRowVersion.Original
+            param.SourceColumnNullMapping = true
+            Me._adapter.UpdateCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@Original_de"
+            param.DbType = Global.System.Data.DbType.[String]
+            param.SourceColumn = "de"
+            param.SourceVersion = Global.System.Data.DataRowVersion.Original
+            Me._adapter.UpdateCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@IsNull_zh"
+            param.DbType = Global.System.Data.DbType.Int32
+            param.DbType = Global.System.Data.DbType.Int32
+            param.SourceColumn = "zh"
+            param.SourceVersion = Global.System.Data.DataRowVersion.Original
+            param.SourceColumnNullMapping = true
+            Me._adapter.UpdateCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@Original_zh"
+            param.DbType = Global.System.Data.DbType.[String]
+            param.SourceColumn = "zh"
+            param.SourceVersion = Global.System.Data.DataRowVersion.Original
+            Me._adapter.UpdateCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@IsNull_tr"
+            param.DbType = Global.System.Data.DbType.Int32
+            param.DbType = Global.System.Data.DbType.Int32
+            param.SourceColumn = "tr"
+            param.SourceVersion = Global.System.Data.DataRowVersion.Original
+            param.SourceColumnNullMapping = true
+            Me._adapter.UpdateCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@Original_tr"
+            param.DbType = Global.System.Data.DbType.[String]
+            param.SourceColumn = "tr"
+            param.SourceVersion = Global.System.Data.DataRowVersion.Original
+            Me._adapter.UpdateCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@IsNull_ro"
+            param.DbType = Global.System.Data.DbType.Int32
+            param.DbType = Global.System.Data.DbType.Int32
+            param.SourceColumn = "ro"
+            param.SourceVersion = Global.System.Data.DataRowVersion.Original
+            param.SourceColumnNullMapping = true
+            Me._adapter.UpdateCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@Original_ro"
+            param.DbType = Global.System.Data.DbType.[String]
+            param.SourceColumn = "ro"
+            param.SourceVersion = Global.System.Data.DataRowVersion.Original
+            Me._adapter.UpdateCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@IsNull_pt"
+            param.DbType = Global.System.Data.DbType.Int32
+            param.DbType = Global.System.Data.DbType.Int32
+            param.SourceColumn = "pt"
+            param.SourceVersion = Global.System.Data.DataRowVersion.Original
+            param.SourceColumnNullMapping = true
+            Me._adapter.UpdateCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@Original_pt"
+            param.DbType = Global.System.Data.DbType.[String]
+            param.SourceColumn = "pt"
+            param.SourceVersion = Global.System.Data.DataRowVersion.Original
+            Me._adapter.UpdateCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@IsNull_hu"
+            param.DbType = Global.System.Data.DbType.Int32
+            param.DbType = Global.System.Data.DbType.Int32
+            param.SourceColumn = "hu"
+            param.SourceVersion = Global.System.Data.DataRowVersion.Original
+            param.SourceColumnNullMapping = true
+            Me._adapter.UpdateCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@Original_hu"
+            param.DbType = Global.System.Data.DbType.[String]
+            param.SourceColumn = "hu"
+            param.SourceVersion = Global.System.Data.DataRowVersion.Original
+            Me._adapter.UpdateCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@IsNull_el"
+            param.DbType = Global.System.Data.DbType.Int32
+            param.DbType = Global.System.Data.DbType.Int32
+            param.SourceColumn = "el"
+            param.SourceVersion = Global.System.Data.DataRowVersion.Original
+            param.SourceColumnNullMapping = true
+            Me._adapter.UpdateCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@Original_el"
+            param.DbType = Global.System.Data.DbType.[String]
+            param.SourceColumn = "el"
+            param.SourceVersion = Global.System.Data.DataRowVersion.Original
+            Me._adapter.UpdateCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@IsNull_ind"
+            param.DbType = Global.System.Data.DbType.Int32
+            param.DbType = Global.System.Data.DbType.Int32
+            param.SourceColumn = "ind"
+            param.SourceVersion = Global.System.Data.DataRowVersion.Original
+            param.SourceColumnNullMapping = true
+            Me._adapter.UpdateCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@Original_ind"
+            param.DbType = Global.System.Data.DbType.[String]
+            param.SourceColumn = "ind"
+            param.SourceVersion = Global.System.Data.DataRowVersion.Original
+            Me._adapter.UpdateCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@IsNull_th"
+            param.DbType = Global.System.Data.DbType.Int32
+            param.DbType = Global.System.Data.DbType.Int32
+            param.SourceColumn = "th"
+            param.SourceVersion = Global.System.Data.DataRowVersion.Original
+            param.SourceColumnNullMapping = true
+            Me._adapter.UpdateCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@Original_th"
+            param.DbType = Global.System.Data.DbType.[String]
+            param.SourceColumn = "th"
+            param.SourceVersion = Global.System.Data.DataRowVersion.Original
+            Me._adapter.UpdateCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@IsNull_Psw"
+            param.DbType = Global.System.Data.DbType.Int32
+            param.DbType = Global.System.Data.DbType.Int32
+            param.SourceColumn = "Psw"
+            param.SourceVersion = Global.System.Data.DataRowVersion.Original
+            param.SourceColumnNullMapping = true
+            Me._adapter.UpdateCommand.Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@Original_Psw"
+            param.DbType = Global.System.Data.DbType.Int64
+            param.DbType = Global.System.Data.DbType.Int64
+            param.SourceColumn = "Psw"
+            param.SourceVersion = Global.System.Data.DataRowVersion.Original
+            Me._adapter.UpdateCommand.Parameters.Add(param)
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Private Sub InitConnection()
+            Me._connection = New Global.System.Data.SQLite.SQLiteConnection()
+            Me._connection.ConnectionString = Global.QuavaTo.My.MySettings.Default.QuavaToConnectionString
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Private Sub InitCommandCollection()
+            Me._commandCollection = New Global.System.Data.SQLite.SQLiteCommand(3) {}
+            Me._commandCollection(0) = New Global.System.Data.SQLite.SQLiteCommand()
+            Me._commandCollection(0).Connection = Me.Connection
+            Me._commandCollection(0).CommandText = "SELECT        IdModelloComando, IdFamiglia, CodiceModello, IdModello, IdComando,"& _ 
+                " IdIndirizzoComando, IndirizzoModbus, Valore, IdDizionario, Classe, it, en, fr, p"& _ 
+                "l, es, ru, vi, cs, de, zh, tr, ro, pt, hu, el, ind, th, Psw"&Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&"FROM            Comando"
+            Me._commandCollection(0).CommandType = Global.System.Data.CommandType.Text
+            Me._commandCollection(1) = New Global.System.Data.SQLite.SQLiteCommand()
+            Me._commandCollection(1).Connection = Me.Connection
+            Me._commandCollection(1).CommandText = "DELETE FROM [main].[sqlite_default_schema].[Comando]"
+            Me._commandCollection(1).CommandType = Global.System.Data.CommandType.Text
+            Me._commandCollection(2) = New Global.System.Data.SQLite.SQLiteCommand()
+            Me._commandCollection(2).Connection = Me.Connection
+            Me._commandCollection(2).CommandText = "INSERT INTO Comando"&Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&"                         (IdModelloComando, IdFamigli"& _ 
+                "a, CodiceModello, IdModello, IdComando, IdIndirizzoComando, IndirizzoModbus, Val"& _ 
+                "ore, IdDizionario, Classe, it, en, fr, pl, es, ru, vi, "&Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&"                         cs, de, zh, tr, ro, p"& _ 
+                "t, hu, el, ind, th, Psw)"&Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&"VALUES        (@IdModelloComando, @IdFamiglia, @CodiceModello,"& _ 
+                " @IdModello, @IdComando, @IdIndirizzoComando, @IndirizzoModbus, @Valore, @IdDizi"& _ 
+                "onario, @Classe, "&Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&"                         @it, @en, @fr, @pl, @es, @ru, @vi, @cs, @de, @zh, @tr,"& _ 
+                " @ro, @pt, @hu, @el, @ind, @th, @Psw)"
+            Me._commandCollection(2).CommandType = Global.System.Data.CommandType.Text
+            Dim param As Global.System.Data.SQLite.SQLiteParameter = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@IdModelloComando"
+            param.DbType = Global.System.Data.DbType.Int64
+            param.DbType = Global.System.Data.DbType.Int64
+            param.Size = 8
+            param.SourceColumn = "IdModelloComando"
+            Me._commandCollection(2).Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@IdFamiglia"
+            param.DbType = Global.System.Data.DbType.Int64
+            param.DbType = Global.System.Data.DbType.Int64
+            param.Size = 8
+            param.SourceColumn = "IdFamiglia"
+            Me._commandCollection(2).Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@CodiceModello"
+            param.DbType = Global.System.Data.DbType.[String]
+            param.Size = 2147483647
+            param.SourceColumn = "CodiceModello"
+            Me._commandCollection(2).Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@IdModello"
+            param.DbType = Global.System.Data.DbType.Int64
+            param.DbType = Global.System.Data.DbType.Int64
+            param.Size = 8
+            param.SourceColumn = "IdModello"
+            Me._commandCollection(2).Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@IdComando"
+            param.DbType = Global.System.Data.DbType.Int64
+            param.DbType = Global.System.Data.DbType.Int64
+            param.Size = 8
+            param.SourceColumn = "IdComando"
+            Me._commandCollection(2).Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@IdIndirizzoComando"
+            param.DbType = Global.System.Data.DbType.Int64
+            param.DbType = Global.System.Data.DbType.Int64
+            param.Size = 8
+            param.SourceColumn = "IdIndirizzoComando"
+            Me._commandCollection(2).Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@IndirizzoModbus"
+            param.DbType = Global.System.Data.DbType.[String]
+            param.Size = 2147483647
+            param.SourceColumn = "IndirizzoModbus"
+            Me._commandCollection(2).Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@Valore"
+            param.DbType = Global.System.Data.DbType.Int64
+            param.DbType = Global.System.Data.DbType.Int64
+            param.Size = 8
+            param.SourceColumn = "Valore"
+            Me._commandCollection(2).Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@IdDizionario"
+            param.DbType = Global.System.Data.DbType.[String]
+            param.Size = 2147483647
+            param.SourceColumn = "IdDizionario"
+            Me._commandCollection(2).Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@Classe"
+            param.DbType = Global.System.Data.DbType.[String]
+            param.Size = 2147483647
+            param.SourceColumn = "Classe"
+            Me._commandCollection(2).Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@it"
+            param.DbType = Global.System.Data.DbType.[String]
+            param.Size = 2147483647
+            param.SourceColumn = "it"
+            Me._commandCollection(2).Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@en"
+            param.DbType = Global.System.Data.DbType.[String]
+            param.Size = 2147483647
+            param.SourceColumn = "en"
+            Me._commandCollection(2).Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@fr"
+            param.DbType = Global.System.Data.DbType.[String]
+            param.Size = 2147483647
+            param.SourceColumn = "fr"
+            Me._commandCollection(2).Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@pl"
+            param.DbType = Global.System.Data.DbType.[String]
+            param.Size = 2147483647
+            param.SourceColumn = "pl"
+            Me._commandCollection(2).Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@es"
+            param.DbType = Global.System.Data.DbType.[String]
+            param.Size = 2147483647
+            param.SourceColumn = "es"
+            Me._commandCollection(2).Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@ru"
+            param.DbType = Global.System.Data.DbType.[String]
+            param.Size = 2147483647
+            param.SourceColumn = "ru"
+            Me._commandCollection(2).Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@vi"
+            param.DbType = Global.System.Data.DbType.[String]
+            param.Size = 2147483647
+            param.SourceColumn = "vi"
+            Me._commandCollection(2).Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@cs"
+            param.DbType = Global.System.Data.DbType.[String]
+            param.Size = 2147483647
+            param.SourceColumn = "cs"
+            Me._commandCollection(2).Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@de"
+            param.DbType = Global.System.Data.DbType.[String]
+            param.Size = 2147483647
+            param.SourceColumn = "de"
+            Me._commandCollection(2).Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@zh"
+            param.DbType = Global.System.Data.DbType.[String]
+            param.Size = 2147483647
+            param.SourceColumn = "zh"
+            Me._commandCollection(2).Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@tr"
+            param.DbType = Global.System.Data.DbType.[String]
+            param.Size = 2147483647
+            param.SourceColumn = "tr"
+            Me._commandCollection(2).Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@ro"
+            param.DbType = Global.System.Data.DbType.[String]
+            param.Size = 2147483647
+            param.SourceColumn = "ro"
+            Me._commandCollection(2).Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@pt"
+            param.DbType = Global.System.Data.DbType.[String]
+            param.Size = 2147483647
+            param.SourceColumn = "pt"
+            Me._commandCollection(2).Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@hu"
+            param.DbType = Global.System.Data.DbType.[String]
+            param.Size = 2147483647
+            param.SourceColumn = "hu"
+            Me._commandCollection(2).Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@el"
+            param.DbType = Global.System.Data.DbType.[String]
+            param.Size = 2147483647
+            param.SourceColumn = "el"
+            Me._commandCollection(2).Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@ind"
+            param.DbType = Global.System.Data.DbType.[String]
+            param.Size = 2147483647
+            param.SourceColumn = "ind"
+            Me._commandCollection(2).Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@th"
+            param.DbType = Global.System.Data.DbType.[String]
+            param.Size = 2147483647
+            param.SourceColumn = "th"
+            Me._commandCollection(2).Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@Psw"
+            param.DbType = Global.System.Data.DbType.Int64
+            param.DbType = Global.System.Data.DbType.Int64
+            param.Size = 8
+            param.SourceColumn = "Psw"
+            Me._commandCollection(2).Parameters.Add(param)
+            Me._commandCollection(3) = New Global.System.Data.SQLite.SQLiteCommand()
+            Me._commandCollection(3).Connection = Me.Connection
+            Me._commandCollection(3).CommandText = "UPDATE       Comando"&Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&"SET                IdFamiglia = @IdFamiglia, CodiceMo"& _ 
+                "dello = @CodiceModello, IdModello = @IdModello, IdComando = @IdComando, IdIndiriz"& _ 
+                "zoComando = @IdIndirizzoComando, "&Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&"                         IndirizzoModbus = @IndirizzoModbus, Valore"& _ 
+                " = @Valore, IdDizionario = @IdDizionario, Classe = @Classe, it = @it, en = @en, f"& _ 
+                "r = @fr, pl = @pl, es = @es, ru = @ru,"&Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&"                          vi = @vi, cs = @cs, de = @de, zh = @zh,"& _ 
+                " tr = @tr, ro = @ro, pt = @pt, hu = @hu, el = @el, ind = @ind, th = @th, Psw = @P"& _ 
+                "sw"&Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&"WHERE        (IdModelloComando = @IdModelloComando)"
+            Me._commandCollection(3).CommandType = Global.System.Data.CommandType.Text
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@IdFamiglia"
+            param.DbType = Global.System.Data.DbType.Int64
+            param.DbType = Global.System.Data.DbType.Int64
+            param.Size = 8
+            param.SourceColumn = "IdFamiglia"
+            Me._commandCollection(3).Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@CodiceModello"
+            param.DbType = Global.System.Data.DbType.[String]
+            param.Size = 2147483647
+            param.SourceColumn = "CodiceModello"
+            Me._commandCollection(3).Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@IdModello"
+            param.DbType = Global.System.Data.DbType.Int64
+            param.DbType = Global.System.Data.DbType.Int64
+            param.Size = 8
+            param.SourceColumn = "IdModello"
+            Me._commandCollection(3).Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@IdComando"
+            param.DbType = Global.System.Data.DbType.Int64
+            param.DbType = Global.System.Data.DbType.Int64
+            param.Size = 8
+            param.SourceColumn = "IdComando"
+            Me._commandCollection(3).Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@IdIndirizzoComando"
+            param.DbType = Global.System.Data.DbType.Int64
+            param.DbType = Global.System.Data.DbType.Int64
+            param.Size = 8
+            param.SourceColumn = "IdIndirizzoComando"
+            Me._commandCollection(3).Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@IndirizzoModbus"
+            param.DbType = Global.System.Data.DbType.[String]
+            param.Size = 2147483647
+            param.SourceColumn = "IndirizzoModbus"
+            Me._commandCollection(3).Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@Valore"
+            param.DbType = Global.System.Data.DbType.Int64
+            param.DbType = Global.System.Data.DbType.Int64
+            param.Size = 8
+            param.SourceColumn = "Valore"
+            Me._commandCollection(3).Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@IdDizionario"
+            param.DbType = Global.System.Data.DbType.[String]
+            param.Size = 2147483647
+            param.SourceColumn = "IdDizionario"
+            Me._commandCollection(3).Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@Classe"
+            param.DbType = Global.System.Data.DbType.[String]
+            param.Size = 2147483647
+            param.SourceColumn = "Classe"
+            Me._commandCollection(3).Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@it"
+            param.DbType = Global.System.Data.DbType.[String]
+            param.Size = 2147483647
+            param.SourceColumn = "it"
+            Me._commandCollection(3).Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@en"
+            param.DbType = Global.System.Data.DbType.[String]
+            param.Size = 2147483647
+            param.SourceColumn = "en"
+            Me._commandCollection(3).Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@fr"
+            param.DbType = Global.System.Data.DbType.[String]
+            param.Size = 2147483647
+            param.SourceColumn = "fr"
+            Me._commandCollection(3).Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@pl"
+            param.DbType = Global.System.Data.DbType.[String]
+            param.Size = 2147483647
+            param.SourceColumn = "pl"
+            Me._commandCollection(3).Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@es"
+            param.DbType = Global.System.Data.DbType.[String]
+            param.Size = 2147483647
+            param.SourceColumn = "es"
+            Me._commandCollection(3).Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@ru"
+            param.DbType = Global.System.Data.DbType.[String]
+            param.Size = 2147483647
+            param.SourceColumn = "ru"
+            Me._commandCollection(3).Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@vi"
+            param.DbType = Global.System.Data.DbType.[String]
+            param.Size = 2147483647
+            param.SourceColumn = "vi"
+            Me._commandCollection(3).Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@cs"
+            param.DbType = Global.System.Data.DbType.[String]
+            param.Size = 2147483647
+            param.SourceColumn = "cs"
+            Me._commandCollection(3).Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@de"
+            param.DbType = Global.System.Data.DbType.[String]
+            param.Size = 2147483647
+            param.SourceColumn = "de"
+            Me._commandCollection(3).Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@zh"
+            param.DbType = Global.System.Data.DbType.[String]
+            param.Size = 2147483647
+            param.SourceColumn = "zh"
+            Me._commandCollection(3).Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@tr"
+            param.DbType = Global.System.Data.DbType.[String]
+            param.Size = 2147483647
+            param.SourceColumn = "tr"
+            Me._commandCollection(3).Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@ro"
+            param.DbType = Global.System.Data.DbType.[String]
+            param.Size = 2147483647
+            param.SourceColumn = "ro"
+            Me._commandCollection(3).Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@pt"
+            param.DbType = Global.System.Data.DbType.[String]
+            param.Size = 2147483647
+            param.SourceColumn = "pt"
+            Me._commandCollection(3).Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@hu"
+            param.DbType = Global.System.Data.DbType.[String]
+            param.Size = 2147483647
+            param.SourceColumn = "hu"
+            Me._commandCollection(3).Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@el"
+            param.DbType = Global.System.Data.DbType.[String]
+            param.Size = 2147483647
+            param.SourceColumn = "el"
+            Me._commandCollection(3).Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@ind"
+            param.DbType = Global.System.Data.DbType.[String]
+            param.Size = 2147483647
+            param.SourceColumn = "ind"
+            Me._commandCollection(3).Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@th"
+            param.DbType = Global.System.Data.DbType.[String]
+            param.Size = 2147483647
+            param.SourceColumn = "th"
+            Me._commandCollection(3).Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@Psw"
+            param.DbType = Global.System.Data.DbType.Int64
+            param.DbType = Global.System.Data.DbType.Int64
+            param.Size = 8
+            param.SourceColumn = "Psw"
+            Me._commandCollection(3).Parameters.Add(param)
+            param = New Global.System.Data.SQLite.SQLiteParameter()
+            param.ParameterName = "@IdModelloComando"
+            param.DbType = Global.System.Data.DbType.Int64
+            param.DbType = Global.System.Data.DbType.Int64
+            param.Size = 8
+            param.SourceColumn = "IdModelloComando"
+            param.SourceVersion = Global.System.Data.DataRowVersion.Original
+            Me._commandCollection(3).Parameters.Add(param)
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
+         Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
+         Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.Fill, true)>  _
+        Public Overloads Overridable Function Fill(ByVal dataTable As DataSet.ComandoDataTable) As Integer
+            Me.Adapter.SelectCommand = Me.CommandCollection(0)
+            If (Me.ClearBeforeFill = true) Then
+                dataTable.Clear
+            End If
+            Dim returnValue As Integer = Me.Adapter.Fill(dataTable)
+            Return returnValue
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
+         Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
+         Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.[Select], true)>  _
+        Public Overloads Overridable Function GetData() As DataSet.ComandoDataTable
+            Me.Adapter.SelectCommand = Me.CommandCollection(0)
+            Dim dataTable As DataSet.ComandoDataTable = New DataSet.ComandoDataTable()
+            Me.Adapter.Fill(dataTable)
+            Return dataTable
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
+         Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter")>  _
+        Public Overloads Overridable Function Update(ByVal dataTable As DataSet.ComandoDataTable) As Integer
+            Return Me.Adapter.Update(dataTable)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
+         Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter")>  _
+        Public Overloads Overridable Function Update(ByVal dataSet As DataSet) As Integer
+            Return Me.Adapter.Update(dataSet, "Comando")
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
+         Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter")>  _
+        Public Overloads Overridable Function Update(ByVal dataRow As Global.System.Data.DataRow) As Integer
+            Return Me.Adapter.Update(New Global.System.Data.DataRow() {dataRow})
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
+         Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter")>  _
+        Public Overloads Overridable Function Update(ByVal dataRows() As Global.System.Data.DataRow) As Integer
+            Return Me.Adapter.Update(dataRows)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
+         Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
+         Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.Delete, false)>  _
+        Public Overloads Overridable Function DeleteAll() As Integer
+            Dim command As Global.System.Data.SQLite.SQLiteCommand = Me.CommandCollection(1)
+            Dim previousConnectionState As Global.System.Data.ConnectionState = command.Connection.State
+            If ((command.Connection.State And Global.System.Data.ConnectionState.Open)  _
+                        <> Global.System.Data.ConnectionState.Open) Then
+                command.Connection.Open
+            End If
+            Dim returnValue As Integer
+            Try 
+                returnValue = command.ExecuteNonQuery
+            Finally
+                If (previousConnectionState = Global.System.Data.ConnectionState.Closed) Then
+                    command.Connection.Close
+                End If
+            End Try
+            Return returnValue
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
+         Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
+         Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.Insert, false)>  _
+        Public Overloads Overridable Function Insert1( _
+                    ByVal IdModelloComando As Long,  _
+                    ByVal IdFamiglia As Global.System.Nullable(Of Long),  _
+                    ByVal CodiceModello As String,  _
+                    ByVal IdModello As Global.System.Nullable(Of Long),  _
+                    ByVal IdComando As Long,  _
+                    ByVal IdIndirizzoComando As Long,  _
+                    ByVal IndirizzoModbus As String,  _
+                    ByVal Valore As Long,  _
+                    ByVal IdDizionario As String,  _
+                    ByVal Classe As String,  _
+                    ByVal it As String,  _
+                    ByVal en As String,  _
+                    ByVal fr As String,  _
+                    ByVal pl As String,  _
+                    ByVal es As String,  _
+                    ByVal ru As String,  _
+                    ByVal vi As String,  _
+                    ByVal cs As String,  _
+                    ByVal de As String,  _
+                    ByVal zh As String,  _
+                    ByVal tr As String,  _
+                    ByVal ro As String,  _
+                    ByVal pt As String,  _
+                    ByVal hu As String,  _
+                    ByVal el As String,  _
+                    ByVal ind As String,  _
+                    ByVal th As String,  _
+                    ByVal Psw As Global.System.Nullable(Of Long)) As Integer
+            Dim command As Global.System.Data.SQLite.SQLiteCommand = Me.CommandCollection(2)
+            command.Parameters(0).Value = CType(IdModelloComando,Long)
+            If (IdFamiglia.HasValue = true) Then
+                command.Parameters(1).Value = CType(IdFamiglia.Value,Long)
+            Else
+                command.Parameters(1).Value = Global.System.DBNull.Value
+            End If
+            If (CodiceModello Is Nothing) Then
+                command.Parameters(2).Value = Global.System.DBNull.Value
+            Else
+                command.Parameters(2).Value = CType(CodiceModello,String)
+            End If
+            If (IdModello.HasValue = true) Then
+                command.Parameters(3).Value = CType(IdModello.Value,Long)
+            Else
+                command.Parameters(3).Value = Global.System.DBNull.Value
+            End If
+            command.Parameters(4).Value = CType(IdComando,Long)
+            command.Parameters(5).Value = CType(IdIndirizzoComando,Long)
+            If (IndirizzoModbus Is Nothing) Then
+                Throw New Global.System.ArgumentNullException("IndirizzoModbus")
+            Else
+                command.Parameters(6).Value = CType(IndirizzoModbus,String)
+            End If
+            command.Parameters(7).Value = CType(Valore,Long)
+            If (IdDizionario Is Nothing) Then
+                Throw New Global.System.ArgumentNullException("IdDizionario")
+            Else
+                command.Parameters(8).Value = CType(IdDizionario,String)
+            End If
+            If (Classe Is Nothing) Then
+                Throw New Global.System.ArgumentNullException("Classe")
+            Else
+                command.Parameters(9).Value = CType(Classe,String)
+            End If
+            If (it Is Nothing) Then
+                Throw New Global.System.ArgumentNullException("it")
+            Else
+                command.Parameters(10).Value = CType(it,String)
+            End If
+            If (en Is Nothing) Then
+                Throw New Global.System.ArgumentNullException("en")
+            Else
+                command.Parameters(11).Value = CType(en,String)
+            End If
+            If (fr Is Nothing) Then
+                command.Parameters(12).Value = Global.System.DBNull.Value
+            Else
+                command.Parameters(12).Value = CType(fr,String)
+            End If
+            If (pl Is Nothing) Then
+                command.Parameters(13).Value = Global.System.DBNull.Value
+            Else
+                command.Parameters(13).Value = CType(pl,String)
+            End If
+            If (es Is Nothing) Then
+                command.Parameters(14).Value = Global.System.DBNull.Value
+            Else
+                command.Parameters(14).Value = CType(es,String)
+            End If
+            If (ru Is Nothing) Then
+                command.Parameters(15).Value = Global.System.DBNull.Value
+            Else
+                command.Parameters(15).Value = CType(ru,String)
+            End If
+            If (vi Is Nothing) Then
+                command.Parameters(16).Value = Global.System.DBNull.Value
+            Else
+                command.Parameters(16).Value = CType(vi,String)
+            End If
+            If (cs Is Nothing) Then
+                command.Parameters(17).Value = Global.System.DBNull.Value
+            Else
+                command.Parameters(17).Value = CType(cs,String)
+            End If
+            If (de Is Nothing) Then
+                command.Parameters(18).Value = Global.System.DBNull.Value
+            Else
+                command.Parameters(18).Value = CType(de,String)
+            End If
+            If (zh Is Nothing) Then
+                command.Parameters(19).Value = Global.System.DBNull.Value
+            Else
+                command.Parameters(19).Value = CType(zh,String)
+            End If
+            If (tr Is Nothing) Then
+                command.Parameters(20).Value = Global.System.DBNull.Value
+            Else
+                command.Parameters(20).Value = CType(tr,String)
+            End If
+            If (ro Is Nothing) Then
+                command.Parameters(21).Value = Global.System.DBNull.Value
+            Else
+                command.Parameters(21).Value = CType(ro,String)
+            End If
+            If (pt Is Nothing) Then
+                command.Parameters(22).Value = Global.System.DBNull.Value
+            Else
+                command.Parameters(22).Value = CType(pt,String)
+            End If
+            If (hu Is Nothing) Then
+                command.Parameters(23).Value = Global.System.DBNull.Value
+            Else
+                command.Parameters(23).Value = CType(hu,String)
+            End If
+            If (el Is Nothing) Then
+                command.Parameters(24).Value = Global.System.DBNull.Value
+            Else
+                command.Parameters(24).Value = CType(el,String)
+            End If
+            If (ind Is Nothing) Then
+                command.Parameters(25).Value = Global.System.DBNull.Value
+            Else
+                command.Parameters(25).Value = CType(ind,String)
+            End If
+            If (th Is Nothing) Then
+                command.Parameters(26).Value = Global.System.DBNull.Value
+            Else
+                command.Parameters(26).Value = CType(th,String)
+            End If
+            If (Psw.HasValue = true) Then
+                command.Parameters(27).Value = CType(Psw.Value,Long)
+            Else
+                command.Parameters(27).Value = Global.System.DBNull.Value
+            End If
+            Dim previousConnectionState As Global.System.Data.ConnectionState = command.Connection.State
+            If ((command.Connection.State And Global.System.Data.ConnectionState.Open)  _
+                        <> Global.System.Data.ConnectionState.Open) Then
+                command.Connection.Open
+            End If
+            Dim returnValue As Integer
+            Try 
+                returnValue = command.ExecuteNonQuery
+            Finally
+                If (previousConnectionState = Global.System.Data.ConnectionState.Closed) Then
+                    command.Connection.Close
+                End If
+            End Try
+            Return returnValue
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
+         Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
+         Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.Update, false)>  _
+        Public Overloads Overridable Function Update1( _
+                    ByVal IdFamiglia As Global.System.Nullable(Of Long),  _
+                    ByVal CodiceModello As String,  _
+                    ByVal IdModello As Global.System.Nullable(Of Long),  _
+                    ByVal IdComando As Long,  _
+                    ByVal IdIndirizzoComando As Long,  _
+                    ByVal IndirizzoModbus As String,  _
+                    ByVal Valore As Long,  _
+                    ByVal IdDizionario As String,  _
+                    ByVal Classe As String,  _
+                    ByVal it As String,  _
+                    ByVal en As String,  _
+                    ByVal fr As String,  _
+                    ByVal pl As String,  _
+                    ByVal es As String,  _
+                    ByVal ru As String,  _
+                    ByVal vi As String,  _
+                    ByVal cs As String,  _
+                    ByVal de As String,  _
+                    ByVal zh As String,  _
+                    ByVal tr As String,  _
+                    ByVal ro As String,  _
+                    ByVal pt As String,  _
+                    ByVal hu As String,  _
+                    ByVal el As String,  _
+                    ByVal ind As String,  _
+                    ByVal th As String,  _
+                    ByVal Psw As Global.System.Nullable(Of Long),  _
+                    ByVal IdModelloComando As Long) As Integer
+            Dim command As Global.System.Data.SQLite.SQLiteCommand = Me.CommandCollection(3)
+            If (IdFamiglia.HasValue = true) Then
+                command.Parameters(0).Value = CType(IdFamiglia.Value,Long)
+            Else
+                command.Parameters(0).Value = Global.System.DBNull.Value
+            End If
+            If (CodiceModello Is Nothing) Then
+                command.Parameters(1).Value = Global.System.DBNull.Value
+            Else
+                command.Parameters(1).Value = CType(CodiceModello,String)
+            End If
+            If (IdModello.HasValue = true) Then
+                command.Parameters(2).Value = CType(IdModello.Value,Long)
+            Else
+                command.Parameters(2).Value = Global.System.DBNull.Value
+            End If
+            command.Parameters(3).Value = CType(IdComando,Long)
+            command.Parameters(4).Value = CType(IdIndirizzoComando,Long)
+            If (IndirizzoModbus Is Nothing) Then
+                Throw New Global.System.ArgumentNullException("IndirizzoModbus")
+            Else
+                command.Parameters(5).Value = CType(IndirizzoModbus,String)
+            End If
+            command.Parameters(6).Value = CType(Valore,Long)
+            If (IdDizionario Is Nothing) Then
+                Throw New Global.System.ArgumentNullException("IdDizionario")
+            Else
+                command.Parameters(7).Value = CType(IdDizionario,String)
+            End If
+            If (Classe Is Nothing) Then
+                Throw New Global.System.ArgumentNullException("Classe")
+            Else
+                command.Parameters(8).Value = CType(Classe,String)
+            End If
+            If (it Is Nothing) Then
+                Throw New Global.System.ArgumentNullException("it")
+            Else
+                command.Parameters(9).Value = CType(it,String)
+            End If
+            If (en Is Nothing) Then
+                Throw New Global.System.ArgumentNullException("en")
+            Else
+                command.Parameters(10).Value = CType(en,String)
+            End If
+            If (fr Is Nothing) Then
+                command.Parameters(11).Value = Global.System.DBNull.Value
+            Else
+                command.Parameters(11).Value = CType(fr,String)
+            End If
+            If (pl Is Nothing) Then
+                command.Parameters(12).Value = Global.System.DBNull.Value
+            Else
+                command.Parameters(12).Value = CType(pl,String)
+            End If
+            If (es Is Nothing) Then
+                command.Parameters(13).Value = Global.System.DBNull.Value
+            Else
+                command.Parameters(13).Value = CType(es,String)
+            End If
+            If (ru Is Nothing) Then
+                command.Parameters(14).Value = Global.System.DBNull.Value
+            Else
+                command.Parameters(14).Value = CType(ru,String)
+            End If
+            If (vi Is Nothing) Then
+                command.Parameters(15).Value = Global.System.DBNull.Value
+            Else
+                command.Parameters(15).Value = CType(vi,String)
+            End If
+            If (cs Is Nothing) Then
+                command.Parameters(16).Value = Global.System.DBNull.Value
+            Else
+                command.Parameters(16).Value = CType(cs,String)
+            End If
+            If (de Is Nothing) Then
+                command.Parameters(17).Value = Global.System.DBNull.Value
+            Else
+                command.Parameters(17).Value = CType(de,String)
+            End If
+            If (zh Is Nothing) Then
+                command.Parameters(18).Value = Global.System.DBNull.Value
+            Else
+                command.Parameters(18).Value = CType(zh,String)
+            End If
+            If (tr Is Nothing) Then
+                command.Parameters(19).Value = Global.System.DBNull.Value
+            Else
+                command.Parameters(19).Value = CType(tr,String)
+            End If
+            If (ro Is Nothing) Then
+                command.Parameters(20).Value = Global.System.DBNull.Value
+            Else
+                command.Parameters(20).Value = CType(ro,String)
+            End If
+            If (pt Is Nothing) Then
+                command.Parameters(21).Value = Global.System.DBNull.Value
+            Else
+                command.Parameters(21).Value = CType(pt,String)
+            End If
+            If (hu Is Nothing) Then
+                command.Parameters(22).Value = Global.System.DBNull.Value
+            Else
+                command.Parameters(22).Value = CType(hu,String)
+            End If
+            If (el Is Nothing) Then
+                command.Parameters(23).Value = Global.System.DBNull.Value
+            Else
+                command.Parameters(23).Value = CType(el,String)
+            End If
+            If (ind Is Nothing) Then
+                command.Parameters(24).Value = Global.System.DBNull.Value
+            Else
+                command.Parameters(24).Value = CType(ind,String)
+            End If
+            If (th Is Nothing) Then
+                command.Parameters(25).Value = Global.System.DBNull.Value
+            Else
+                command.Parameters(25).Value = CType(th,String)
+            End If
+            If (Psw.HasValue = true) Then
+                command.Parameters(26).Value = CType(Psw.Value,Long)
+            Else
+                command.Parameters(26).Value = Global.System.DBNull.Value
+            End If
+            command.Parameters(27).Value = CType(IdModelloComando,Long)
+            Dim previousConnectionState As Global.System.Data.ConnectionState = command.Connection.State
+            If ((command.Connection.State And Global.System.Data.ConnectionState.Open)  _
+                        <> Global.System.Data.ConnectionState.Open) Then
+                command.Connection.Open
+            End If
+            Dim returnValue As Integer
+            Try 
+                returnValue = command.ExecuteNonQuery
+            Finally
+                If (previousConnectionState = Global.System.Data.ConnectionState.Closed) Then
+                    command.Connection.Close
+                End If
+            End Try
+            Return returnValue
+        End Function
+    End Class
+    
+End Namespace
