@@ -231,7 +231,7 @@ Partial Public Class BaseViewModel
                 ' Inform UI about the result of the check 
                 If Device.IsDeviceRecognized = False Then
                     item = New QueueItem(QueueItem.ITEM_TYPE.COMMUNICATION_STATUS_CHANGE)
-                    item.CommunicationStatus = Constants.COMMUNICATION_STATUS.DEVICE_CONNECTED_IDENTIFIED_WRONG_MODEL
+                    item.CommunicationStatus = Common.Constants.COMMUNICATION_STATUS.DEVICE_CONNECTED_IDENTIFIED_WRONG_MODEL
                     _answerQueue.enqueue(item)
                 ElseIf Not _device.IsModelCorrect Then
                     Device.IsDeviceRecognized = False
@@ -273,17 +273,17 @@ Partial Public Class BaseViewModel
                 ' is shown only to an authenticated user.
                 If Not _device.IsPswAvailable Then
                     pwdMenuMeasures.Add(mm)
-                ElseIf _device.IsPswAvailable AndAlso Utility.getMenuPasswordLevel(mm.Psw) = Constants.PASSWORD_LEVEL.NONE Then
+                ElseIf _device.IsPswAvailable AndAlso Utility.getMenuPasswordLevel(mm.Psw) = Common.Constants.PASSWORD_LEVEL.NONE Then
                     pwdMenuMeasures.Add(mm)
-                ElseIf _device.IsPswAvailable AndAlso _device.PswEnValue = 1 AndAlso Utility.getMenuPasswordLevel(mm.Psw) = Constants.PASSWORD_LEVEL.PWD_USER Then
+                ElseIf _device.IsPswAvailable AndAlso _device.PswEnValue = 1 AndAlso Utility.getMenuPasswordLevel(mm.Psw) = Common.Constants.PASSWORD_LEVEL.PWD_USER Then
                     If _user.IsAuthenticated OrElse _device.IsPswUserAuthenticated OrElse _device.isPswAdvAuthenticated Then
                         pwdMenuMeasures.Add(mm)
                     End If
-                ElseIf _device.IsPswAvailable AndAlso _device.PswEnValue = 1 AndAlso Utility.getMenuPasswordLevel(mm.Psw) = Constants.PASSWORD_LEVEL.PWD_ADV Then
+                ElseIf _device.IsPswAvailable AndAlso _device.PswEnValue = 1 AndAlso Utility.getMenuPasswordLevel(mm.Psw) = Common.Constants.PASSWORD_LEVEL.PWD_ADV Then
                     If _device.IsPswUserAuthenticated Then
                         pwdMenuMeasures.Add(mm)
                     End If
-                ElseIf _device.IsPswAvailable AndAlso _device.PswEnValue = 1 AndAlso Utility.getMenuPasswordLevel(mm.Psw) = Constants.PASSWORD_LEVEL.PWD_RS485 Then
+                ElseIf _device.IsPswAvailable AndAlso _device.PswEnValue = 1 AndAlso Utility.getMenuPasswordLevel(mm.Psw) = Common.Constants.PASSWORD_LEVEL.PWD_RS485 Then
                     If _device.isPswAdvAuthenticated Then
                         pwdMenuMeasures.Add(mm)
                     End If

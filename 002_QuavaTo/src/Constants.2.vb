@@ -29,6 +29,8 @@ Partial Public Class Constants
     Public Const MSG_FIRMWARE_UPDATING_ERROR_UPDATING As String = "Firmware update: ""{0}"" is already updating firmware."
     Public Const MSG_FIRMWARE_UPDATING_ERROR_MATCH_NOT_FOUND As String = "Firmware update: ""{0}"" has not a firmware update match."
     Public Const MSG_FIRMWARE_UPDATING_ERROR_OTHER_ADMIN As String = "Firmware update: ""{0}"" is updating a firmware admin, please retry later."
+    ' ENCODING_DIRECTION stands twice; the copy in Constants.vb (As Byte) is the one built.
+#If False Then
     ''' <summary>
     ''' GetEncodedString uses this to pick the direction of the code page conversion.
     ''' </summary>
@@ -36,6 +38,7 @@ Partial Public Class Constants
         READ_FROM_DEVICE
         WRITE_TO_DEVICE
     End Enum
+#End If
 
     Public Enum CONFIGURATOR_TYPE
         Modbus

@@ -292,9 +292,9 @@ Public Class InteractionLayer
         End Set
     End Property
 
-    Public Property LastPasswordLevel As Constants.PASSWORD_LEVEL = Constants.PASSWORD_LEVEL.NONE
+    Public Property LastPasswordLevel As Common.Constants.PASSWORD_LEVEL = Common.Constants.PASSWORD_LEVEL.NONE
 
-    Public Property UserChangePassword As Constants.USER_CHANGE_PASSWORD = Constants.USER_CHANGE_PASSWORD.NO_CHANGE
+    Public Property UserChangePassword As Common.Constants.USER_CHANGE_PASSWORD = Common.Constants.USER_CHANGE_PASSWORD.NO_CHANGE
 
     Public Property ComparingParametersResult As Dictionary(Of Parameter, Object)
         Get
@@ -309,7 +309,7 @@ Public Class InteractionLayer
 
     Public Property ApplicationTitle As String = ""
 
-    Public Property RunSwMode As Constants.SW_MODE = Constants.SW_MODE.VIEWER_ENABLED
+    Public Property RunSwMode As Common.Constants.SW_MODE = Common.Constants.SW_MODE.VIEWER_ENABLED
 
     Public Property ReloadDevices As Boolean = False
 
@@ -548,13 +548,13 @@ Public Class InteractionLayer
                 If oSetting.ValoreInt.HasValue Then
                     RunSwMode = oSetting.ValoreInt.Value
                 Else
-                    RunSwMode = Constants.SW_MODE.VIEWER_ENABLED
+                    RunSwMode = Common.Constants.SW_MODE.VIEWER_ENABLED
                 End If
             Else
-                RunSwMode = Constants.SW_MODE.VIEWER_ENABLED
+                RunSwMode = Common.Constants.SW_MODE.VIEWER_ENABLED
             End If
         Catch ex As Exception
-            RunSwMode = Constants.SW_MODE.VIEWER_ENABLED
+            RunSwMode = Common.Constants.SW_MODE.VIEWER_ENABLED
             _log.Error($"{Utility.whoIAm(MethodBase.GetCurrentMethod())} {ex.Message}{vbNewLine}{ex.StackTrace}")
         End Try
     End Sub
@@ -860,13 +860,13 @@ Public Class InteractionLayer
                             ' fixed two-part text when a password change is pending. A level not
                             ' listed here skips initModalWindow, so the dialog opens without
                             ' title, owner or modal style.
-                            If Application.InteractionLayer.UserChangePassword = Constants.USER_CHANGE_PASSWORD.NO_CHANGE Then
+                            If Application.InteractionLayer.UserChangePassword = Common.Constants.USER_CHANGE_PASSWORD.NO_CHANGE Then
                                 Select Case Application.InteractionLayer.LastPasswordLevel
-                                    Case Constants.PASSWORD_LEVEL.NONE, Constants.PASSWORD_LEVEL.SYNERGY
+                                    Case Common.Constants.PASSWORD_LEVEL.NONE, Common.Constants.PASSWORD_LEVEL.SYNERGY
                                         initModalWindow(ViewUserPassword, $"{ApplicationTitle} v{Assembly.GetExecutingAssembly().GetName().Version.ToString()} - {getResource("1076")}")
-                                    Case Constants.PASSWORD_LEVEL.VIEWER
+                                    Case Common.Constants.PASSWORD_LEVEL.VIEWER
                                         initModalWindow(ViewUserPassword, $"{ApplicationTitle} v{Assembly.GetExecutingAssembly().GetName().Version.ToString()} - {getResource("1366")}")
-                                    Case Constants.PASSWORD_LEVEL.USER
+                                    Case Common.Constants.PASSWORD_LEVEL.USER
                                         initModalWindow(ViewUserPassword, $"{ApplicationTitle} v{Assembly.GetExecutingAssembly().GetName().Version.ToString()} - {getResource("1367")}")
                                 End Select
                             Else

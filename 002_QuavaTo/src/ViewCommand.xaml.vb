@@ -116,7 +116,7 @@ Public Class ViewModelCommand
             End If
 
             ' Each branch prompts once and then checks again. If still not authenticated, it exits
-            ' and nothing is queued. ADV accepts either device flag. USER accepts only the user
+            ' and nothing is queued. ADV accepts either device flag. USER_PASSWORD accepts only the user
             ' flag, and INSTALLER only the adv flag.
             If _device.IsPswAvailable AndAlso _device.PswEnValue = 1 AndAlso Common.Utility.getPasswordLevel(_commandSelected.Psw) = Common.Constants.PASSWORD_LEVEL.ADV Then
                 If Not _device.IsPswUserAuthenticated And Not _device.isPswAdvAuthenticated Then
@@ -127,9 +127,9 @@ Public Class ViewModelCommand
                         Exit Sub
                     End If
                 End If
-            ElseIf _device.IsPswAvailable AndAlso _device.PswEnValue = 1 AndAlso Common.Utility.getPasswordLevel(_commandSelected.Psw) = Common.Constants.PASSWORD_LEVEL.USER Then
+            ElseIf _device.IsPswAvailable AndAlso _device.PswEnValue = 1 AndAlso Common.Utility.getPasswordLevel(_commandSelected.Psw) = Common.Constants.PASSWORD_LEVEL.USER_PASSWORD Then
                 If Not _device.IsPswUserAuthenticated Then
-                    Application.InteractionLayer.LastPasswordLevel = Common.Constants.PASSWORD_LEVEL.USER
+                    Application.InteractionLayer.LastPasswordLevel = Common.Constants.PASSWORD_LEVEL.USER_PASSWORD
                     Application.InteractionLayer.openWindow(GetType(ViewUserPassword))
 
                     If Not _device.IsPswUserAuthenticated Then

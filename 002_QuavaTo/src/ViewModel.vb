@@ -157,43 +157,43 @@ Public Class ViewModelPage
     Public Sub ExecCommand(ByVal commandToExec As Command)
         Try
             If _device.IsPswAvailable AndAlso _device.PswEnValue = 1 AndAlso
-                        Utility.getPasswordLevel(_commandSelected.Psw) = Constants.PASSWORD_LEVEL.ROOT_PASSWORD Then
+                        Utility.getPasswordLevel(_commandSelected.Psw) = Common.Constants.PASSWORD_LEVEL.ROOT_PASSWORD Then
                 ' Root level accepts either user or advanced device authentication. The state
                 ' is checked again after the password window returns, and the command is
                 ' dropped if it still fails.
                 If (Not _device.IsPswUserAuthenticated And Not _device.isPswAdvAuthenticated) Then
-                    Application.InteractionLayer.LastPasswordLevel = Constants.PASSWORD_LEVEL.ROOT_PASSWORD
+                    Application.InteractionLayer.LastPasswordLevel = Common.Constants.PASSWORD_LEVEL.ROOT_PASSWORD
                     Application.InteractionLayer.openWindow(GetType(ViewUserPassword))
                     If (Not _device.IsPswUserAuthenticated And Not _device.isPswAdvAuthenticated) Then
                         Return
                     End If
                 End If
             ElseIf _device.IsPswAvailable AndAlso _device.PswEnValue = 1 AndAlso
-                        Utility.getPasswordLevel(_commandSelected.Psw) = Constants.PASSWORD_LEVEL.USER_PASSWORD Then
+                        Utility.getPasswordLevel(_commandSelected.Psw) = Common.Constants.PASSWORD_LEVEL.USER_PASSWORD Then
                 ' User level accepts only user authentication.
                 If (Not _device.IsPswUserAuthenticated) Then
-                    Application.InteractionLayer.LastPasswordLevel = Constants.PASSWORD_LEVEL.USER_PASSWORD
+                    Application.InteractionLayer.LastPasswordLevel = Common.Constants.PASSWORD_LEVEL.USER_PASSWORD
                     Application.InteractionLayer.openWindow(GetType(ViewUserPassword))
                     If (Not _device.IsPswUserAuthenticated) Then
                         Return
                     End If
                 End If
             ElseIf _device.IsPswAvailable AndAlso _device.PswEnValue = 1 AndAlso
-                        Utility.getPasswordLevel(_commandSelected.Psw) = Constants.PASSWORD_LEVEL.ADVANCED_PASSWORD Then
+                        Utility.getPasswordLevel(_commandSelected.Psw) = Common.Constants.PASSWORD_LEVEL.ADVANCED_PASSWORD Then
                 ' Advanced level accepts only advanced authentication.
                 If (Not _device.isPswAdvAuthenticated) Then
-                    Application.InteractionLayer.LastPasswordLevel = Constants.PASSWORD_LEVEL.ADVANCED_PASSWORD
+                    Application.InteractionLayer.LastPasswordLevel = Common.Constants.PASSWORD_LEVEL.ADVANCED_PASSWORD
                     Application.InteractionLayer.openWindow(GetType(ViewUserPassword))
                     If (Not _device.isPswAdvAuthenticated) Then
                         Return
                     End If
                 End If
             ElseIf _device.IsPswAvailable AndAlso _device.PswEnValue = 1 AndAlso
-                        Utility.getPasswordLevel(_commandSelected.Psw) = Constants.PASSWORD_LEVEL.WIFI_PASSWORD Then
+                        Utility.getPasswordLevel(_commandSelected.Psw) = Common.Constants.PASSWORD_LEVEL.WIFI_PASSWORD Then
                 ' Any one of the three authentications skips the prompt. After the prompt,
                 ' only the application user's login lets the command through.
                 If (Not _device.IsPswUserAuthenticated And Not _device.isPswAdvAuthenticated And Not _user.IsAuthenticated) Then
-                    Application.InteractionLayer.LastPasswordLevel = Constants.PASSWORD_LEVEL.WIFI_PASSWORD
+                    Application.InteractionLayer.LastPasswordLevel = Common.Constants.PASSWORD_LEVEL.WIFI_PASSWORD
                     Application.InteractionLayer.LastRequestedView = String.Empty
                     Application.InteractionLayer.openWindow(GetType(ViewUserPassword))
                     If (Not _user.IsAuthenticated) Then
@@ -202,7 +202,7 @@ Public Class ViewModelPage
                 End If
             Else
                 If (Not _user.IsAuthenticated) Then
-                    Application.InteractionLayer.LastPasswordLevel = Constants.PASSWORD_LEVEL.WIFI_PASSWORD
+                    Application.InteractionLayer.LastPasswordLevel = Common.Constants.PASSWORD_LEVEL.WIFI_PASSWORD
                     Application.InteractionLayer.openWindow(GetType(ViewUserPassword))
                     If (Not _user.IsAuthenticated) Then
                         Return

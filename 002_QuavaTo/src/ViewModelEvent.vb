@@ -60,7 +60,7 @@ Public Class ViewModelEvent
 		Try
 			' A failed last read or connection turns this command into a disconnect; otherwise it
 			' reconnects and rereads.
-			If (Me.Device.EsitoUltimaLettura = Constants.COMMUNICATION_STATUS.DEVICE_READ_ERROR) Or (Me.Device.EsitoUltimaLettura = Constants.COMMUNICATION_STATUS.CONNECTION_ERROR) Then
+			If (Me.Device.EsitoUltimaLettura = Common.Constants.COMMUNICATION_STATUS.DEVICE_READ_ERROR) Or (Me.Device.EsitoUltimaLettura = Common.Constants.COMMUNICATION_STATUS.CONNECTION_ERROR) Then
 				disconnect(False)
 			Else
 				connect(ChannelClass.CX01_CONNECTION_SETTING.DEFAULT_CONNECTION, True)

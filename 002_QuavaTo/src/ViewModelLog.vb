@@ -133,8 +133,8 @@ Public Class ViewModelLog
             Message = Nothing
             If _device IsNot Nothing Then
                 'if it is connected, try to disconnect
-                If (Device.EsitoUltimaLettura = Constants.COMMUNICATION_STATUS.OUT_OF_MEASUREMENT_RANGE Or
-                Device.EsitoUltimaLettura = Constants.COMMUNICATION_STATUS.COMMUNICATION_OK) Then
+                If (Device.EsitoUltimaLettura = Common.Constants.COMMUNICATION_STATUS.OUT_OF_MEASUREMENT_RANGE Or
+                Device.EsitoUltimaLettura = Common.Constants.COMMUNICATION_STATUS.COMMUNICATION_OK) Then
                     ' Both OUT_OF_MEASUREMENT_RANGE and COMMUNICATION_OK count as connected, so
                     ' either one makes the button disconnect.
                     disconnect(False)
@@ -177,7 +177,7 @@ Public Class ViewModelLog
             Message = Nothing
             If _device Is Nothing Or
                _channelClass Is Nothing OrElse
-               _device.EsitoUltimaLettura <> Constants.COMMUNICATION_STATUS.COMMUNICATION_OK Then
+               _device.EsitoUltimaLettura <> Common.Constants.COMMUNICATION_STATUS.COMMUNICATION_OK Then
 
                 MessageBox.Show(Application.InteractionLayer.getResource("998"), Application.InteractionLayer.ApplicationTitle, MessageBoxButton.OK, MessageBoxImage.Warning)
                 Return
@@ -211,7 +211,7 @@ Public Class ViewModelLog
             Message = Nothing
             If _device Is Nothing OrElse
                _channelClass Is Nothing OrElse
-               _device.EsitoUltimaLettura <> Constants.COMMUNICATION_STATUS.COMMUNICATION_OK Then
+               _device.EsitoUltimaLettura <> Common.Constants.COMMUNICATION_STATUS.COMMUNICATION_OK Then
 
                 MessageBox.Show(Application.InteractionLayer.getResource("998"), Application.InteractionLayer.ApplicationTitle, MessageBoxButton.OK, MessageBoxImage.Warning)
                 Return
@@ -250,7 +250,7 @@ Public Class ViewModelLog
             ' AndAlso binds tighter than OrElse. The editor opens for a device with a positive id,
             ' or when the last reading is not COMMUNICATION_OK.
             If _device IsNot Nothing AndAlso _device.IdDispositivo > 0 OrElse
-               (_device.EsitoUltimaLettura <> Constants.COMMUNICATION_STATUS.COMMUNICATION_OK) Then
+               (_device.EsitoUltimaLettura <> Common.Constants.COMMUNICATION_STATUS.COMMUNICATION_OK) Then
 
                 ' The editor always receives a collection, even when no configuration has been
                 ' read yet.
@@ -451,7 +451,7 @@ Public Class ViewModelLog
         Dim chartMisure As ObservableCollection(Of ChartMeasure) = Nothing, color As String = Nothing, bAddMeasure As Boolean = False
         Try
             Message = Nothing
-            If _device Is Nothing OrElse _device.EsitoUltimaLettura <> Constants.COMMUNICATION_STATUS.COMMUNICATION_OK Then
+            If _device Is Nothing OrElse _device.EsitoUltimaLettura <> Common.Constants.COMMUNICATION_STATUS.COMMUNICATION_OK Then
                 Return
             End If
 
@@ -543,7 +543,7 @@ Public Class ViewModelLog
         Try
             Message = Nothing
             If _device Is Nothing OrElse
-               _device.EsitoUltimaLettura <> Constants.COMMUNICATION_STATUS.COMMUNICATION_OK Then
+               _device.EsitoUltimaLettura <> Common.Constants.COMMUNICATION_STATUS.COMMUNICATION_OK Then
                 Return
             End If
 
@@ -576,7 +576,7 @@ Public Class ViewModelLog
         Try
             Message = Nothing
             If _device Is Nothing OrElse
-               _device.EsitoUltimaLettura <> Constants.COMMUNICATION_STATUS.COMMUNICATION_OK Then
+               _device.EsitoUltimaLettura <> Common.Constants.COMMUNICATION_STATUS.COMMUNICATION_OK Then
                 Return
             End If
 
@@ -617,7 +617,7 @@ Public Class ViewModelLog
         Try
             Message = Nothing
             If _device Is Nothing OrElse
-               _device.EsitoUltimaLettura <> Constants.COMMUNICATION_STATUS.COMMUNICATION_OK Then
+               _device.EsitoUltimaLettura <> Common.Constants.COMMUNICATION_STATUS.COMMUNICATION_OK Then
                 Return
             End If
 
@@ -666,7 +666,7 @@ Public Class ViewModelLog
             Message = Nothing
 
             ' The waveform view also requires an open channel, not just a successful last reading.
-            If _device Is Nothing OrElse Not _device.IsChannelOpen OrElse _channelClass Is Nothing OrElse _device.EsitoUltimaLettura <> Constants.COMMUNICATION_STATUS.COMMUNICATION_OK Then
+            If _device Is Nothing OrElse Not _device.IsChannelOpen OrElse _channelClass Is Nothing OrElse _device.EsitoUltimaLettura <> Common.Constants.COMMUNICATION_STATUS.COMMUNICATION_OK Then
                 MessageBox.Show(Application.InteractionLayer.getResource("20077"), Application.InteractionLayer.ApplicationTitle, MessageBoxButton.OK, MessageBoxImage.Exclamation)
                 Return
             End If
@@ -699,7 +699,7 @@ Public Class ViewModelLog
             ' also stays False when the device is not connected.
             _sendDSTWithConfig = False
             Message = Nothing
-            If _device Is Nothing OrElse _device.EsitoUltimaLettura <> Constants.COMMUNICATION_STATUS.COMMUNICATION_OK Then
+            If _device Is Nothing OrElse _device.EsitoUltimaLettura <> Common.Constants.COMMUNICATION_STATUS.COMMUNICATION_OK Then
                 Return
             End If
 
@@ -745,7 +745,7 @@ Public Class ViewModelLog
             ' device.
             _sendSWCWithConfig = False
             Message = Nothing
-            If _device Is Nothing OrElse _device.EsitoUltimaLettura <> Constants.COMMUNICATION_STATUS.COMMUNICATION_OK Then
+            If _device Is Nothing OrElse _device.EsitoUltimaLettura <> Common.Constants.COMMUNICATION_STATUS.COMMUNICATION_OK Then
                 Return
             End If
 
@@ -813,7 +813,7 @@ Public Class ViewModelLog
             Message = Nothing
             If _device Is Nothing Or
                _channelClass Is Nothing OrElse
-                _device.EsitoUltimaLettura <> Constants.COMMUNICATION_STATUS.COMMUNICATION_OK Then
+                _device.EsitoUltimaLettura <> Common.Constants.COMMUNICATION_STATUS.COMMUNICATION_OK Then
                 MessageBox.Show(Application.InteractionLayer.getResource("20094"),
                                         Application.InteractionLayer.ApplicationTitle,
                                         MessageBoxButton.OK,
@@ -906,7 +906,7 @@ Public Class ViewModelLog
         Message = Nothing
 
         If _device Is Nothing OrElse
-           _device.EsitoUltimaLettura <> Constants.COMMUNICATION_STATUS.COMMUNICATION_OK Then
+           _device.EsitoUltimaLettura <> Common.Constants.COMMUNICATION_STATUS.COMMUNICATION_OK Then
             Return False
         End If
         If _measuresOffline Is Nothing OrElse _measuresOffline.Count = 0 Then

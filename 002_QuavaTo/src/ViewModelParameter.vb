@@ -236,7 +236,7 @@ Public Class ViewModelParameter
         Dim request As QueueItem
         Try
             If _device IsNot Nothing Then
-                If (Device.EsitoUltimaLettura = Constants.COMMUNICATION_STATUS.ONGOING Or Device.EsitoUltimaLettura = Constants.COMMUNICATION_STATUS.SUCCEEDED) Then
+                If (Device.EsitoUltimaLettura = Common.Constants.COMMUNICATION_STATUS.ONGOING Or Device.EsitoUltimaLettura = Common.Constants.COMMUNICATION_STATUS.SUCCEEDED) Then
                     'check if there are change parameters
                     For Each menuPath As String In ParametersAll.Keys
                         For Each parameterIt As Parameter In ParametersAll.Item(menuPath)
@@ -514,7 +514,7 @@ Public Class ViewModelParameter
                 ' set and not yet given, else the user password, else the operator login. A device
                 ' without enabled passwords still needs the operator login.
                 If _device.IsPswAvailable AndAlso _device.PswEnValue = 1 AndAlso _device.PswAdv IsNot Nothing AndAlso Not _device.PswAdv = String.Empty AndAlso Not _device.isPswAdvAuthenticated Then
-                    Application.InteractionLayer.LastPasswordLevel = Constants.PASSWORD_LEVEL.LEV_3_SERVICE
+                    Application.InteractionLayer.LastPasswordLevel = Common.Constants.PASSWORD_LEVEL.LEV_3_SERVICE
                     Application.InteractionLayer.openWindow(GetType(QuavaTo.ViewUserPassword))
 
                     ' Authentication is read again after the window returns. A cancelled or wrong
@@ -524,7 +524,7 @@ Public Class ViewModelParameter
                     End If
 
                 ElseIf _device.IsPswAvailable AndAlso _device.PswEnValue = 1 AndAlso _device.PswUser IsNot Nothing AndAlso Not _device.PswUser = String.Empty AndAlso Not _device.IsPswUserAuthenticated Then
-                    Application.InteractionLayer.LastPasswordLevel = Constants.PASSWORD_LEVEL.LEV_2_USER
+                    Application.InteractionLayer.LastPasswordLevel = Common.Constants.PASSWORD_LEVEL.LEV_2_USER
                     Application.InteractionLayer.openWindow(GetType(QuavaTo.ViewUserPassword))
 
                     If Not _device.IsPswUserAuthenticated Then
@@ -532,7 +532,7 @@ Public Class ViewModelParameter
                     End If
 
                 ElseIf Not _user.IsAuthenticated Then
-                    Application.InteractionLayer.LastPasswordLevel = Constants.PASSWORD_LEVEL.LEV_1_OPERATOR
+                    Application.InteractionLayer.LastPasswordLevel = Common.Constants.PASSWORD_LEVEL.LEV_1_OPERATOR
                     Application.InteractionLayer.openWindow(GetType(QuavaTo.ViewUserPassword))
 
                     If Not _user.IsAuthenticated Then
@@ -732,45 +732,45 @@ Public Class ViewModelParameter
                     End If
 
                     'Check enough autority
-                    If _device.IsPswAvailable AndAlso _device.PswEnValue = 1 AndAlso Common.Utility.getPasswordLevel(resetCommand.Psw) = Constants.PASSWORD_LEVEL.LEV_4_ADV Then
+                    If _device.IsPswAvailable AndAlso _device.PswEnValue = 1 AndAlso Common.Utility.getPasswordLevel(resetCommand.Psw) = Common.Constants.PASSWORD_LEVEL.LEV_4_ADV Then
                         ' The required level comes from the command's Psw field. Level 4 is met by
                         ' either the user or the service password.
                         If Not _device.IsPswUserAuthenticated And Not _device.isPswAdvAuthenticated Then
                             'user not authenticated, ask for authentication
-                            Application.InteractionLayer.LastPasswordLevel = Constants.PASSWORD_LEVEL.LEV_4_ADV
+                            Application.InteractionLayer.LastPasswordLevel = Common.Constants.PASSWORD_LEVEL.LEV_4_ADV
                             Application.InteractionLayer.openWindow(GetType(QuavaTo.ViewUserPassword))
 
                             If Not _device.IsPswUserAuthenticated And Not _device.isPswAdvAuthenticated Then
                                 Return
                             End If
                         End If
-                    ElseIf _device.IsPswAvailable AndAlso _device.PswEnValue = 1 AndAlso Common.Utility.getPasswordLevel(resetCommand.Psw) = Constants.PASSWORD_LEVEL.LEV_2_USER Then
+                    ElseIf _device.IsPswAvailable AndAlso _device.PswEnValue = 1 AndAlso Common.Utility.getPasswordLevel(resetCommand.Psw) = Common.Constants.PASSWORD_LEVEL.LEV_2_USER Then
                         ' Level 2 accepts only the user password.
                         If Not _device.IsPswUserAuthenticated Then
                             'user not authenticated, ask for authentication
-                            Application.InteractionLayer.LastPasswordLevel = Constants.PASSWORD_LEVEL.LEV_2_USER
+                            Application.InteractionLayer.LastPasswordLevel = Common.Constants.PASSWORD_LEVEL.LEV_2_USER
                             Application.InteractionLayer.openWindow(GetType(QuavaTo.ViewUserPassword))
 
                             If Not _device.IsPswUserAuthenticated Then
                                 Return
                             End If
                         End If
-                    ElseIf _device.IsPswAvailable AndAlso _device.PswEnValue = 1 AndAlso Common.Utility.getPasswordLevel(resetCommand.Psw) = Constants.PASSWORD_LEVEL.LEV_3_SERVICE Then
+                    ElseIf _device.IsPswAvailable AndAlso _device.PswEnValue = 1 AndAlso Common.Utility.getPasswordLevel(resetCommand.Psw) = Common.Constants.PASSWORD_LEVEL.LEV_3_SERVICE Then
                         ' Level 3 accepts only the service password.
                         If Not _device.isPswAdvAuthenticated Then
-                            Application.InteractionLayer.LastPasswordLevel = Constants.PASSWORD_LEVEL.LEV_3_SERVICE
+                            Application.InteractionLayer.LastPasswordLevel = Common.Constants.PASSWORD_LEVEL.LEV_3_SERVICE
                             Application.InteractionLayer.openWindow(GetType(QuavaTo.ViewUserPassword))
 
                             If Not _device.isPswAdvAuthenticated Then
                                 Return
                             End If
                         End If
-                    ElseIf _device.IsPswAvailable AndAlso _device.PswEnValue = 1 AndAlso Common.Utility.getPasswordLevel(resetCommand.Psw) = Constants.PASSWORD_LEVEL.LEV_1_OPERATOR Then
+                    ElseIf _device.IsPswAvailable AndAlso _device.PswEnValue = 1 AndAlso Common.Utility.getPasswordLevel(resetCommand.Psw) = Common.Constants.PASSWORD_LEVEL.LEV_1_OPERATOR Then
                         ' Level 1 is met by any of the three, but after the prompt only the
                         ' operator login is checked again.
                         If Not _device.IsPswUserAuthenticated And Not _device.isPswAdvAuthenticated And Not _user.IsAuthenticated Then
                             'user not authenticated, ask for authentication
-                            Application.InteractionLayer.LastPasswordLevel = Constants.PASSWORD_LEVEL.LEV_1_OPERATOR
+                            Application.InteractionLayer.LastPasswordLevel = Common.Constants.PASSWORD_LEVEL.LEV_1_OPERATOR
                             Application.InteractionLayer.LastRequestedView = String.Empty
                             Application.InteractionLayer.openWindow(GetType(QuavaTo.ViewUserPassword))
 
@@ -781,7 +781,7 @@ Public Class ViewModelParameter
                     ElseIf Not _user.IsAuthenticated Then
                         ' The operator login is required when device passwords are not enabled or
                         ' the command names no level handled above.
-                        Application.InteractionLayer.LastPasswordLevel = Constants.PASSWORD_LEVEL.LEV_1_OPERATOR
+                        Application.InteractionLayer.LastPasswordLevel = Common.Constants.PASSWORD_LEVEL.LEV_1_OPERATOR
                         Application.InteractionLayer.openWindow(GetType(QuavaTo.ViewUserPassword))
 
                         If Not _user.IsAuthenticated Then
@@ -802,21 +802,21 @@ Public Class ViewModelParameter
                     ' same as for an import.
                     If ParametersAll IsNot Nothing AndAlso ParametersAll.Count > 0 Then
                         If _device.IsPswAvailable AndAlso _device.PswEnValue = 1 AndAlso _device.PswAdv IsNot Nothing AndAlso Not _device.PswAdv = String.Empty AndAlso Not _device.isPswAdvAuthenticated Then
-                            Application.InteractionLayer.LastPasswordLevel = Constants.PASSWORD_LEVEL.LEV_3_SERVICE
+                            Application.InteractionLayer.LastPasswordLevel = Common.Constants.PASSWORD_LEVEL.LEV_3_SERVICE
                             Application.InteractionLayer.openWindow(GetType(QuavaTo.ViewUserPassword))
 
                             If Not _device.isPswAdvAuthenticated Then
                                 Return
                             End If
                         ElseIf _device.IsPswAvailable AndAlso _device.PswEnValue = 1 AndAlso _device.PswUser IsNot Nothing AndAlso Not _device.PswUser = String.Empty AndAlso Not _device.IsPswUserAuthenticated Then
-                            Application.InteractionLayer.LastPasswordLevel = Constants.PASSWORD_LEVEL.LEV_2_USER
+                            Application.InteractionLayer.LastPasswordLevel = Common.Constants.PASSWORD_LEVEL.LEV_2_USER
                             Application.InteractionLayer.openWindow(GetType(QuavaTo.ViewUserPassword))
 
                             If Not _device.IsPswUserAuthenticated Then
                                 Return
                             End If
                         ElseIf Not _user.IsAuthenticated Then
-                            Application.InteractionLayer.LastPasswordLevel = Constants.PASSWORD_LEVEL.LEV_1_OPERATOR
+                            Application.InteractionLayer.LastPasswordLevel = Common.Constants.PASSWORD_LEVEL.LEV_1_OPERATOR
                             Application.InteractionLayer.openWindow(GetType(QuavaTo.ViewUserPassword))
 
                             If Not _user.IsAuthenticated Then
@@ -1767,7 +1767,7 @@ Public Class ViewModelParameter
         Try
             If e.PropertyName = "IsBusy" AndAlso _comparingRequest Then
                 If _device IsNot Nothing AndAlso Not IsBusy Then
-                    If Not (_isOperationCancelledByUser) AndAlso Not _device.EsitoUltimaLettura = Constants.COMMUNICATION_STATUS.FAILED Then
+                    If Not (_isOperationCancelledByUser) AndAlso Not _device.EsitoUltimaLettura = Common.Constants.COMMUNICATION_STATUS.FAILED Then
                         ' loadAndCompareParameters opens dialogs, so it must run on the UI thread.
                         ' When called from another thread it is posted with BeginInvoke and runs
                         ' later.

@@ -91,7 +91,7 @@ Partial Public Class ViewModelTrend
             ElseIf e.PropertyName = "Device" Then
                 ' Start is enabled only after a positive read. A negative read leaves
                 ' IsStartEnabled as it was.
-                If Device.EsitoUltimaLettura = Constants.COMMUNICATION_STATUS.ESITO_POSITIVO Then
+                If Device.EsitoUltimaLettura = Common.Constants.COMMUNICATION_STATUS.ESITO_POSITIVO Then
                     '--> Inizializzazione misure da plottare con quelle di default 
                     ' Quando c'è un cambio dispositivo
                     If _idCurrentDeviceConnected <> _device.IdDispositivo Then
@@ -132,7 +132,7 @@ Partial Public Class ViewModelTrend
             If _device Is Nothing Then Return
             ' Either final read outcome, positive or negative, counts as an existing connection,
             ' so the command disconnects. Any other status starts a new connection.
-            If Device.EsitoUltimaLettura = Constants.COMMUNICATION_STATUS.ESITO_NEGATIVO Or Device.EsitoUltimaLettura = Constants.COMMUNICATION_STATUS.ESITO_POSITIVO Then
+            If Device.EsitoUltimaLettura = Common.Constants.COMMUNICATION_STATUS.ESITO_NEGATIVO Or Device.EsitoUltimaLettura = Common.Constants.COMMUNICATION_STATUS.ESITO_POSITIVO Then
                 ' Plotting is stopped before the channel is closed, so no load request runs on a
                 ' disconnected device.
                 IsGraphRunning = False

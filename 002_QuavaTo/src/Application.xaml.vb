@@ -1,0 +1,6 @@
+''' <summary>
+''' The program's start.
+''' </summary>
+Class Application
+
+End Class
