@@ -5,8 +5,10 @@
 CREATE TABLE DRVEXPR_Elenco (
     IdElenco TEXT NOT NULL,
     Classe TEXT NOT NULL,
-    it TEXT NOT NULL, en TEXT NOT NULL, fr TEXT NOT NULL, pl TEXT NOT NULL, es TEXT NOT NULL, ru TEXT NOT NULL, vi TEXT NOT NULL, cs TEXT NOT NULL, de TEXT NOT NULL,
-    zh TEXT NOT NULL, tr TEXT NOT NULL, ro TEXT NOT NULL, pt TEXT NOT NULL, hu TEXT NOT NULL, el TEXT NOT NULL, ind TEXT NOT NULL, th TEXT NOT NULL,
+    it TEXT NOT NULL, en TEXT NOT NULL, fr TEXT NOT NULL, pl TEXT NOT NULL, es TEXT NOT NULL,
+    ru TEXT NOT NULL, vi TEXT NOT NULL, cs TEXT NOT NULL, de TEXT NOT NULL,
+    zh TEXT NOT NULL, tr TEXT NOT NULL, ro TEXT NOT NULL, pt TEXT NOT NULL, hu TEXT NOT NULL,
+    el TEXT NOT NULL, ind TEXT NOT NULL, th TEXT NOT NULL,
     Posizione INTEGER NOT NULL,
     PRIMARY KEY (IdElenco, Classe)
 );
@@ -105,8 +107,10 @@ CREATE TABLE DRVEXPR_Misura (
     zh TEXT, tr TEXT, ro TEXT, pt TEXT, hu TEXT, el TEXT, ind TEXT, th TEXT,
     IDDizionarioBreve TEXT NOT NULL,
     ClasseBreve TEXT NOT NULL,
-    itBreve TEXT NOT NULL, enBreve TEXT NOT NULL, frBreve TEXT, plBreve TEXT, esBreve TEXT, ruBreve TEXT, viBreve TEXT, csBreve TEXT, deBreve TEXT,
-    zhBreve TEXT, trBreve TEXT, roBreve TEXT, ptBreve TEXT, huBreve TEXT, elBreve TEXT, indBreve TEXT, thBreve TEXT,
+    itBreve TEXT NOT NULL, enBreve TEXT NOT NULL, frBreve TEXT, plBreve TEXT, esBreve TEXT,
+    ruBreve TEXT, viBreve TEXT, csBreve TEXT, deBreve TEXT,
+    zhBreve TEXT, trBreve TEXT, roBreve TEXT, ptBreve TEXT, huBreve TEXT, elBreve TEXT,
+    indBreve TEXT, thBreve TEXT,
     PRIMARY KEY (IdModelloMisura)
 );
 
@@ -117,7 +121,8 @@ CREATE TABLE DRVEXPR_ModelloMisuraOffline (
     Tipo INTEGER NOT NULL
 );
 
--- The main columns plus IdDizionario and the four IdModello*Parametro/Misura columns, which the import drops.
+-- The main columns plus IdDizionario, IdModelloMisuraSerialNumber and IdModelloParametroNodo/Ip/Porta,
+-- which the import drops.
 CREATE TABLE DRVEXPR_Modello (
     IdModello INTEGER NOT NULL,
     CodiceModello TEXT NOT NULL,
@@ -286,7 +291,9 @@ CREATE TABLE DRVEXPR_Comando (
 CREATE TABLE DRVEXPR_Dizionario2 (
     IdDizionario TEXT NOT NULL,
     Classe TEXT NOT NULL,
-    it TEXT NOT NULL, en TEXT NOT NULL, fr TEXT NOT NULL, pl TEXT NOT NULL, es TEXT NOT NULL, ru TEXT NOT NULL, vi TEXT NOT NULL, cs TEXT NOT NULL, de TEXT NOT NULL,
-    zh TEXT NOT NULL, tr TEXT NOT NULL, ro TEXT NOT NULL, pt TEXT NOT NULL, hu TEXT NOT NULL, el TEXT NOT NULL, ind TEXT NOT NULL, th TEXT NOT NULL,
+    it TEXT NOT NULL, en TEXT NOT NULL, fr TEXT NOT NULL, pl TEXT NOT NULL, es TEXT NOT NULL,
+    ru TEXT NOT NULL, vi TEXT NOT NULL, cs TEXT NOT NULL, de TEXT NOT NULL,
+    zh TEXT NOT NULL, tr TEXT NOT NULL, ro TEXT NOT NULL, pt TEXT NOT NULL, hu TEXT NOT NULL,
+    el TEXT NOT NULL, ind TEXT NOT NULL, th TEXT NOT NULL,
     PRIMARY KEY (IdDizionario, Classe)
 );
