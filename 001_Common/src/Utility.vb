@@ -322,4 +322,193 @@ Public Class Utility
 
         Return idLang
     End Function
+#Region "Modbus data conversions"
+    ' Registers are big-endian: byte 0 is the high byte. Device texts are in code page 1252, one
+    ' byte per character.
+
+    ''' <summary>
+    ''' One register (2 bytes) holding the low 16 bits of value, so a negative value gives its
+    ''' two's complement.
+    ''' </summary>
+    Public Shared Function fromUIToBytes(ByVal value As Long) As Byte()
+        Return fromLongToBytes(value, 2)
+    End Function
+
+    Public Shared Function fromSIToBytes(ByVal value As Long) As Byte()
+        Return fromLongToBytes(value, 2)
+    End Function
+
+    ''' <summary>
+    ''' Two registers (4 bytes) holding the low 32 bits of value, high register first.
+    ''' </summary>
+    Public Shared Function fromULToBytes(ByVal value As Long) As Byte()
+        Return fromLongToBytes(value, 4)
+    End Function
+
+    Public Shared Function fromSLToBytes(ByVal value As Long) As Byte()
+        Return fromLongToBytes(value, 4)
+    End Function
+
+    Private Shared Function fromLongToBytes(ByVal value As Long, ByVal length As Integer) As Byte()
+        Dim ret(length - 1) As Byte
+        For i As Integer = length - 1 To 0 Step -1
+            ret(i) = CByte(value And &HFF)
+            value >>= 8
+        Next
+        Return ret
+    End Function
+
+    ''' <summary>
+    ''' The text in code page 1252, cut or padded with zero bytes to length bytes.
+    ''' </summary>
+    Public Shared Function fromStringToBytes(ByVal text As String, ByVal length As Short) As Byte()
+        Dim ret(length - 1) As Byte
+        Dim bytes As Byte() = System.Text.Encoding.GetEncoding(1252).GetBytes(If(text, String.Empty))
+        Array.Copy(bytes, ret, Math.Min(bytes.Length, ret.Length))
+        Return ret
+    End Function
+
+    ''' <summary>
+    ''' Swaps the two bytes of every register, so each register goes least significant byte first.
+    ''' </summary>
+    Public Shared Function getLSBArray(ByVal bytes As Byte()) As Byte()
+        Dim ret As Byte() = CType(bytes.Clone(), Byte())
+        For i As Integer = 0 To ret.Length - 2 Step 2
+            ret(i) = bytes(i + 1)
+            ret(i + 1) = bytes(i)
+        Next
+        Return ret
+    End Function
+
+    ''' <summary>
+    ''' The parameter code for the device's parameter service: its characters in code page 1252,
+    ''' padded with zero bytes to 8 bytes (4 registers) ahead of a value to write, or to 6 bytes
+    ''' (3 registers) to ask for a value to read.
+    ''' </summary>
+    Public Shared Function getParameterCode(ByVal codiceParametro As String, ByVal forWrite As Boolean) As Byte()
+        Return fromStringToBytes(codiceParametro, CShort(If(forWrite, 8, 6)))
+    End Function
+
+    ''' <summary>
+    ''' Registers to read for a parameter from the parameter service: the 8-byte code, a length
+    ''' byte and the value (2 bytes for UI/SI, 4 for UL/SL, lunghezza bytes for a text, lunghezza
+    ''' registers otherwise), rounded up to whole registers.
+    ''' </summary>
+    Public Shared Function getParameterLength(ByVal formato As String, ByVal lunghezza As Long?) As Integer
+        Dim valueBytes As Long
+        Select Case formato
+            Case "UI", "SI"
+                valueBytes = 2
+            Case "UL", "SL"
+                valueBytes = 4
+            Case "STR", "STROFF"
+                valueBytes = lunghezza.GetValueOrDefault
+            Case Else
+                valueBytes = lunghezza.GetValueOrDefault * 2
+        End Select
+        Return CInt((9 + valueBytes + 1) \ 2)
+    End Function
+
+    ''' <summary>
+    ''' Whole seconds from 1 January 1990 to d, local time as given, like getMsFrom1970.
+    ''' </summary>
+    Public Shared Function getSFrom1990(ByVal d As DateTime?) As Long
+        Return CLng(Math.Floor((d.Value - New DateTime(1990, 1, 1)).TotalSeconds))
+    End Function
+
+    ''' <summary>
+    ''' Reads length bytes at offset as seconds since 1 January 1990.
+    ''' </summary>
+    Public Shared Function fromS1990ToDate(ByVal buffer As Byte(), ByVal offset As Integer, ByVal length As Integer) As DateTime
+        Return New DateTime(1990, 1, 1).AddSeconds(convertToLong(offset, buffer, length))
+    End Function
+
+    ''' <summary>
+    ''' The unsigned big-endian number in length bytes of buffer from offset.
+    ''' </summary>
+    Public Shared Function convertToLong(ByVal offset As Integer, ByVal buffer As Byte(), ByVal length As Integer) As Long
+        Dim ret As Long = 0
+        For i As Integer = offset To offset + length - 1
+            ret = (ret << 8) Or buffer(i)
+        Next
+        Return ret
+    End Function
+
+    Public Shared Function convertToInteger(ByVal offset As Integer, ByVal buffer As Byte(), ByVal length As Integer) As Integer
+        Return CInt(convertToLong(offset, buffer, length))
+    End Function
+
+    ''' <summary>
+    ''' The value in a parameter-service answer: length bytes from offset, big-endian.
+    ''' </summary>
+    Public Shared Function convertToLongModem(ByVal offset As Integer, ByVal buffer As Byte(), ByVal length As Byte) As Long
+        Return convertToLong(offset, buffer, length)
+    End Function
+
+    ''' <summary>
+    ''' The text in a parameter-service answer: length bytes from offset, code page 1252.
+    ''' </summary>
+    Public Shared Function convertToStringModem(ByVal offset As Integer, ByVal buffer As Byte(), ByVal length As Byte) As String
+        Return System.Text.Encoding.GetEncoding(1252).GetString(buffer, offset, length)
+    End Function
+
+    ''' <summary>
+    ''' Reads length characters of a Modbus ASCII frame from offset as one hexadecimal number, so
+    ''' two characters give one byte.
+    ''' </summary>
+    Public Shared Function convertAsciiToInteger(ByVal offset As Integer, ByVal buffer As Byte(), ByVal length As Integer) As Integer
+        Return Convert.ToInt32(System.Text.Encoding.ASCII.GetString(buffer, offset, length), 16)
+    End Function
+
+    ''' <summary>
+    ''' Like convertToLongModem on a Modbus ASCII frame, where each of the length bytes is sent as
+    ''' two hexadecimal characters from offset.
+    ''' </summary>
+    Public Shared Function convertAsciiToLongModem(ByVal offset As Integer, ByVal buffer As Byte(), ByVal length As Integer) As Long
+        Return convertToLong(0, fromAsciiToBytes(offset, buffer, length), length)
+    End Function
+
+    Public Shared Function convertAsciiToStringModem(ByVal offset As Integer, ByVal buffer As Byte(), ByVal length As Integer) As String
+        Return System.Text.Encoding.GetEncoding(1252).GetString(fromAsciiToBytes(offset, buffer, length))
+    End Function
+
+    Private Shared Function fromAsciiToBytes(ByVal offset As Integer, ByVal buffer As Byte(), ByVal length As Integer) As Byte()
+        Dim ret(length - 1) As Byte
+        For i As Integer = 0 To length - 1
+            ret(i) = CByte(convertAsciiToInteger(offset + (i * 2), buffer, 2))
+        Next
+        Return ret
+    End Function
+
+    ''' <summary>
+    ''' Bits maskBegin to maskEnd of value (bit 0 the least significant), moved down to bit 0: the
+    ''' mask "4,7" takes the second nibble, so &amp;H5A gives 5.
+    ''' </summary>
+    Public Shared Function applyMask(ByVal value As Long, ByVal maskBegin As Short, ByVal maskEnd As Short) As Long
+        Return (value >> maskBegin) And ((1L << (maskEnd - maskBegin + 1)) - 1)
+    End Function
+
+    ''' <summary>
+    ''' Registers a logged measure takes: lunghezza, or with a mask "begin,end" only its bits as a
+    ''' fraction of a 16-bit register, so the mask "0,7" gives 0.5.
+    ''' </summary>
+    Public Shared Function getComplexMeasureRegistersLength(ByVal lunghezza As Short?, ByVal mask As String) As Decimal
+        If String.IsNullOrEmpty(mask) Then
+            Return lunghezza.GetValueOrDefault
+        End If
+        Dim bits As String() = mask.Split(","c)
+        Return (Short.Parse(bits(1)) - Short.Parse(bits(0)) + 1) / 16D
+    End Function
+
+    ''' <summary>
+    ''' Hexadecimal dump of a frame held as text (one character per byte), for the log.
+    ''' </summary>
+    Public Shared Function DataStringToString(ByVal data As String) As String
+        Return If(data Is Nothing, String.Empty, DataBufferToString(System.Text.Encoding.GetEncoding(1252).GetBytes(data)))
+    End Function
+
+    Public Shared Function DataBufferToString(ByVal data As Byte()) As String
+        Return If(data Is Nothing, String.Empty, BitConverter.ToString(data).Replace("-", " "))
+    End Function
+#End Region
 End Class

@@ -26,8 +26,8 @@ Partial Public Class BaseViewModel
                 ' Message 0 holds 2-byte measure ids and message 1 holds 2-byte offsets at the
                 ' same positions. Message 1's buffer must be at least as long as message 0's.
                 For i As Integer = 0 To queueItem.Messages(0).AnswerP.Buffer.Count - 1 Step 2
-                    selectedIdMisuraOffline = ModbusProtocol.Utility.convertToLong(i, queueItem.Messages(0).AnswerP.Buffer, 2)
-                    selectedOffsetMisuraOffline = CShort(ModbusProtocol.Utility.convertToInteger(i, queueItem.Messages(1).AnswerP.Buffer, 2))
+                    selectedIdMisuraOffline = Common.Utility.convertToLong(i, queueItem.Messages(0).AnswerP.Buffer, 2)
+                    selectedOffsetMisuraOffline = CShort(Common.Utility.convertToInteger(i, queueItem.Messages(1).AnswerP.Buffer, 2))
                     ' Slots with an id of zero or less are skipped. Ids not found by
                     ' selectMisuraOffline are dropped too, so the list can be shorter than the
                     ' slot count.
@@ -44,26 +44,26 @@ Partial Public Class BaseViewModel
                 ' Messages 2 to 6 are read by fixed index. An item with fewer than 7 messages
                 ' throws here, and the Catch logs it.
                 If queueItem.Messages(2).Value IsNot Nothing Then
-                    Me.LogStopLoop = Model.selectElencoDescrizione(_user.Culture, "LogType", CStr(ModbusProtocol.Utility.convertToLong(0, queueItem.Messages(2).AnswerP.Buffer, 2)))
+                    Me.LogStopLoop = Model.selectElencoDescrizione(_user.Culture, "LogType", CStr(Common.Utility.convertToLong(0, queueItem.Messages(2).AnswerP.Buffer, 2)))
                 End If
                 If queueItem.Messages(3).Value IsNot Nothing Then
-                    Me.LogStartType = Model.selectElencoDescrizione(_user.Culture, "LogStartType", CStr(ModbusProtocol.Utility.convertToLong(0, queueItem.Messages(3).AnswerP.Buffer, 2)))
+                    Me.LogStartType = Model.selectElencoDescrizione(_user.Culture, "LogStartType", CStr(Common.Utility.convertToLong(0, queueItem.Messages(3).AnswerP.Buffer, 2)))
                 End If
                 If queueItem.Messages(4).Value IsNot Nothing Then
                     ' The raw value is kept for the setting, and the same value selects the text
                     ' from the "Stato" list.
-                    Me.LogDaylightSavingTimeEnabled = ModbusProtocol.Utility.convertToLong(0, queueItem.Messages(4).AnswerP.Buffer, 2)
-                    Me.LogDaylightSavingTimeDesc = Model.selectElencoDescrizione(_user.Culture, "Stato", CStr(ModbusProtocol.Utility.convertToLong(0, queueItem.Messages(4).AnswerP.Buffer, 2)))
+                    Me.LogDaylightSavingTimeEnabled = Common.Utility.convertToLong(0, queueItem.Messages(4).AnswerP.Buffer, 2)
+                    Me.LogDaylightSavingTimeDesc = Model.selectElencoDescrizione(_user.Culture, "Stato", CStr(Common.Utility.convertToLong(0, queueItem.Messages(4).AnswerP.Buffer, 2)))
                 End If
                 If queueItem.Messages(5).Value IsNot Nothing Then
-                    Me.LogSyncWithClockEnabled = ModbusProtocol.Utility.convertToLong(0, queueItem.Messages(5).AnswerP.Buffer, 2)
-                    Me.LogSyncWithClockDesc = Model.selectElencoDescrizione(_user.Culture, "Stato", CStr(ModbusProtocol.Utility.convertToLong(0, queueItem.Messages(5).AnswerP.Buffer, 2)))
+                    Me.LogSyncWithClockEnabled = Common.Utility.convertToLong(0, queueItem.Messages(5).AnswerP.Buffer, 2)
+                    Me.LogSyncWithClockDesc = Model.selectElencoDescrizione(_user.Culture, "Stato", CStr(Common.Utility.convertToLong(0, queueItem.Messages(5).AnswerP.Buffer, 2)))
                 End If
                 If queueItem.Messages(6).Value IsNot Nothing Then
                     ' Hour, minute and second are consecutive 2-byte words at offsets 0, 2 and 4.
-                    Me.SamplingIntervalHour = ModbusProtocol.Utility.convertToInteger(0, queueItem.Messages(6).AnswerP.Buffer, 2)
-                    Me.SamplingIntervalMinute = ModbusProtocol.Utility.convertToInteger(2, queueItem.Messages(6).AnswerP.Buffer, 2)
-                    Me.SamplingIntervalSecond = ModbusProtocol.Utility.convertToInteger(4, queueItem.Messages(6).AnswerP.Buffer, 2)
+                    Me.SamplingIntervalHour = Common.Utility.convertToInteger(0, queueItem.Messages(6).AnswerP.Buffer, 2)
+                    Me.SamplingIntervalMinute = Common.Utility.convertToInteger(2, queueItem.Messages(6).AnswerP.Buffer, 2)
+                    Me.SamplingIntervalSecond = Common.Utility.convertToInteger(4, queueItem.Messages(6).AnswerP.Buffer, 2)
                 End If
                 ' 2097152 is divided among Count + 1 slots per record. With 3 measures,
                 ' Floor(2097152 / 4) = 524288 records. With no measures the divisor is 1, so this
@@ -140,7 +140,7 @@ Partial Public Class BaseViewModel
                     ' Each record is a 4-byte timestamp at offset 0, then 4 bytes per measure.
                     ' With 3 measures, values sit at offsets 4, 8 and 12.
                     startAddress = 4
-                    dateLog = ModbusProtocol.Utility.fromS1990ToDate(msg.AnswerP.Buffer, 0, 4)
+                    dateLog = Common.Utility.fromS1990ToDate(msg.AnswerP.Buffer, 0, 4)
                     j = 0
                     ' One cell for the date plus one per measure. This must match the number of
                     ' columns added for the first record.
@@ -168,7 +168,7 @@ Partial Public Class BaseViewModel
                             ' The value is truncated to Long before masking, so any fractional
                             ' part is lost.
                             Dim dataInt As Long = CLng(data)
-                            Dim dataMasked As Double = ModbusProtocol.Utility.applyMask(dataInt, maskColumn, maskColumnOffset)
+                            Dim dataMasked As Double = Common.Utility.applyMask(dataInt, maskColumn, maskColumnOffset)
                             ' A Scala of 0 yields Infinity or NaN here rather than an exception.
                             data = dataMasked / CDbl(measureOffline.Scala)
                         Else

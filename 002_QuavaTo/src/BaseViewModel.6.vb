@@ -109,7 +109,7 @@ Partial Public Class BaseViewModel
                                 ' and aborts the download.
                                 mask = Int16.Parse(orderedMeasures(idxChild).Mask.Split(",")(0))
                                 pos = Int16.Parse(orderedMeasures(idxChild).Mask.Split(",")(1))
-                                Dim vMask As Double = ModbusProtocol.Utility.applyMask(CLng(outValue), mask, pos)
+                                Dim vMask As Double = Common.Utility.applyMask(CLng(outValue), mask, pos)
                                 outValue = vMask / orderedMeasures(idxChild).Scala
                             Else
                                 Dim vMask As Double = outValue / orderedMeasures(idxChild).Scala

@@ -2,7 +2,7 @@ Imports System.ComponentModel
 Imports System.Reflection
 Imports System.Web.UI
 Imports ModbusProtocol
-Imports ModbusProtocol.Utility
+Imports Common.Utility
 Imports Xceed.Wpf.Toolkit
 Imports QuavaTo.InteractionLayer
 

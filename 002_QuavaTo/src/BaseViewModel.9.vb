@@ -130,15 +130,15 @@ Partial Public Class BaseViewModel
                                 If (_message.ParameterAlgo = ModbusProtocol.Constants.PARAMETER_ALGORITHM.READ_METERING) Then
                                     Select Case _message.AnswerP.ModbusProtocol
                                         Case ModbusProtocol.Constants.MODBUS_PROTOCOL.MODEM
-                                            myAsciiValue = ModbusProtocol.Utility.convertToStringModem(3, _message.AnswerP.Buffer, _message.AnswerP.Buffer(2))
+                                            myAsciiValue = Common.Utility.convertToStringModem(3, _message.AnswerP.Buffer, _message.AnswerP.Buffer(2))
                                             valueStr = GetEncodedString(myAsciiValue, Constants.ENCODING_DIRECTION.READ_FROM_DEVICE)
                                         Case ModbusProtocol.Constants.MODBUS_PROTOCOL.ASCII
                                             ' In ASCII framing the byte count is itself two ASCII
                                             ' characters starting at position 5.
-                                            myAsciiValue = ModbusProtocol.Utility.convertAsciiToStringModem(7, _message.AnswerP.Buffer, ModbusProtocol.Utility.convertAsciiToInteger(5, _message.AnswerP.Buffer, 2))
+                                            myAsciiValue = Common.Utility.convertAsciiToStringModem(7, _message.AnswerP.Buffer, Common.Utility.convertAsciiToInteger(5, _message.AnswerP.Buffer, 2))
                                             valueStr = GetEncodedString(myAsciiValue, Constants.ENCODING_DIRECTION.READ_FROM_DEVICE)
                                         Case ModbusProtocol.Constants.MODBUS_PROTOCOL.RTU
-                                            myAsciiValue = ModbusProtocol.Utility.convertToStringModem(9, _message.AnswerP.Buffer, _message.AnswerP.Buffer(8))
+                                            myAsciiValue = Common.Utility.convertToStringModem(9, _message.AnswerP.Buffer, _message.AnswerP.Buffer(8))
                                             valueStr = GetEncodedString(myAsciiValue, Constants.ENCODING_DIRECTION.READ_FROM_DEVICE)
                                     End Select
                                 Else
@@ -149,11 +149,11 @@ Partial Public Class BaseViewModel
                                 If (_message.ParameterAlgo = ModbusProtocol.Constants.PARAMETER_ALGORITHM.READ_METERING) Then
                                     Select Case _message.AnswerP.ModbusProtocol
                                         Case ModbusProtocol.Constants.MODBUS_PROTOCOL.MODEM
-                                            value = ModbusProtocol.Utility.convertToLongModem(3, _message.AnswerP.Buffer, _message.AnswerP.Buffer(2))
+                                            value = Common.Utility.convertToLongModem(3, _message.AnswerP.Buffer, _message.AnswerP.Buffer(2))
                                         Case ModbusProtocol.Constants.MODBUS_PROTOCOL.ASCII
-                                            value = ModbusProtocol.Utility.convertAsciiToLongModem(7, _message.AnswerP.Buffer, ModbusProtocol.Utility.convertAsciiToInteger(5, _message.AnswerP.Buffer, 2))
+                                            value = Common.Utility.convertAsciiToLongModem(7, _message.AnswerP.Buffer, Common.Utility.convertAsciiToInteger(5, _message.AnswerP.Buffer, 2))
                                         Case ModbusProtocol.Constants.MODBUS_PROTOCOL.RTU
-                                            value = ModbusProtocol.Utility.convertToLongModem(9, _message.AnswerP.Buffer, _message.AnswerP.Buffer(8))
+                                            value = Common.Utility.convertToLongModem(9, _message.AnswerP.Buffer, _message.AnswerP.Buffer(8))
                                     End Select
                                 Else
                                     value = _message.Value

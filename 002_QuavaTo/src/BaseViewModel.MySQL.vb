@@ -39,7 +39,7 @@ Partial Public Class BaseViewModel
                 For Each m As Message In queueItem.Messages
                     If Not m.AnswerP Is Nothing Then
                         ' Replies with any other function code are skipped.
-                        If (m.AnswerP.ModbusFunction = Constants.MODBUS_FUNCTION.READ_HOLDING_REGISTER) Then
+                        If (m.AnswerP.ModbusFunction = ModbusProtocol.Constants.MODBUS_FUNCTION.READ_HOLDING_REGISTER) Then
                             ' The Tag tells the two reply kinds apart: Nothing for curve data, a
                             ' String for names. Tags of any other type are ignored.
                             If m.Tag Is Nothing Then

@@ -62,7 +62,7 @@ Partial Public Class ChannelClass
             _lastMessageType = QueueItem.ITEM_TYPE.THERM_PROT_READ
             ' 86,400,000 ms is 24 × 3600 × 1000, so _lastTxDate is set to exactly one day before
             ' now.
-            Dim sampleTime As Long = ModbusProtocol.Utility.getMsFrom1970() - 86400000   'ultimo giorno
+            Dim sampleTime As Long = Common.Utility.getMsFrom1970() - 86400000   'ultimo giorno
             _lastTxDate = sampleTime
 
             ' This assigns a new list rather than appending, so anything already queued is
@@ -86,7 +86,7 @@ Partial Public Class ChannelClass
                                Common.Utility.whoIAm(System.Reflection.MethodBase.GetCurrentMethod)))
 
             _lastMessageType = QueueItem.ITEM_TYPE.THERM_PROT_WRITE
-            Dim sampleTime As Long = ModbusProtocol.Utility.getMsFrom1970() - 86400000   'ultimo giorno
+            Dim sampleTime As Long = Common.Utility.getMsFrom1970() - 86400000   'ultimo giorno
             _lastTxDate = sampleTime
 
             Dim prot As Protection = New Protection
@@ -324,7 +324,7 @@ Partial Public Class ChannelClass
                                         requestModbusItem = New ModbusProtocol.ProtocolModbus(CType(_channel.ProtocolloModbus, ModbusProtocol.Constants.MODBUS_PROTOCOL))
 
                                         tempMenuCode = Common.Utility.getCurrentMenu(param.CodiceParametro)
-                                        Dim buffer As Byte() = ModbusProtocol.Utility.getParameterCode(param.CodiceParametro, False)
+                                        Dim buffer As Byte() = Common.Utility.getParameterCode(param.CodiceParametro, False)
                                         ' This function 16 write of 3 registers sits at the
                                         ' parameter's base address and is queued ahead of the
                                         ' read. The value itself is read 4 registers higher. For
@@ -344,11 +344,11 @@ Partial Public Class ChannelClass
                                         ' as they are.
                                         requestModbus.create03(CInt(_device.Nodo),
                                              Convert.ToInt32(param.IndirizzoModbusParametro, 16) + &H4,
-                                             ModbusProtocol.Utility.getParameterLength(param.Formato, param.Lunghezza))
+                                             Common.Utility.getParameterLength(param.Formato, param.Lunghezza))
                                     Else
                                         requestModbus.create04(CInt(_device.Nodo),
                                              Convert.ToInt32(param.IndirizzoModbusParametro, 16) + &H4,
-                                             ModbusProtocol.Utility.getParameterLength(param.Formato, param.Lunghezza))
+                                             Common.Utility.getParameterLength(param.Formato, param.Lunghezza))
                                     End If
                                     _numAttempts = 1
 

@@ -3,6 +3,7 @@ Imports System.Collections.ObjectModel
 
 Imports System.Data.SqlClient
 Imports ModbusProtocol
+Imports Common
 Imports ModbusProtocol.Constants
 Imports Microsoft.Win32
 Imports System.IO.Ports

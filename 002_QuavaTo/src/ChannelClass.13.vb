@@ -4,7 +4,7 @@ Imports System.IO.Ports
 Imports System.Numerics
 Imports ModbusProtocol
 Imports ModbusProtocol.Constants
-Imports ModbusProtocol.Utility
+Imports Common.Utility
 Imports HidLibrary
 Imports System.Text
 Imports ModbusProtocol.UtilityCX01
@@ -151,7 +151,7 @@ Partial Public Class ChannelClass
                 For Each item As MeasureOffline In queueItem.MeasuresOffline
                     ' Sums register lengths across all offline measures and then rounds up. For
                     ' example, 1.5 + 2 gives 4 registers.
-                    item_Length += ModbusProtocol.Utility.getComplexMeasureRegistersLength(item.Lunghezza, item.Mask)
+                    item_Length += Common.Utility.getComplexMeasureRegistersLength(item.Lunghezza, item.Mask)
                 Next
                 numOfRegister2Read = Convert.ToInt32(Math.Ceiling(item_Length))
             End If

@@ -4,6 +4,7 @@ Imports System.Net.Sockets
 Imports HidLibrary
 Imports System.Runtime.InteropServices
 Imports ModbusProtocol
+Imports Common.Utility
 Imports System.IO.Ports
 Imports System.Threading
 
@@ -33,7 +34,7 @@ Partial Public Class ChannelClass
 
                     ' 86400000 ms is 24 hours. For the first message of the new request, the time
                     ' since the last transmission is therefore at least a day.
-                    _lastTxDate = ModbusProtocol.Utility.getMsFrom1970() - 86400000
+                    _lastTxDate = Common.Utility.getMsFrom1970() - 86400000
                     Select Case _requestQueueItem.Type
                         Case QueueItem.ITEM_TYPE.ALARMS_READ
                             loadAlarmsRead(_requestQueueItem)
@@ -430,7 +431,7 @@ resumeProcess:
                 End If
             End If
 
-            _log.Info(whoIAm(System.Reflection.MethodBase.GetCurrentMethod) & "[" & _channel.IdCanale.ToString() & "] " & ModbusProtocol.Utility.DataStringToString(messageString))
+            _log.Info(whoIAm(System.Reflection.MethodBase.GetCurrentMethod) & "[" & _channel.IdCanale.ToString() & "] " & Common.Utility.DataStringToString(messageString))
 
             'Send message
             If _channel.Type = Channel.CHANNEL_TYPE.SERIAL Then
@@ -478,7 +479,7 @@ resumeProcess:
 
             End If
 
-            _lastTxDate = ModbusProtocol.Utility.getMsFrom1970()
+            _lastTxDate = Common.Utility.getMsFrom1970()
             result = MESSAGE_SENT_RESULT.SENT
 
         Catch ex As Exception

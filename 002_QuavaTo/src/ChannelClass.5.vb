@@ -576,10 +576,9 @@ Partial Public Class ChannelClass
                     End If
 
                     If Not currentMessage.Precision Is Nothing Then
-                        ' Precision is a digit count held as text. A non-numeric value throws and
-                        ' ends in the catch below, which closes the connection. Math.Round rounds
+                        ' Precision is a digit count, read here through its text. Math.Round rounds
                         ' midpoints to even, so 2.5 with 0 digits gives 2.
-                        currentMessage.Value = Math.Round(currentMessage.Value, Integer.Parse(currentMessage.Precision))
+                        currentMessage.Value = Math.Round(currentMessage.Value.Value, Integer.Parse(currentMessage.Precision))
                     End If
 
                     currentMessage.AnswerP = pa

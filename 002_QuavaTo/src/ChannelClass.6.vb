@@ -114,7 +114,7 @@ Partial Public Class ChannelClass
             _log.Info(String.Format("{0}", Common.Utility.whoIAm(System.Reflection.MethodBase.GetCurrentMethod)))
 
             ' Marks the last transmission as one day ago: 86,400,000 ms = 24 × 3,600,000.
-            _lastTxDate = ModbusProtocol.Utility.getMsFrom1970() - 86400000
+            _lastTxDate = Common.Utility.getMsFrom1970() - 86400000
             ' Only PARAMETER_SETUP_TO_DEFAULT is kept as its own type. Every other item is
             ' recorded as COMMAND.
             _lastMessageType = If(queueItem.Type = QueueItem.ITEM_TYPE.PARAMETER_SETUP_TO_DEFAULT, QueueItem.ITEM_TYPE.PARAMETER_SETUP_TO_DEFAULT, QueueItem.ITEM_TYPE.COMMAND)
@@ -185,7 +185,7 @@ Partial Public Class ChannelClass
         Try
             _log.Info(String.Format("{0}", Common.Utility.whoIAm(System.Reflection.MethodBase.GetCurrentMethod)))
 
-            _lastTxDate = ModbusProtocol.Utility.getMsFrom1970() - 86400000
+            _lastTxDate = Common.Utility.getMsFrom1970() - 86400000
             _lastMessageType = QueueItem.ITEM_TYPE.EVENT_CHECK
             m = New Message()
             p = New ProtocolModbus(_channel.ProtocolloModbus)
@@ -239,7 +239,7 @@ Partial Public Class ChannelClass
             ' NumMeasures records how many window reads make up each event.
             queueItem.NumMeasures = numEventsToInsert
 
-            _lastTxDate = ModbusProtocol.Utility.getMsFrom1970() - 86400000
+            _lastTxDate = Common.Utility.getMsFrom1970() - 86400000
             _lastMessageType = QueueItem.ITEM_TYPE.EVENT_READ
 
             ' With NumEventsToDownload at 0 or below, no message is queued.
@@ -302,7 +302,7 @@ Partial Public Class ChannelClass
         Try
             _log.Info(String.Format("{0}", Common.Utility.whoIAm(System.Reflection.MethodBase.GetCurrentMethod)))
 
-            _lastTxDate = ModbusProtocol.Utility.getMsFrom1970() - 86400000
+            _lastTxDate = Common.Utility.getMsFrom1970() - 86400000
             _lastMessageType = QueueItem.ITEM_TYPE.EVENTS_CLEAR
             m = New Message()
             p = New ProtocolModbus(_channel.ProtocolloModbus)
@@ -332,7 +332,7 @@ Partial Public Class ChannelClass
             ' This is the only builder that replaces the message list, so any messages already
             ' queued are discarded.
             _messages = New List(Of Message)
-            _lastTxDate = ModbusProtocol.Utility.getMsFrom1970() - 86400000
+            _lastTxDate = Common.Utility.getMsFrom1970() - 86400000
 
             m = New Message()
             p = New ProtocolModbus(_channel.ProtocolloModbus)
@@ -367,7 +367,7 @@ Partial Public Class ChannelClass
         Try
             _log.Info(String.Format("{0}", Common.Utility.whoIAm(System.Reflection.MethodBase.GetCurrentMethod)))
 
-            _lastTxDate = ModbusProtocol.Utility.getMsFrom1970() - 86400000
+            _lastTxDate = Common.Utility.getMsFrom1970() - 86400000
 
             ' The keep-alive goes first only when the previous request type was something else.
             ' This method leaves _lastMessageType, _interval and _numAttempts as they were.
@@ -414,7 +414,7 @@ Partial Public Class ChannelClass
             _log.Info(String.Format("{0}", Common.Utility.whoIAm(System.Reflection.MethodBase.GetCurrentMethod)))
 
             _lastMessageType = QueueItem.ITEM_TYPE.INFO_TEXT_READ
-            _lastTxDate = ModbusProtocol.Utility.getMsFrom1970() - 86400000
+            _lastTxDate = Common.Utility.getMsFrom1970() - 86400000
             ' The EEPROM read list replaces the whole message list. The address is hex and the
             ' length comes from TextLenCfg.
             _messages = loadReadEeprom(Convert.ToInt32(_device.TextModbusAddressCfg, 16), _device.TextLenCfg, 0, 1)
@@ -435,7 +435,7 @@ Partial Public Class ChannelClass
             _log.Info(String.Format("{0}", Common.Utility.whoIAm(System.Reflection.MethodBase.GetCurrentMethod)))
 
             _lastMessageType = QueueItem.ITEM_TYPE.INFO_TEXT_WRITE
-            _lastTxDate = ModbusProtocol.Utility.getMsFrom1970() - 86400000
+            _lastTxDate = Common.Utility.getMsFrom1970() - 86400000
             Dim page As InfoPage = New InfoPage()
             ' A file that fails to load throws and leaves _messages at Nothing.
             page.load(queueItem.FileName)

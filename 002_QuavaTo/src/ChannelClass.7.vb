@@ -78,22 +78,22 @@ Partial Public Class ChannelClass
             ' Six values of two bytes each make 12 bytes, matching the 6 registers written from
             ' 0x28F0.
             Dim values(11) As Byte
-            Dim buff() As Byte = ModbusProtocol.Utility.fromUIToBytes(dateTime.Year)
+            Dim buff() As Byte = Common.Utility.fromUIToBytes(dateTime.Year)
             values(0) = buff(0)
             values(1) = buff(1)
-            buff = ModbusProtocol.Utility.fromUIToBytes(dateTime.Month)
+            buff = Common.Utility.fromUIToBytes(dateTime.Month)
             values(2) = buff(0)
             values(3) = buff(1)
-            buff = ModbusProtocol.Utility.fromUIToBytes(dateTime.Day)
+            buff = Common.Utility.fromUIToBytes(dateTime.Day)
             values(4) = buff(0)
             values(5) = buff(1)
-            buff = ModbusProtocol.Utility.fromUIToBytes(dateTime.Hour)
+            buff = Common.Utility.fromUIToBytes(dateTime.Hour)
             values(6) = buff(0)
             values(7) = buff(1)
-            buff = ModbusProtocol.Utility.fromUIToBytes(dateTime.Minute)
+            buff = Common.Utility.fromUIToBytes(dateTime.Minute)
             values(8) = buff(0)
             values(9) = buff(1)
-            buff = ModbusProtocol.Utility.fromUIToBytes(dateTime.Second)
+            buff = Common.Utility.fromUIToBytes(dateTime.Second)
             values(10) = buff(0)
             values(11) = buff(1)
 
@@ -390,7 +390,7 @@ Partial Public Class ChannelClass
 
             _lastMessageType = QueueItem.ITEM_TYPE.LOGO_READ
             ' 86,400,000 ms is 24 hours, so the last transmit time is put a day in the past.
-            _lastTxDate = ModbusProtocol.Utility.getMsFrom1970() - 86400000
+            _lastTxDate = Common.Utility.getMsFrom1970() - 86400000
 
             ' Unlike the offline loaders, this replaces _messages instead of appending to it.
             ' LogoModbusAddressCfg is parsed as hexadecimal; an invalid string throws and leaves
@@ -409,7 +409,7 @@ Partial Public Class ChannelClass
             _log.Info(String.Format("{0}", Common.Utility.whoIAm(System.Reflection.MethodInfo.GetCurrentMethod)))
 
             _lastMessageType = QueueItem.ITEM_TYPE.LOGO_WRITE
-            _lastTxDate = ModbusProtocol.Utility.getMsFrom1970() - 86400000
+            _lastTxDate = Common.Utility.getMsFrom1970() - 86400000
 
             ' Only the top-left 128 x 80 pixels are read; a smaller image makes GetPixel throw.
             ' The image gives 128 * 80 / 8 = 1280 bytes, each stored in a two-byte pair, so the

@@ -46,7 +46,7 @@ Partial Public Class ChannelClass
             _requestCurrent = New ProtocolModbus(CType(_channel.ProtocolloModbus, MODBUS_PROTOCOL))
             ' The start date is sent as seconds since 1990, written with function 16 as a long
             ' over 2 registers at 0x1FF2.
-            _requestCurrent.create16_long(_device.Nodo, Convert.ToInt32("0x1FF2", 16), 2, ModbusProtocol.Utility.getSFrom1990(dateFrom))
+            _requestCurrent.create16_long(_device.Nodo, Convert.ToInt32("0x1FF2", 16), 2, Common.Utility.getSFrom1990(dateFrom))
             _messageCurrent.RequestP = _requestCurrent
             _messageCurrent.IdDevice = _device.IdDispositivo
             _messageCurrent.MeasureId = Convert.ToInt64("0x1FF2", 16)
@@ -92,7 +92,7 @@ Partial Public Class ChannelClass
             _requestCurrent = New ProtocolModbus(CType(_channel.ProtocolloModbus, MODBUS_PROTOCOL))
             ' Same register as the start date, so the end date overwrites it. The LOG read and
             ' 0x1C04 read queued before this point belong to the start window.
-            _requestCurrent.create16_long(_device.Nodo, Convert.ToInt32("0x1FF2", 16), 2, ModbusProtocol.Utility.getSFrom1990(dateTo))
+            _requestCurrent.create16_long(_device.Nodo, Convert.ToInt32("0x1FF2", 16), 2, Common.Utility.getSFrom1990(dateTo))
             _messageCurrent.RequestP = _requestCurrent
             _messageCurrent.IdDevice = _device.IdDispositivo
             _messageCurrent.MeasureId = Convert.ToInt64("0x1FF2", 16)
@@ -178,7 +178,7 @@ Partial Public Class ChannelClass
             _lastMessageType = QueueItem.ITEM_TYPE.MODEL_READ
 
             '---- memorizzo i valori per poterli capire successivamente
-            _lastTxDate = (ModbusProtocol.Utility.getMsFrom1970() - (1000 * 60 * 60 * 24))
+            _lastTxDate = (Common.Utility.getMsFrom1970() - (1000 * 60 * 60 * 24))
 
             '---- read model
             _messageCurrent = New Message()

@@ -25,7 +25,7 @@ Partial Public Class ChannelClass
             _log.Info(String.Format("{0}", Common.Utility.whoIAm(System.Reflection.MethodInfo.GetCurrentMethod)))
             _lastMessageType = ITEM_TYPE.SENS_READ
             ' 86,400,000 ms is one day, so the last transmit time is set one day in the past.
-            _lastTxDate = ModbusProtocol.Utility.getMsFrom1970 - 86400000
+            _lastTxDate = Common.Utility.getMsFrom1970 - 86400000
 
             ' A sensor's name and table are read only when its table length is above zero,
             ' whatever the name length. Each name is queued before its table, in the order
@@ -113,7 +113,7 @@ Partial Public Class ChannelClass
 
             _lastMessageType = ITEM_TYPE.SENS_WRITE
             ' Same one-day backdating (86,400,000 ms) as for the reads.
-            _lastTxDate = ModbusProtocol.Utility.getMsFrom1970 - 86400000
+            _lastTxDate = Common.Utility.getMsFrom1970 - 86400000
             Dim sensorSet As New Sensors(_device)
             ' The buffers written below come from the file named in the queue entry, loaded with
             ' the user's culture.
@@ -288,22 +288,22 @@ Partial Public Class ChannelClass
             For i As Integer = 0 To requestBuffer.Length - 1
                 requestBuffer(i) = 0
             Next
-            byteVal = ModbusProtocol.Utility.fromUIToBytes(currentDate.Year)
+            byteVal = Common.Utility.fromUIToBytes(currentDate.Year)
             requestBuffer(0) = byteVal(0)
             requestBuffer(1) = byteVal(1)
-            byteVal = ModbusProtocol.Utility.fromUIToBytes(currentDate.Month)
+            byteVal = Common.Utility.fromUIToBytes(currentDate.Month)
             requestBuffer(2) = byteVal(0)
             requestBuffer(3) = byteVal(1)
-            byteVal = ModbusProtocol.Utility.fromUIToBytes(currentDate.Day)
+            byteVal = Common.Utility.fromUIToBytes(currentDate.Day)
             requestBuffer(4) = byteVal(0)
             requestBuffer(5) = byteVal(1)
-            byteVal = ModbusProtocol.Utility.fromUIToBytes(currentDate.Hour)
+            byteVal = Common.Utility.fromUIToBytes(currentDate.Hour)
             requestBuffer(6) = byteVal(0)
             requestBuffer(7) = byteVal(1)
-            byteVal = ModbusProtocol.Utility.fromUIToBytes(currentDate.Minute)
+            byteVal = Common.Utility.fromUIToBytes(currentDate.Minute)
             requestBuffer(8) = byteVal(0)
             requestBuffer(9) = byteVal(1)
-            byteVal = ModbusProtocol.Utility.fromUIToBytes(currentDate.Second)
+            byteVal = Common.Utility.fromUIToBytes(currentDate.Second)
             requestBuffer(10) = byteVal(0)
             requestBuffer(11) = byteVal(1)
 

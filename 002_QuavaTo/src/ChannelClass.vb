@@ -272,7 +272,7 @@ Partial Public Class ChannelClass
                 ' ms, and with 0 it sends on any cycle that follows a later clock tick.
                 ' _lastTxDate is updated only after a successful send, so failed sends don't
                 ' restart the wait.
-                If _messages IsNot Nothing AndAlso _messages.Count > 0 AndAlso ModbusProtocol.Utility.getMsFrom1970() - _lastTxDate.Value > _interval * 1000 Then
+                If _messages IsNot Nothing AndAlso _messages.Count > 0 AndAlso Common.Utility.getMsFrom1970() - _lastTxDate.Value > _interval * 1000 Then
                     ' A keep-alive model check is loaded unless the last message was MODEL_READ or
                     ' TREND_LOAD_MEASURES.
                     If _lastMessageType <> QueueItem.ITEM_TYPE.MODEL_READ And _lastMessageType <> QueueItem.ITEM_TYPE.TREND_LOAD_MEASURES Then
@@ -305,7 +305,7 @@ Partial Public Class ChannelClass
                         statusItem.ReadStatus = Common.Constants.STATUS.IDLE
                         _answerQueue.enqueue(statusItem)
 
-                        _lastTxDate = CLng(ModbusProtocol.Utility.getMsFrom1970())
+                        _lastTxDate = CLng(Common.Utility.getMsFrom1970())
                         ' The answer takes the type of the last message sent, and the fields
                         ' copied below depend on that type.
                         _answerQueueItem = New QueueItem(_lastMessageType)

@@ -93,7 +93,7 @@ Public Class Protection
             Dim p As Integer = 1
             Try
                 For Each item In Row1
-                    tmp = ModbusProtocol.Utility.fromUIToBytes(normalizeValue(item))
+                    tmp = Common.Utility.fromUIToBytes(normalizeValue(item))
                     ' Each sample takes 4 bytes: its first two bytes go at p and p+2, and p-1 and
                     ' p+1 stay zero.
                     ris(p) = tmp(0)
@@ -102,21 +102,21 @@ Public Class Protection
                 Next
                 p = 129
                 For Each item In Row2
-                    tmp = ModbusProtocol.Utility.fromUIToBytes(normalizeValue(item))
+                    tmp = Common.Utility.fromUIToBytes(normalizeValue(item))
                     ris(p) = tmp(0)
                     ris(p + 2) = tmp(1)
                     p += 4
                 Next
                 p = 257
                 For Each item In Row3
-                    tmp = ModbusProtocol.Utility.fromUIToBytes(normalizeValue(item))
+                    tmp = Common.Utility.fromUIToBytes(normalizeValue(item))
                     ris(p) = tmp(0)
                     ris(p + 2) = tmp(1)
                     p += 4
                 Next
                 p = 385
                 For Each item In Row4
-                    tmp = ModbusProtocol.Utility.fromUIToBytes(normalizeValue(item))
+                    tmp = Common.Utility.fromUIToBytes(normalizeValue(item))
                     ris(p) = tmp(0)
                     ris(p + 2) = tmp(1)
                     p += 4

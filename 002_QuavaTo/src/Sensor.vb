@@ -448,7 +448,7 @@ Public Class Sensor
 
                     ' Only the first two bytes from fromUIToBytes are copied. A Nothing row or a
                     ' shorter result lands in the Catch, and the whole buffer becomes Nothing.
-                    Array.ConstrainedCopy(ModbusProtocol.Utility.fromUIToBytes((Me.Row1(i))), 0, buffer, offset, 2)
+                    Array.ConstrainedCopy(Common.Utility.fromUIToBytes((Me.Row1(i))), 0, buffer, offset, 2)
 
                     offset += 2
 
@@ -456,7 +456,7 @@ Public Class Sensor
 
                 For i As Integer = 0 To Me.Row2.Length - 1
 
-                    Array.ConstrainedCopy(ModbusProtocol.Utility.fromUIToBytes((Me.Row2(i))), 0, buffer, offset, 2)
+                    Array.ConstrainedCopy(Common.Utility.fromUIToBytes((Me.Row2(i))), 0, buffer, offset, 2)
 
                     offset += 2
 
@@ -464,7 +464,7 @@ Public Class Sensor
 
                 For i As Integer = 0 To Me.Row3.Length - 1
 
-                    Array.ConstrainedCopy(ModbusProtocol.Utility.fromUIToBytes((Me.Row3(i))), 0, buffer, offset, 2)
+                    Array.ConstrainedCopy(Common.Utility.fromUIToBytes((Me.Row3(i))), 0, buffer, offset, 2)
 
                     offset += 2
 
@@ -472,7 +472,7 @@ Public Class Sensor
 
                 For i As Integer = 0 To Me.Row4.Length - 1
 
-                    Array.ConstrainedCopy(ModbusProtocol.Utility.fromUIToBytes((Me.Row4(i))), 0, buffer, offset, 2)
+                    Array.ConstrainedCopy(Common.Utility.fromUIToBytes((Me.Row4(i))), 0, buffer, offset, 2)
 
                     offset += 2
 
@@ -550,7 +550,7 @@ Public Class Sensor
             Try
 
                 For Each ci As Integer In Me.Row1
-                    n = ModbusProtocol.Utility.fromUIToBytes(ci)
+                    n = Common.Utility.fromUIToBytes(ci)
                     toReturn(offset) = n(0)
                     toReturn(offset + 2) = n(1)
                     ' A row of more than 32 values spills into the next block, where the following
@@ -561,7 +561,7 @@ Public Class Sensor
 
                 offset = 129
                 For Each ci As Integer In Me.Row2
-                    n = ModbusProtocol.Utility.fromUIToBytes(ci)
+                    n = Common.Utility.fromUIToBytes(ci)
                     toReturn(offset) = n(0)
                     toReturn(offset + 2) = n(1)
                     offset += 4
@@ -569,7 +569,7 @@ Public Class Sensor
 
                 offset = 257
                 For Each ci As Integer In Me.Row3
-                    n = ModbusProtocol.Utility.fromUIToBytes(ci)
+                    n = Common.Utility.fromUIToBytes(ci)
                     toReturn(offset) = n(0)
                     toReturn(offset + 2) = n(1)
                     offset += 4
@@ -577,7 +577,7 @@ Public Class Sensor
 
                 offset = 385
                 For Each ci As Integer In Me.Row4
-                    n = ModbusProtocol.Utility.fromUIToBytes(ci)
+                    n = Common.Utility.fromUIToBytes(ci)
                     toReturn(offset) = n(0)
                     toReturn(offset + 2) = n(1)
                     offset += 4

@@ -111,11 +111,11 @@ Public Class ViewModelChartBoard
                                 ' A point is [milliseconds since 1970, value]. A decimal comma
                                 ' becomes a dot so the script can read it, for example "12,5"
                                 ' becomes 12.5.
-                                measureValuesArray(i) += IIf(measureValuesArray(i) <> String.Empty, ",", "") + String.Format("[{0},{1}]", ModbusProtocol.Utility.getMsFrom1970(CDate(row(0))).ToString, row(getColIndexItemFromDataLog(measureOffline(i).Descrizione)).ToString.Replace(",", "."))
+                                measureValuesArray(i) += IIf(measureValuesArray(i) <> String.Empty, ",", "") + String.Format("[{0},{1}]", Common.Utility.getMsFrom1970(CDate(row(0))).ToString, row(getColIndexItemFromDataLog(measureOffline(i).Descrizione)).ToString.Replace(",", "."))
                             Else
 
                                 'REM PER IL GRAFICO MULTSERIE
-                                measureValuesArray(i) += IIf(measureValuesArray(i) <> String.Empty, ",", "") + String.Format("[{0},{1}]", ModbusProtocol.Utility.getMsFrom1970(CDate(row(0))).ToString, row(getColIndexItemFromDataLog(measureOffline(i).Descrizione)).ToString.Replace(",", "."))
+                                measureValuesArray(i) += IIf(measureValuesArray(i) <> String.Empty, ",", "") + String.Format("[{0},{1}]", Common.Utility.getMsFrom1970(CDate(row(0))).ToString, row(getColIndexItemFromDataLog(measureOffline(i).Descrizione)).ToString.Replace(",", "."))
 
                             End If
                             ' The previous time is updated only after the last series of the
@@ -127,7 +127,7 @@ Public Class ViewModelChartBoard
                         Else
 
                             'REM PER IL GRAFICO MULTSERIE
-                            measureValuesArray(i) += IIf(measureValuesArray(i) <> String.Empty, ",", "") + String.Format("[{0},{1}]", ModbusProtocol.Utility.getMsFrom1970(CDate(row(0))).ToString, row(getColIndexItemFromDataLog(measureOffline(i).Descrizione)).ToString.Replace(",", "."))
+                            measureValuesArray(i) += IIf(measureValuesArray(i) <> String.Empty, ",", "") + String.Format("[{0},{1}]", Common.Utility.getMsFrom1970(CDate(row(0))).ToString, row(getColIndexItemFromDataLog(measureOffline(i).Descrizione)).ToString.Replace(",", "."))
 
                         End If
                     End If
@@ -337,7 +337,7 @@ Public Class ViewModelChartBoard
                     If (measureOffline.UM.ToLower.Equals(TIME_KEYWORD)) Then
                         ' The time column is always stored under "time" in milliseconds. A
                         ' second time column would make Add throw.
-                        itemRow.Add(TIME_KEYWORD, ModbusProtocol.Utility.getMsFrom1970(CDate(row(col))).ToString)
+                        itemRow.Add(TIME_KEYWORD, Common.Utility.getMsFrom1970(CDate(row(col))).ToString)
                     Else
                         ' Keys use trimmed column names. Two names that trim alike make Add
                         ' throw.
