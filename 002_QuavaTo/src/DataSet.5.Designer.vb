@@ -396,7 +396,7 @@ Partial Public Class DataSet
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Sub AddTabellaConfigurazioneRow(ByVal row As TabellaConfigurazioneRow)
+        Public Overloads Sub AddTabellaConfigurazioneRow(ByVal row As TabellaConfigurazioneRow)
             Me.Rows.Add(row)
         End Sub
         

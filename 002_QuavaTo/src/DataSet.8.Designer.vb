@@ -538,7 +538,7 @@ Partial Public Class DataSet
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Sub AddMenuMisuraRow(ByVal row As MenuMisuraRow)
+        Public Overloads Sub AddMenuMisuraRow(ByVal row As MenuMisuraRow)
             Me.Rows.Add(row)
         End Sub
         

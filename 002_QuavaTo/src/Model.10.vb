@@ -580,9 +580,7 @@ Partial Public Class Model
                         ' FPosPayLoad and Font are read without a null check, so a NULL in either
                         ' throws through the typed row. CInt throws OverflowException when
                         ' FPosPayLoad is outside the Int32 range. Either way the whole list
-                        ' becomes Nothing. The sixth argument here is NomeFamiglia, while
-                        ' selectModelliByCodiceModelloRevisione passes Codice in the same
-                        ' position.
+                        ' becomes Nothing.
                         devModel = New DeviceModel(.IdModello, ccPosPayload, fcPosPayload, customerCode, codiceFamiglia, .NomeFamiglia, CInt(.FPosPayLoad), .Font)
                         modelloList.Add(devModel)
                     End With
@@ -628,8 +626,8 @@ Partial Public Class Model
     End Function
 
     ''' <summary>
-    ''' Same shape and failure rules as selectModelliByCodiceRevisione, but it queries by model code
-    ''' and passes the model's Codice as the sixth DeviceModel argument.
+    ''' Same shape as selectModelliByCodiceRevisione, but it queries by model code and fills the
+    ''' DeviceModel's Codice, which its caller reads.
     ''' </summary>
     Public Shared Function selectModelliByCodiceModelloRevisione(codiceModello As String, revisione As Int64) As List(Of DeviceModel)
         Dim modelloTA As DataSetTableAdapters.Modello_TableAdapter = Nothing
@@ -669,10 +667,7 @@ Partial Public Class Model
                             codiceFamiglia = modello.CodiceFamiglia
                         End If
 
-                        ' The same rules apply as in selectModelliByCodiceRevisione. A NULL
-                        ' FPosPayLoad or Font, or an FPosPayLoad beyond the Int32 range, throws
-                        ' and turns the whole result into Nothing.
-                        devModel = New DeviceModel(.IdModello, ccPosPayload, fcPosPayload, customerCode, codiceFamiglia, modello.Codice, CInt(.FPosPayLoad), .Font)
+                        devModel = New DeviceModel(.IdModello, ccPosPayload, fcPosPayload, customerCode, codiceFamiglia, .NomeFamiglia, modello.Codice)
                         modelloList.Add(devModel)
                     End With
                 Next

@@ -1732,7 +1732,7 @@ Public Class ViewModelDriver
 
                             idDispositivo__ = Nothing
                             If Not .IsIdDispositivoNull Then
-                                idDispositivo__ = idDispositivo__
+                                idDispositivo__ = .IdDispositivo
                             End If
 
                             x__ = Nothing
