@@ -208,10 +208,10 @@ Partial Public Class BaseViewModel
                                 numEventi = Convert.ToInt32(Chr(tmp.AnswerP.Buffer(7)) & Chr(tmp.AnswerP.Buffer(8)), 16)
                                 newContatoriEventi = Convert.ToInt32(Chr(tmp.AnswerP.Buffer(9)) & Chr(tmp.AnswerP.Buffer(10)), 16)
                             Case ModbusProtocol.Constants.MODBUS_PROTOCOL.RTU_OLD_FORMAT
-                                ' In RTU the data follows the address, function and byte-count
-                                ' bytes, so it starts at byte 3.
-                                numEventi = tmp.AnswerP.Buffer(3)
-                                newContatoriEventi = tmp.AnswerP.Buffer(4)
+                                ' In RTU the buffer holds the data bytes alone, so the register's
+                                ' two bytes are bytes 0 and 1.
+                                numEventi = tmp.AnswerP.Buffer(0)
+                                newContatoriEventi = tmp.AnswerP.Buffer(1)
                             Case ModbusProtocol.Constants.MODBUS_PROTOCOL.TCP
                                 ' In TCP the data follows the 7-byte MBAP header, the function
                                 ' byte and the byte count, so it starts at byte 9.

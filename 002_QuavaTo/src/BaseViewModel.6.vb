@@ -124,7 +124,7 @@ Partial Public Class BaseViewModel
                             ' message, in the same order as outArray. Two measures with the same
                             ' Descrizione make Columns.Add throw.
                             If idxMsg = 1 And idxChild = 0 Then
-                                For Each val In orderedMeasures
+                                For Each val As MeasureOffline In orderedMeasures
                                     Dim dc As DataColumn = New DataColumn
                                     dc.ExtendedProperties.Add("idMisura", val.IdMisura)
                                     dc.ColumnName = val.Descrizione
@@ -591,10 +591,10 @@ Partial Public Class BaseViewModel
                             End If
                         End While
 
-                        retValue = buildPageIndicators(receivedItem.Messages, Model.selectPaginaIndicatori(_device.IdDispositivo, receivedItem.IdPageIndicators))
+                        retValue = buildPage(receivedItem.Messages)
                     Else
                         'rebuild contain page
-                        retValue = buildPageIndicators(receivedItem.Messages, Model.selectPaginaIndicatori(_device.IdDispositivo, receivedItem.IdPageIndicators))
+                        retValue = rebuildPage(receivedItem.Messages)
                     End If
                 End If
             End If

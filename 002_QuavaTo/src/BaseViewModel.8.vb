@@ -49,7 +49,7 @@ Partial Public Class BaseViewModel
                         ' skipped and nothing is drawn for it.
                         If (Long.TryParse((msg.Value * msg.ScaleFactor).Value, value)) Then
 
-                            Select Case (msg.DefaultIndicator)
+                            Select Case (msg.IndicatorType)
                                 Case "E"
                                     ' Commands are joined with "§" and fields with "@". The page
                                     ' reads fields by position, so the order in each format must

@@ -204,10 +204,14 @@ Partial Public Class ChannelClass
                     _lastTxSpecialDate = 0
 
                     For k = 0 To _messages.Count - 1
-                        If _messages(k).SpecialType = Message.SPECIAL_TYPE.USERINTERACTION Then
-                            ' The whole list is kept in _tmpMessages and the connection is closed.
-                            ' The loop does not stop, so later messages go through openConnection
-                            ' again.
+                        If _messages(k).SpecialType = Message.SPECIAL_TYPE.USERINTERACTION OrElse
+                            _messages(k).SpecialType = Message.SPECIAL_TYPE.RESET_USB OrElse
+                            _messages(k).SpecialType = Message.SPECIAL_TYPE.CLOSE_CONNECTION_SLAVE OrElse
+                            _messages(k).SpecialType = Message.SPECIAL_TYPE.DISCONNECT Then
+                            ' The whole list is kept in _tmpMessages and the connection is closed,
+                            ' with the reason the loader set (CLOSED_AFTER_DEVICE_REBOOT after a
+                            ' reboot). RESET_USB, CLOSE_CONNECTION_SLAVE and DISCONNECT end their
+                            ' lists; the closing empties the USB adapter's queue on CX01.
                             _tmpMessages = _messages
                             closeConnection(False)
                         Else

@@ -554,9 +554,14 @@ Partial Public Class ChannelClass
                 AnswerReceived = False
             Else
                 'La risposta è indirizzata a me??
-                AnswerReceived = True
-
-                pa = New ProtocolModbus(readBuffer, _channel.ProtocolloModbus, currentMessage.Format)
+                ' A frame that does not parse (length, CRC, LRC) leaves pa Nothing and
+                ' AnswerReceived False, so the message is sent again on the open link.
+                Try
+                    pa = New ProtocolModbus(readBuffer, _channel.ProtocolloModbus, currentMessage.Format)
+                Catch ex As Exception
+                    _log.Info(Utility.whoIAm(System.Reflection.MethodBase.GetCurrentMethod) & "[" & _channel.IdCanale.ToString & "] Message error: " & ex.Message)
+                    currentMessage.AnswerP = Nothing
+                End Try
                 If pa IsNot Nothing Then
                     _log.Info(Utility.whoIAm(System.Reflection.MethodBase.GetCurrentMethod) & "[" & _channel.IdCanale.ToString & "] " & pa.ToString)
 
@@ -582,6 +587,7 @@ Partial Public Class ChannelClass
                     End If
 
                     currentMessage.AnswerP = pa
+                    AnswerReceived = True
                 End If
             End If
         Catch ex As Exception

@@ -142,9 +142,9 @@ Partial Public Class ChannelClass
                 'terzo comando: spedisco il comando di reboot
                 m = New Message()
                 p = New ProtocolModbus(_channel.ProtocolloModbus)
-                ' The reboot address is hex and the value is decimal. A non-numeric ValoreReboot
-                ' throws and drops the whole command, including the write above.
-                p.create16_long(_device.Nodo, Convert.ToInt32(_device.ComandoReboot, 16), 1, Long.Parse(_device.ValoreReboot))
+                ' The reboot address is hex. A missing ValoreReboot throws and drops the whole
+                ' command, including the write above.
+                p.create16_long(_device.Nodo, Convert.ToInt32(_device.ComandoReboot, 16), 1, _device.ValoreReboot.Value)
                 m.RequestP = p
                 m.IdDevice = _device.IdDispositivo
                 ' No reply is awaited for the reboot write.

@@ -179,9 +179,9 @@ Partial Public Class ChannelClass
             _messages.Add(msg)
             msg = New ModbusProtocol.Message
             Dim prot As New ModbusProtocol.ProtocolModbus(_channel.ProtocolloModbus)
-            ' The reboot address is hex text and the reboot value is decimal text. If either fails
-            ' to parse, the whole queue is dropped.
-            prot.create16_long(_device.Nodo, Convert.ToInt32(_device.ComandoReboot, 16), 1, Long.Parse(_device.ValoreReboot))
+            ' The reboot address is hex text. If it fails to parse, or ValoreReboot is missing, the
+            ' whole queue is dropped.
+            prot.create16_long(_device.Nodo, Convert.ToInt32(_device.ComandoReboot, 16), 1, _device.ValoreReboot.Value)
             msg.RequestP = prot
             msg.IdDevice = _device.IdDispositivo
             ' The device reboots on this command, so no reply is awaited. The 5 s pause before it

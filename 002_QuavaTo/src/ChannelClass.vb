@@ -21,6 +21,13 @@ Partial Public Class ChannelClass
     Public Property SerialPort As System.IO.Ports.SerialPort 'Set in constructor
     Public Property Socket As Socket 'Set in constructor
     Public Property HIDevice As HidDevice 'Set in constructor
+        Get
+            Return _hidDevice
+        End Get
+        Set(value As HidDevice)
+            _hidDevice = value
+        End Set
+    End Property
     ''' <summary>
     ''' Not used.
     ''' </summary>
@@ -114,11 +121,13 @@ Partial Public Class ChannelClass
     Private _cx01ReadRequest As Boolean = False
     Private _cx01ReadDataCorrectly As Boolean = False
 
+#If False Then ' The built copy of CX01_CONNECTION_SETTING is in ChannelClass.13.vb.
     Public Enum CX01_CONNECTION_SETTING
         DEFAULT_CONNECTION
         USB_CONNECTION
         BLE_CONNECTION
     End Enum
+#End If
 
     Public Property Cx01ConnectionSettings As CX01_CONNECTION_SETTING = CX01_CONNECTION_SETTING.DEFAULT_CONNECTION
 

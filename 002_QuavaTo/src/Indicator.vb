@@ -200,12 +200,12 @@ Public Class Indicator
     ''' <summary>
     ''' SMALL gives 0.6 and MEDIUM gives 0.8. Every other value gives 1.0.
     ''' </summary>
-    Friend Function getSize(size As Common.Constants.INDICATOR_SIZE) As Double
+    Friend Function getSize(size As Constants.INDICATOR_SIZE) As Double
 
         Select Case size
-            Case Common.Constants.INDICATOR_SIZE.SMALL
+            Case Constants.INDICATOR_SIZE.SMALL
                 Return 0.6
-            Case Common.Constants.INDICATOR_SIZE.MEDIUM
+            Case Constants.INDICATOR_SIZE.MEDIUM
                 Return 0.8
             Case Else
                 Return 1.0
