@@ -548,6 +548,16 @@ Public Class Constants
     End Enum
 
     ''' <summary>
+    ''' ModelloMisuraOffline.Tipo of the offline measures that are not logged values: the same
+    ''' numbers as MeasureOffline.MEASUREOFFLINE_SPECIAL_TYPES (0 to 3 are a logged value and its
+    ''' average, maximum and minimum).
+    ''' </summary>
+    Public Enum MODELLO_MISURA_TIPO_CARICAMENTO_OFFLINE
+        FORME_D_ONDA = MeasureOffline.MEASUREOFFLINE_SPECIAL_TYPES.WAVEFORM_MEASURES
+        DATALOG_INTEGRATO = MeasureOffline.MEASUREOFFLINE_SPECIAL_TYPES.BUILTIN_DATALOG_MEASURES
+    End Enum
+
+    ''' <summary>
     ''' Each member name carries a code prefix and a Windows code page number.
     ''' NO_INFO_AVAILABLE_ON_DEVICE is zero, so an unset Byte maps to it.
     ''' </summary>

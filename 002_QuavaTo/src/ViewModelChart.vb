@@ -88,14 +88,14 @@ Public Class ViewModelChart
 #End Region ' "Commands"
 
     Public Sub New()
-        MyBase.New("ViewModelChart", InteractionLayer.getResource("1060"))
+        MyBase.New("ViewModelChart", Application.InteractionLayer.getResource("1060"))
         Try
             ' loadChart must run first, because loadChartMeasures and loadMeasures both read
             ' _chart.
             loadChart()
             loadChartMeasures()
             loadMeasures()
-            Me._devices = InteractionLayer.Devices
+            Me._devices = Application.InteractionLayer.Devices
             Me._chartCancel = New DelegateCommand(AddressOf ChartCancel_Execute, AddressOf ChartCancel_CanExecute)
             Me._chartSave = New DelegateCommand(AddressOf ChartSave_Execute, AddressOf ChartSave_CanExecute)
             Me._measureAdd = New DelegateCommand(AddressOf MeasureAdd_Execute, AddressOf MeasureAdd_CanExecute)
@@ -113,7 +113,7 @@ Public Class ViewModelChart
     End Function
 
     Public Sub ChartCancel_Execute()
-        InteractionLayer.closeWindows(GetType(ViewChart))
+        Application.InteractionLayer.closeWindows(GetType(ViewChart))
     End Sub
 
     Public Function ChartSave_CanExecute(sender As Object) As Boolean
@@ -128,7 +128,7 @@ Public Class ViewModelChart
             Try
                 ' Nothing is saved or closed unless the user answers Yes. On No the window stays
                 ' open with its edits.
-                If System.Windows.MessageBox.Show(InteractionLayer.getResource("207"), InteractionLayer.ApplicationTitle,
+                If System.Windows.MessageBox.Show(Application.InteractionLayer.getResource("207"), Application.InteractionLayer.ApplicationTitle,
                                                     MessageBoxButton.YesNo, MessageBoxImage.Question) = MessageBoxResult.Yes Then
                     ' The returned id is stored back on the chart before the measures are written,
                     ' because the delete and insert below use Chart.IdGrafico, and a new chart
@@ -141,7 +141,7 @@ Public Class ViewModelChart
                     Model.deleteGraficoMisura(Me.Chart.IdGrafico) 'delete graficomisura
                     Model.insertGraficoMisura(Me.Chart.IdGrafico, Me.ChartMeasures) 'insert graficomisura
 
-                    InteractionLayer.closeWindows(GetType(ViewChart))
+                    Application.InteractionLayer.closeWindows(GetType(ViewChart))
                 End If
             Catch ex As Exception
                 _log.Error($"{Utility.whoIAm(System.Reflection.MethodBase.GetCurrentMethod())} {ex.Message}{vbCrLf}{ex.StackTrace}")
@@ -239,8 +239,8 @@ Public Class ViewModelChart
                                                                                     New Dictionary(Of ValidationItemSingleValue.eExtraParam, Object) From {
                                                                                             {ValidationItemSingleValue.eExtraParam.MIN_VALUE, min},
                                                                                             {ValidationItemSingleValue.eExtraParam.MAX_VALUE, max}},
-                                                                                    String.Format(InteractionLayer.getResource("1078"), min, max), InteractionLayer.getResource("186")),
-                                                New ValidationItemSingleValue(Me.Chart.IdDispositivo, ValidationItemSingleValue.eValidationType.NOT_ZERO, Nothing, InteractionLayer.getResource("1081"), InteractionLayer.getResource("159"))
+                                                                                    String.Format(Application.InteractionLayer.getResource("1078"), min, max), Application.InteractionLayer.getResource("186")),
+                                                New ValidationItemSingleValue(Me.Chart.IdDispositivo, ValidationItemSingleValue.eValidationType.NOT_ZERO, Nothing, Application.InteractionLayer.getResource("1081"), Application.InteractionLayer.getResource("159"))
             })
             retVal = _validation.validationResult
             errorMessage = _validation.errorMessage

@@ -317,7 +317,7 @@ Public Class ViewModelDevice
             ' non-zero channel rule applies.
             If currentChannel IsNot Nothing AndAlso currentChannel.Type <> QuavaTo.Channel.CHANNEL_TYPE.CX01 AndAlso currentChannel.Type <> QuavaTo.Channel.CHANNEL_TYPE.CX02 Then
                 'add the validation to have at least a valid address for device (x) if the chosen channel is a udp
-                validationHandler.validationItems.Add(New ValidationItemSingleValue(Device.Nodo, ValidationItemSingleValue.eValidationType.NODE_MODBUS, Nothing, Application.InteractionLayer.getResource("1082"), Application.InteractionLayer.getResource("215")))
+                validationHandler.validationItems = validationHandler.validationItems.Append(New ValidationItemSingleValue(Device.Nodo, ValidationItemSingleValue.eValidationType.NODE_MODBUS, Nothing, Application.InteractionLayer.getResource("1082"), Application.InteractionLayer.getResource("215"))).ToArray()
 
             End If
 

@@ -55,7 +55,7 @@ Public Class ViewModelWaveform
                 Me.IsBusy = True
                 Dim misureOffline As ObservableCollection(Of MeasureOffline) = Nothing
                 Dim itemToInvoke As QueueItem
-                misureOffline = Model.selectMisureOfflineByTipo(_device.IdDispositivo, Configuration.TIPO_MEMORIA_STRUMENTO.ONDE, _user.Culture)
+                misureOffline = Model.selectMisureOfflineByTipo(_device.IdDispositivo, Constants.MODELLO_MISURA_TIPO_CARICAMENTO_OFFLINE.FORME_D_ONDA, _user.Culture)
                 itemToInvoke = New QueueItem(QueueItem.ITEM_TYPE.LOG_OFFLINE_READ_BASE_ADDRESS_WAVEFORM)
                 itemToInvoke.MeasuresOffline = misureOffline
                 If itemToInvoke IsNot Nothing Then
@@ -171,7 +171,7 @@ Public Class ViewModelWaveform
                 Me.IsBusy = True
                 Dim misureOffline As ObservableCollection(Of MeasureOffline) = Nothing
                 Dim itemToInvoke As QueueItem
-                misureOffline = Model.selectMisureOfflineByTipo(_device.IdDispositivo, Configuration.TIPO_MEMORIA_STRUMENTO.ONDE, _user.Culture)
+                misureOffline = Model.selectMisureOfflineByTipo(_device.IdDispositivo, Constants.MODELLO_MISURA_TIPO_CARICAMENTO_OFFLINE.FORME_D_ONDA, _user.Culture)
                 itemToInvoke = New QueueItem(QueueItem.ITEM_TYPE.LOG_OFFLINE_READ_BASE_ADDRESS_WAVEFORM)
                 'number Ond
                 itemToInvoke.NumWaveFormToRead = 255
@@ -307,7 +307,7 @@ Public Class ViewModelWaveform
                 .MarkerSize = 3,
                 .MinimumSegmentLength = 2,
                 .MarkerStroke = OxyColor.FromAColor(0, OxyColors.Black),
-                .Smooth = False
+                .InterpolationAlgorithm = Nothing
             }
             series.Points.AddRange(points)
             plotModel.Series.Add(series)
