@@ -74,7 +74,7 @@ Public Class ValidationItemSingleValue
     ''' </summary>
     Private _validationResult As Boolean?
 
-    Public ReadOnly Property validationResult() As Boolean
+    Public ReadOnly Property validationResult() As Boolean Implements IValidationItem.validationResult
         Get
             If Not _validationResult.HasValue Then
                 _validationResult = validate()

@@ -510,14 +510,14 @@ Partial Public Class ViewModelTrend
 
             ' Each command pairs an Execute handler with a CanExecute check. The Start/Stop/Save
             ' flags above are set before these are created.
-            _deviceSelect = New DelegateCommand(AddressOf DeviceSelectExecute, AddressOf DeviceSelectCanExecute)
-            _startPlot = New DelegateCommand(AddressOf StartPlotExecute, AddressOf StartPlotCanExecute)
-            _stopPlot = New DelegateCommand(AddressOf StopPlotExecute, AddressOf StopPlotCanExecute)
-            _saveGraph = New DelegateCommand(AddressOf SaveGraphExecute, AddressOf SaveGraphCanExecute)
-            _resetYAxe = New DelegateCommand(AddressOf ResetYAxeExecute, AddressOf ResetYAxeCanExecute)
-            _exportGraphDataToXls = New DelegateCommand(AddressOf ExportGraphDataToXlsExecute, AddressOf ExportGraphDataToXlsCanExecute)
-            _saveChartsData = New DelegateCommand(AddressOf SaveChartsDataExecute, AddressOf SaveChartsDataCanExecute)
-            _loadChartsData = New DelegateCommand(AddressOf LoadChartsDataExecute, AddressOf LoadChartsDataCanExecute)
+            _deviceSelect = New DelegateCommand(AddressOf DeviceSelect_Execute, AddressOf DeviceSelect_CanExecute)
+            _startPlot = New DelegateCommand(AddressOf StartPlot_Execute, AddressOf StartPlot_CanExecute)
+            _stopPlot = New DelegateCommand(AddressOf StopPlot_Execute, AddressOf StopPlot_CanExecute)
+            _saveGraph = New DelegateCommand(AddressOf SaveGraph_Execute, AddressOf SaveGraph_CanExecute)
+            _resetYAxe = New DelegateCommand(AddressOf ResetYAxe_Execute, AddressOf ResetYAxe_CanExecute)
+            _exportGraphDataToXls = New DelegateCommand(AddressOf ExportGraphDataToXls_Execute, AddressOf ExportGraphDataToXls_CanExecute)
+            _saveChartsData = New DelegateCommand(AddressOf SaveChartsData_Execute, AddressOf SaveChartsData_CanExecute)
+            _loadChartsData = New DelegateCommand(AddressOf LoadChartsData_Execute, AddressOf LoadChartsData_CanExecute)
 
         Catch ex1 As Exception
             ' Logs the calling method name, message and stack trace. The exception is not

@@ -311,7 +311,7 @@ Partial Public Class ViewModelTrend
                             seriesLoaded.MarkerType = MarkerType.None
                             seriesLoaded.CanTrackerInterpolatePoints = False
                             seriesLoaded.Title = axisLabel
-                            seriesLoaded.Smooth = False
+                            seriesLoaded.InterpolationAlgorithm = Nothing
                             seriesLoaded.IsVisible = True
                             If savedTrendSettingContainer IsNot Nothing AndAlso savedTrendSettingContainer.SettingList.Count > 0 Then
                                 ' serieIndex is 1 after the header and grows by one per series, so

@@ -280,7 +280,7 @@ Partial Public Class ViewModelTrend
                             mColor = HexColorToMediaColor(CType(shownMeasure.Tag, TrendGraphSettings).LineSerieColor)
                         End If
 
-                        Dim lineSerie = New LineSeries() With {.Tag = shownMeasure.IdMisura, .YAxisKey = keyAxis, .StrokeThickness = 3, .MarkerSize = 3, .MinimumSegmentLength = 2, .MarkerStroke = OxyPlot.OxyColor.FromAColor(0, OxyPlot.OxyColors.Black), .Color = OxyPlot.OxyColor.FromRgb(mColor.R, mColor.G, mColor.B), .MarkerType = OxyPlot.MarkerType.None, .CanTrackerInterpolatePoints = False, .Title = shownMeasure.DescrizioneBreve, .Smooth = False, .IsVisible = CType(shownMeasure.Tag, TrendGraphSettings).IsLineVisible}
+                        Dim lineSerie = New LineSeries() With {.Tag = shownMeasure.IdMisura, .YAxisKey = keyAxis, .StrokeThickness = 3, .MarkerSize = 3, .MinimumSegmentLength = 2, .MarkerStroke = OxyPlot.OxyColor.FromAColor(0, OxyPlot.OxyColors.Black), .Color = OxyPlot.OxyColor.FromRgb(mColor.R, mColor.G, mColor.B), .MarkerType = OxyPlot.MarkerType.None, .CanTrackerInterpolatePoints = False, .Title = shownMeasure.DescrizioneBreve, .InterpolationAlgorithm = Nothing, .IsVisible = CType(shownMeasure.Tag, TrendGraphSettings).IsLineVisible}
 
                         PlotModel.Series.Add(lineSerie)
                     End If

@@ -176,7 +176,7 @@ Partial Public Class ViewModelTrend
             Dim measuresAnnot As New List(Of Annotations.Annotation)
             ' The matches are copied to a list first, because removing items while enumerating
             ' PlotModel.Annotations would throw.
-            measuresAnnot = PlotModel.Annotations.Where(Function(pm) Tag_Equals(pm.Tag, idMeasure)).ToList()
+            measuresAnnot = PlotModel.Annotations.Where(Function(pm) Equals(pm.Tag, idMeasure)).ToList()
             For Each _series As Annotations.Annotation In measuresAnnot
                 PlotModel.Annotations.Remove(_series)
             Next
@@ -188,12 +188,12 @@ Partial Public Class ViewModelTrend
     Private Sub UpdateSaveMeasureSettings(index As Integer, uM As String, measure As Measure, graphSetting As TrendGraphSettings)
         Try
             If Device.TrendMeasureSettingsList Is Nothing Then Device.TrendMeasureSettingsList = New List(Of TrendMeasureSettings)
-            ' There is at most one settings entry per AxesIndex. An existing entry is updated in
+            ' There is at most one settings entry per Index. An existing entry is updated in
             ' place, and it takes its settings from measure.Tag rather than from graphSetting.
-            If Device.TrendMeasureSettingsList.Any(Function(tmsl) tmsl.AxesIndex = index) Then
-                Device.TrendMeasureSettingsList.First(Function(tmsl) tmsl.AxesIndex = index).UnitOfMeasure = uM
-                Device.TrendMeasureSettingsList.First(Function(tmsl) tmsl.AxesIndex = index).IdMeasure = measure.IdMisura
-                Device.TrendMeasureSettingsList.First(Function(tmsl) tmsl.AxesIndex = index).MeasureSettings = measure.Tag
+            If Device.TrendMeasureSettingsList.Any(Function(tmsl) tmsl.Index = index) Then
+                Device.TrendMeasureSettingsList.First(Function(tmsl) tmsl.Index = index).UnitOfMeasure = uM
+                Device.TrendMeasureSettingsList.First(Function(tmsl) tmsl.Index = index).IdMeasure = measure.IdMisura
+                Device.TrendMeasureSettingsList.First(Function(tmsl) tmsl.Index = index).MeasureSettings = measure.Tag
             Else
                 Device.TrendMeasureSettingsList.Add(New TrendMeasureSettings(index, uM, measure.IdMisura, graphSetting))
             End If
@@ -330,7 +330,7 @@ Partial Public Class ViewModelTrend
         Try
             ' If no settings exist for the index, the resulting null access is caught and black is
             ' returned.
-            Return HexColorToMediaColor(settList.FirstOrDefault(Function(tmsl) tmsl.AxesIndex = index).MeasureSettings.LineSerieColor)
+            Return HexColorToMediaColor(settList.FirstOrDefault(Function(tmsl) tmsl.Index = index).MeasureSettings.LineSerieColor)
         Catch ex As Exception
             _log.Error($"{Utility.whoIAm(MethodBase.GetCurrentMethod)} {ex.Message}{vbCrLf}{ex.StackTrace}")
             Return Colors.Black
