@@ -7,6 +7,76 @@ Imports Common
 Partial Public Class BaseViewModel
     Implements System.ComponentModel.INotifyPropertyChanged
 
+#Region "Constructor"
+    ''' <summary>
+    ''' viewName is the internal name that createQueues and connect compare ("ViewModelHome"), title
+    ''' the text shown for the view (ViewName). The session state that manageDisconnect hands to
+    ''' Application.InteractionLayer is read back here, so every new view model starts from it; the
+    ''' channel thread must already run, because createQueues attaches this view model's queues to it.
+    ''' </summary>
+    Public Sub New(viewName As String, title As String)
+        _log = log4net.LogManager.GetLogger(MethodBase.GetCurrentMethod().DeclaringType)
+        Try
+            _internalViewName = viewName
+            _viewName = title
+
+            _channelClass = Application.InteractionLayer.ChannelClass
+            _serialPort = Application.InteractionLayer.SerialPort
+            _socket = Application.InteractionLayer.Socket
+            _hidDevice = Application.InteractionLayer.HIDDevice
+            loadUser()
+            loadChannel()
+            loadDevice()
+            ' As in the Device setter, only a stored device has a project folder.
+            If _device IsNot Nothing AndAlso _device.IdDispositivo > 0 Then
+                loadProjectFolder()
+                loadUserDefaultSaveFolder()
+            End If
+            _deviceLanguages = Application.InteractionLayer.DeviceLanguages
+            _fileSelectorList = Application.InteractionLayer.FilesSelectorList
+            _dataLog = Application.InteractionLayer.DataLog
+            _measuresOffline = Application.InteractionLayer.MeasuresOffline
+            createQueues()
+            setConnectLabel()
+
+            _menuHome = New DelegateCommand(AddressOf MenuHome_Execute, AddressOf Menu_CanExecute)
+            _menuAlarmView = New DelegateCommand(AddressOf MenuAlarmView_Execute, AddressOf Menu_CanExecute)
+            _menuChannelNew = New DelegateCommand(AddressOf MenuChannelNew_Execute, AddressOf Menu_CanExecute)
+            _menuChannelView = New DelegateCommand(AddressOf MenuChannelView_Execute, AddressOf Menu_CanExecute)
+            _menuChartNew = New DelegateCommand(AddressOf MenuChartNew_Execute, AddressOf Menu_CanExecute)
+            _menuChartView = New DelegateCommand(AddressOf MenuChartView_Execute, AddressOf Menu_CanExecute)
+            _menuCommandView = New DelegateCommand(AddressOf MenuCommandView_Execute, AddressOf Menu_CanExecute)
+            _menuDeviceNew = New DelegateCommand(AddressOf MenuDeviceNew_Execute, AddressOf Menu_CanExecute)
+            _menuDeviceView = New DelegateCommand(AddressOf MenuDeviceView_Execute, AddressOf Menu_CanExecute)
+            _menuEventView = New DelegateCommand(AddressOf MenuEventView_Execute, AddressOf Menu_CanExecute)
+            _menuLogView = New DelegateCommand(AddressOf MenuLogView_Execute, AddressOf Menu_CanExecute)
+            _menuPageView = New DelegateCommand(AddressOf MenuPageView_Execute, AddressOf Menu_CanExecute)
+            _menuTrendView = New DelegateCommand(AddressOf MenuTrendView_Execute, AddressOf Menu_CanExecute)
+            _menuParameterView = New DelegateCommand(AddressOf MenuParameterView_Execute, AddressOf Menu_CanExecute)
+            _menuUtilityUser = New DelegateCommand(AddressOf MenuUtilityUser_Execute, AddressOf Menu_CanExecute)
+            _menuUtilityDriver = New DelegateCommand(AddressOf MenuUtilityDriver_Execute, AddressOf Menu_CanExecute)
+            _menuUtilityCulture = New DelegateCommand(AddressOf MenuUtilityCulture_Execute, AddressOf Menu_CanExecute)
+            _cancel = New DelegateCommand(AddressOf Cancel_Execute, AddressOf Cancel_CanExecute)
+            _setUserLevelPassword = New DelegateCommand(AddressOf SetUserLevelPassword_Execute, AddressOf SetUserLevelPassword_CanExecute)
+            _reconnect = New DelegateCommand(AddressOf Reconnect_Execute, AddressOf Reconnect_CanExecute)
+            _addFile = New DelegateCommand(AddressOf AddFile_Execute, AddressOf FileSelector_CanExecute)
+            _addAllFiles = New DelegateCommand(AddressOf AddAllFiles_Execute, AddressOf FileSelector_CanExecute)
+            _removeFile = New DelegateCommand(AddressOf RemoveFile_Execute, AddressOf FileSelector_CanExecute)
+            _removeAllFiles = New DelegateCommand(AddressOf RemoveAllFiles_Execute, AddressOf FileSelector_CanExecute)
+            _cancelFileSelector = New DelegateCommand(AddressOf CancelFileSelector_Execute, AddressOf FileSelector_CanExecute)
+            _oKFileSelector = New DelegateCommand(AddressOf OKFileSelector_Execute, AddressOf FileSelector_CanExecute)
+        Catch ex As Exception
+            _log.Error(String.Format("{0} {1}{2}{3}", Utility.whoIAm(MethodBase.GetCurrentMethod()), ex.Message, vbCrLf, ex.StackTrace))
+        End Try
+    End Sub
+
+    Public Event PropertyChanged As System.ComponentModel.PropertyChangedEventHandler Implements System.ComponentModel.INotifyPropertyChanged.PropertyChanged
+
+    Protected Sub RaisePropertyChanged(ByVal propertyName As String)
+        RaiseEvent PropertyChanged(Me, New System.ComponentModel.PropertyChangedEventArgs(propertyName))
+    End Sub
+#End Region
+
 #Region "Properties"
     'Log
     Protected _log As log4net.ILog
@@ -1157,7 +1227,7 @@ Partial Public Class BaseViewModel
     ''' old instance to the new one, and assigning Nothing detaches them.
     ''' </summary>
     Protected WithEvents _channelClass As ChannelClass
-    Protected _t As Threading.Thread
+    Protected _t As System.Threading.Thread
     Protected _serialPort As IO.Ports.SerialPort
     Protected _socket As Net.Sockets.Socket
     Protected _hidDevice As HidLibrary.HidDevice
@@ -1177,5 +1247,234 @@ Partial Public Class BaseViewModel
     Protected _user As User
     Private _validationErrorMessage As String
     Protected _waveforms As WaveForms
+
+#Region "Menu commands"
+    ''' <summary>
+    ''' Every menu entry is always enabled; openWindow itself sends a request that needs a device to
+    ''' the device list while none is selected.
+    ''' </summary>
+    Public Function Menu_CanExecute() As Boolean
+        Return True
+    End Function
+
+    Public Sub MenuHome_Execute()
+        Application.InteractionLayer.openWindow(GetType(ViewHome))
+    End Sub
+
+    Public Sub MenuAlarmView_Execute()
+        Application.InteractionLayer.openWindow(GetType(ViewAlarm))
+    End Sub
+
+    ''' <summary>
+    ''' As ViewModelChannels.ChannelNew: the editor starts from an empty channel and no device.
+    ''' </summary>
+    Public Sub MenuChannelNew_Execute()
+        Channel = Nothing
+        Device = Nothing
+        Application.InteractionLayer.Channel = _channel
+        Application.InteractionLayer.Device = _device
+        Application.InteractionLayer.openWindow(GetType(ViewChannel))
+    End Sub
+
+    Public Sub MenuChannelView_Execute()
+        Application.InteractionLayer.openWindow(GetType(ViewChannels))
+    End Sub
+
+    ''' <summary>
+    ''' As ViewModelCharts.ChartNew: no chart is left selected for the editor.
+    ''' </summary>
+    Public Sub MenuChartNew_Execute()
+        Application.InteractionLayer.Chart = Nothing
+        Application.InteractionLayer.openWindow(GetType(ViewChart))
+    End Sub
+
+    Public Sub MenuChartView_Execute()
+        Application.InteractionLayer.openWindow(GetType(ViewCharts))
+    End Sub
+
+    Public Sub MenuCommandView_Execute()
+        Application.InteractionLayer.openWindow(GetType(ViewCommand))
+    End Sub
+
+    ''' <summary>
+    ''' As ViewModelDevices.DeviceNew: the editor starts with no device, channel or copy.
+    ''' </summary>
+    Public Sub MenuDeviceNew_Execute()
+        Application.InteractionLayer.CurrentTmpDevice = Nothing
+        Application.InteractionLayer.Channel = Nothing
+        Application.InteractionLayer.Device = Nothing
+        Application.InteractionLayer.openWindow(GetType(ViewDevice))
+    End Sub
+
+    Public Sub MenuDeviceView_Execute()
+        Application.InteractionLayer.openWindow(GetType(ViewDevices))
+    End Sub
+
+    Public Sub MenuEventView_Execute()
+        Application.InteractionLayer.openWindow(GetType(ViewEvent))
+    End Sub
+
+    Public Sub MenuLogView_Execute()
+        Application.InteractionLayer.openWindow(GetType(ViewLog))
+    End Sub
+
+    Public Sub MenuPageView_Execute()
+        Application.InteractionLayer.openWindow(GetType(ViewPage))
+    End Sub
+
+    Public Sub MenuTrendView_Execute()
+        Application.InteractionLayer.openWindow(GetType(ViewTrend))
+    End Sub
+
+    Public Sub MenuParameterView_Execute()
+        Application.InteractionLayer.openWindow(GetType(ViewParameter))
+    End Sub
+
+    Public Sub MenuUtilityUser_Execute()
+        openBehindUserPassword(GetType(ViewUser))
+    End Sub
+
+    Public Sub MenuUtilityDriver_Execute()
+        openBehindUserPassword(GetType(ViewDriver))
+    End Sub
+
+    Public Sub MenuUtilityCulture_Execute()
+        openBehindUserPassword(GetType(ViewCulture))
+    End Sub
+
+    ''' <summary>
+    ''' An authenticated user goes straight to the utility. Otherwise the user password is asked,
+    ''' and ViewModelUserPassword opens LastRequestedView (the window's type name) once it matches.
+    ''' </summary>
+    Private Sub openBehindUserPassword(viewType As Type)
+        Try
+            If _user IsNot Nothing AndAlso _user.IsAuthenticated Then
+                Application.InteractionLayer.openWindow(viewType)
+            Else
+                Application.InteractionLayer.LastPasswordLevel = Common.Constants.PASSWORD_LEVEL.USER
+                Application.InteractionLayer.LastRequestedView = viewType.Name
+                Application.InteractionLayer.openWindow(GetType(ViewUserPassword))
+            End If
+        Catch ex As Exception
+            _log.Error(String.Format("{0} {1}{2}{3}", Utility.whoIAm(MethodBase.GetCurrentMethod()), ex.Message, vbCrLf, ex.StackTrace))
+        End Try
+    End Sub
+#End Region
+
+#Region "Password, cancel and reconnect commands"
+    Public Function SetUserLevelPassword_CanExecute() As Boolean
+        Return True
+    End Function
+
+    ''' <summary>
+    ''' With the level undefined, the password window accepts the device's advanced or user password
+    ''' or the application user's one, and sets the level that the password matched.
+    ''' </summary>
+    Public Sub SetUserLevelPassword_Execute()
+        Application.InteractionLayer.LastPasswordLevel = Common.Constants.PASSWORD_LEVEL.PASSWORD_LEVEL_UNDEFINED
+        Application.InteractionLayer.openWindow(GetType(ViewUserPassword))
+    End Sub
+
+    Public Function Cancel_CanExecute() As Boolean
+        Return True
+    End Function
+
+    ''' <summary>
+    ''' Closes the window this view model is the data context of (the dialogs that wire their
+    ''' cancel button to it: ViewLogConfiguration, ViewLanguageSelector).
+    ''' </summary>
+    Public Sub Cancel_Execute()
+        Try
+            For Each w As Window In Application.Current.Windows
+                If w.DataContext Is Me Then
+                    Application.InteractionLayer.closeWindows(w.GetType())
+                    Exit For
+                End If
+            Next
+        Catch ex As Exception
+            _log.Error(String.Format("{0} {1}{2}{3}", Utility.whoIAm(MethodBase.GetCurrentMethod()), ex.Message, vbCrLf, ex.StackTrace))
+        End Try
+    End Sub
+
+    Public Function Reconnect_CanExecute() As Boolean
+        Return True
+    End Function
+
+    ''' <summary>
+    ''' Disconnects an open channel; otherwise connects again and checks the device with a
+    ''' keep-alive, whose answer sets the status that ConnectLabel shows.
+    ''' </summary>
+    Public Sub Reconnect_Execute()
+        Try
+            If _device.IsChannelOpen Then
+                disconnect(False)
+            Else
+                connect(ChannelClass.CX01_CONNECTION_SETTING.DEFAULT_CONNECTION, True)
+                _requestQueue.enqueue(New QueueItem(QueueItem.ITEM_TYPE.KEEP_ALIVE))
+            End If
+        Catch ex As Exception
+            _log.Error(String.Format("{0} {1}{2}{3}", Utility.whoIAm(MethodBase.GetCurrentMethod()), ex.Message, vbCrLf, ex.StackTrace))
+        End Try
+    End Sub
+#End Region
+
+#Region "Files selector commands"
+    ''' <summary>
+    ''' The lists are FileSelectorList's: a file of AvailableFiles is added to SelectedFiles once
+    ''' (matched by name) and removed from there; OK is enabled while something is selected.
+    ''' </summary>
+    Public Function FileSelector_CanExecute() As Boolean
+        Return True
+    End Function
+
+    Public Sub AddFile_Execute()
+        Try
+            If FileObjAvailableSelectedItem Is Nothing Then Exit Sub
+            addSelectedFile(FileObjAvailableSelectedItem)
+        Catch ex As Exception
+            _log.Error(String.Format("{0} {1}{2}{3}", Utility.whoIAm(MethodBase.GetCurrentMethod()), ex.Message, vbCrLf, ex.StackTrace))
+        End Try
+    End Sub
+
+    Public Sub AddAllFiles_Execute()
+        Try
+            For Each f As FileClass In FileSelectorList.AvailableFiles
+                addSelectedFile(f)
+            Next
+        Catch ex As Exception
+            _log.Error(String.Format("{0} {1}{2}{3}", Utility.whoIAm(MethodBase.GetCurrentMethod()), ex.Message, vbCrLf, ex.StackTrace))
+        End Try
+    End Sub
+
+    Public Sub RemoveFile_Execute()
+        Try
+            If FileObjSelectedSelectedItem Is Nothing Then Exit Sub
+            FileSelectorList.SelectedFiles.Remove(FileObjSelectedSelectedItem)
+            FileSelectorList.IsButtonOkEnabled = FileSelectorList.SelectedFiles.Count > 0
+        Catch ex As Exception
+            _log.Error(String.Format("{0} {1}{2}{3}", Utility.whoIAm(MethodBase.GetCurrentMethod()), ex.Message, vbCrLf, ex.StackTrace))
+        End Try
+    End Sub
+
+    Public Sub RemoveAllFiles_Execute()
+        Try
+            FileSelectorList.SelectedFiles.Clear()
+            FileSelectorList.IsButtonOkEnabled = False
+        Catch ex As Exception
+            _log.Error(String.Format("{0} {1}{2}{3}", Utility.whoIAm(MethodBase.GetCurrentMethod()), ex.Message, vbCrLf, ex.StackTrace))
+        End Try
+    End Sub
+
+    Public Sub CancelFileSelector_Execute()
+        Application.InteractionLayer.closeWindows(GetType(FileSelectorControl))
+    End Sub
+
+    Private Sub addSelectedFile(file As FileClass)
+        If Not FileSelectorList.SelectedFiles.Any(Function(x) x.Name = file.Name) Then
+            FileSelectorList.SelectedFiles.Add(file)
+        End If
+        FileSelectorList.IsButtonOkEnabled = True
+    End Sub
+#End Region
 
 End Class

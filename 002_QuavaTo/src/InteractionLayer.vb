@@ -329,6 +329,15 @@ Public Class InteractionLayer
 
     Public Property Settings As Dictionary(Of Int32, Setting)
 
+    ''' <summary>
+    ''' The shared instance, for XAML that reaches it through x:Static (ViewMessageBox.xaml).
+    ''' </summary>
+    Public Shared ReadOnly Property Instance As InteractionLayer
+        Get
+            Return Application.InteractionLayer
+        End Get
+    End Property
+
     Public Property LangCodePage As UInt32
         Get
             Return _langCodePage

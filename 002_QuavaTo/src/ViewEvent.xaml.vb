@@ -19,14 +19,14 @@ Public Class ViewEvent
             _viewModel = New ViewModelEvent
             Me.DataContext = _viewModel
 
-            DataGridEvents.Columns(0).Header = InteractionLayer.getResource("431")
+            DataGridEvents.Columns(0).Header = Application.InteractionLayer.getResource("431")
 
-            LabelDevice.Content = InteractionLayer.getResource("159")
-            ButtonDownloadTxt.Content = InteractionLayer.getResource("958")
-            ButtonDownloadXls.Content = InteractionLayer.getResource("959")
-            ButtonDelete.Content = InteractionLayer.getResource("831")
+            LabelDevice.Content = Application.InteractionLayer.getResource("159")
+            ButtonDownloadTxt.Content = Application.InteractionLayer.getResource("958")
+            ButtonDownloadXls.Content = Application.InteractionLayer.getResource("959")
+            ButtonDelete.Content = Application.InteractionLayer.getResource("831")
 
-            BusyIndicator.BusyContent = InteractionLayer.getResource("189")
+            BusyIndicator.BusyContent = Application.InteractionLayer.getResource("189")
         Catch ex As Exception
             _log.Error($"{Utility.whoIAm(System.Reflection.MethodBase.GetCurrentMethod())} {ex.Message}{vbCrLf}{ex.StackTrace}")
         End Try

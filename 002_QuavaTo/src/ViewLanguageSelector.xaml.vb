@@ -4,7 +4,6 @@ Imports System.Reflection
 Imports System.Windows
 Imports Common
 Imports Common.Utility
-Imports Application.InteractionLayer
 
 ''' <summary>
 ''' Dialog where languages move from the available list to the selected list.
@@ -32,11 +31,11 @@ Public Class ViewLanguageSelector
         Try
             _viewModel = New ViewModelLanguageSelector
             Me.DataContext = _viewModel
-            LabelTitle.Content = getResource("20100")
-            ButtonAdd.Content = getResource("236")
-            ButtonRemove.Content = getResource("237")
-            ButtonCancel.Content = getResource("782")
-            ButtonOk.Content = getResource("192")
+            LabelTitle.Content = Application.InteractionLayer.getResource("20100")
+            ButtonAdd.Content = Application.InteractionLayer.getResource("236")
+            ButtonRemove.Content = Application.InteractionLayer.getResource("237")
+            ButtonCancel.Content = Application.InteractionLayer.getResource("782")
+            ButtonOk.Content = Application.InteractionLayer.getResource("192")
 
         Catch ex As Exception
             _log.Error(String.Format("{0} {1}{2}{3}", whoIAm(MethodBase.GetCurrentMethod), ex.Message, vbCrLf, ex.StackTrace))
@@ -89,7 +88,7 @@ Public Class ViewModelLanguageSelector
     End Property
 
     Public Sub New()
-        MyBase.New("ViewModelLanguageSelector", getResource("20100"))
+        MyBase.New("ViewModelLanguageSelector", Application.InteractionLayer.getResource("20100"))
         Try
             _add = New DelegateCommand(AddressOf Add_Execute, AddressOf Add_CanExecute)
             _remove = New DelegateCommand(AddressOf Remove_Execute, AddressOf Remove_CanExecute)
@@ -134,7 +133,7 @@ Public Class ViewModelLanguageSelector
 
                 Else
                     ' il font code supera i font code massimi...non aggiungere e avvisare l'utente
-                    MessageBox.Show(getResource("20103"), ApplicationTitle, MessageBoxButton.OK, MessageBoxImage.Error)
+                    MessageBox.Show(Application.InteractionLayer.getResource("20103"), Application.InteractionLayer.ApplicationTitle, MessageBoxButton.OK, MessageBoxImage.Error)
                 End If
 
             End If
@@ -190,7 +189,7 @@ Public Class ViewModelLanguageSelector
             ' fewer or more, the user is warned and the window stays open.
             If DeviceLanguages.SelectedLanguages.Count <> DeviceLanguages.MaxDeviceLanguages Then
                 ' se il numero delle selezionate non corrisponde alle massime consentite...avvisare
-                MessageBox.Show(String.Format(getResource("20101"), DeviceLanguages.MaxDeviceLanguages), ApplicationTitle, MessageBoxButton.OK, MessageBoxImage.Error)
+                MessageBox.Show(String.Format(Application.InteractionLayer.getResource("20101"), DeviceLanguages.MaxDeviceLanguages), Application.InteractionLayer.ApplicationTitle, MessageBoxButton.OK, MessageBoxImage.Error)
                 Exit Sub
             End If
             _log.Info(String.Format("Selected Languages: {0}", DeviceLanguages.ToString))
@@ -198,7 +197,7 @@ Public Class ViewModelLanguageSelector
             ' Translations load before the window closes, so if loading throws, the error is
             ' logged and the dialog stays open.
             DeviceLanguages.loadMeasureToDatagrid()
-            closeWindows(GetType(ViewLanguageSelector))
+            Application.InteractionLayer.closeWindows(GetType(ViewLanguageSelector))
 
         Catch ex As Exception
             _log.Error(String.Format("{0} {1}{2}{3}", whoIAm(MethodBase.GetCurrentMethod), ex.Message, vbCrLf, ex.StackTrace))

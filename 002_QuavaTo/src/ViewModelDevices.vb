@@ -13,13 +13,13 @@ Public Class ViewModelDevices
 
 #Region "Construction and Initialization"
     Public Sub New()
-        MyBase.New("ViewModelDevices", InteractionLayer.getResource("1066"))
+        MyBase.New("ViewModelDevices", Application.InteractionLayer.getResource("1066"))
         Try
-            _devices = InteractionLayer.Devices
+            _devices = Application.InteractionLayer.Devices
 
             'Recupera l'ultimo dispositivo visualizzato
-            If Device.IdDispositivo = 0 AndAlso InteractionLayer.LastIdDispositivo <> 0 Then
-                Device = Model.selectDispositivoByIdDispositivo(InteractionLayer.LastIdDispositivo)
+            If Device.IdDispositivo = 0 AndAlso Application.InteractionLayer.LastIdDispositivo <> 0 Then
+                Device = Model.selectDispositivoByIdDispositivo(Application.InteractionLayer.LastIdDispositivo)
             End If
 
             ' The commands are created after the device lookup, inside the same Try. If the lookup
@@ -55,10 +55,10 @@ Public Class ViewModelDevices
     Public Sub DeviceNew_Execute()
         ' A new device clears these three shared values. An edit sets all three before opening the
         ' same ViewDevice window, and that is the only difference between the two paths.
-        InteractionLayer.CurrentTmpDevice = Nothing
-        InteractionLayer.Channel = Nothing
-        InteractionLayer.Device = Nothing
-        InteractionLayer.openWindow(GetType(ViewDevice))
+        Application.InteractionLayer.CurrentTmpDevice = Nothing
+        Application.InteractionLayer.Channel = Nothing
+        Application.InteractionLayer.Device = Nothing
+        Application.InteractionLayer.openWindow(GetType(ViewDevice))
     End Sub
 #End Region
 
@@ -79,7 +79,7 @@ Public Class ViewModelDevices
         id = Nothing
         Try
             If Not _device Is Nothing AndAlso _device.IdDispositivo > 0 Then
-                If MessageBox.Show(InteractionLayer.getResource("207"), InteractionLayer.ApplicationTitle, MessageBoxButton.YesNo, MessageBoxImage.Question) = MessageBoxResult.Yes Then
+                If MessageBox.Show(Application.InteractionLayer.getResource("207"), Application.InteractionLayer.ApplicationTitle, MessageBoxButton.YesNo, MessageBoxImage.Question) = MessageBoxResult.Yes Then
                     ' Delete the data related to this device
                     Model.deleteProjectFilesBYDevice(_device.IdDispositivo)
 
@@ -91,8 +91,8 @@ Public Class ViewModelDevices
                     If id.HasValue Then
                         Device = Model.selectDispositivoByIdDispositivo(id.Value)
                     End If
-                    InteractionLayer.ReloadDevices = True
-                    MessageBox.Show(InteractionLayer.getResource("208"), InteractionLayer.ApplicationTitle, MessageBoxButton.OK, MessageBoxImage.Information)
+                    Application.InteractionLayer.ReloadDevices = True
+                    MessageBox.Show(Application.InteractionLayer.getResource("208"), Application.InteractionLayer.ApplicationTitle, MessageBoxButton.OK, MessageBoxImage.Information)
                 End If
             End If
         Catch ex As Exception
@@ -119,15 +119,15 @@ Public Class ViewModelDevices
 
             ' CurrentTmpDevice gets a copy of the device, while InteractionLayer.Device refers to
             ' _device itself.
-            InteractionLayer.CurrentTmpDevice = _device.Copy
+            Application.InteractionLayer.CurrentTmpDevice = _device.Copy
 
-            InteractionLayer.Device = _device
-            InteractionLayer.Channel = Model.selectCanaleByIdCanale(_device.IdCanale)
+            Application.InteractionLayer.Device = _device
+            Application.InteractionLayer.Channel = Model.selectCanaleByIdCanale(_device.IdCanale)
             loadChannel()
 
             loadDevice()
 
-            InteractionLayer.openWindow(GetType(ViewDevice))
+            Application.InteractionLayer.openWindow(GetType(ViewDevice))
         End If
     End Sub
 #End Region
@@ -152,7 +152,7 @@ Public Class ViewModelDevices
 
             ' A model mismatch disconnects and stops before any password exchange.
             If Not _device.IsModelCorrect Then
-                MessageBox.Show(InteractionLayer.getResource("1096"), InteractionLayer.ApplicationTitle, MessageBoxButton.OK, MessageBoxImage.Warning)
+                MessageBox.Show(Application.InteractionLayer.getResource("1096"), Application.InteractionLayer.ApplicationTitle, MessageBoxButton.OK, MessageBoxImage.Warning)
                 disconnect(False)
                 Exit Sub
             End If
@@ -164,10 +164,10 @@ Public Class ViewModelDevices
                     'apro il canale se richiesto
                     connect(ChannelClass.CX01_CONNECTION_SETTING.DEFAULT_CONNECTION, True)
                     '' PASSWORD CHECKING
-                    While Not InteractionLayer.Device.IsChannelOpen And DateDiff(DateInterval.Second, tempDate, Now) < 3
+                    While Not Application.InteractionLayer.Device.IsChannelOpen And DateDiff(DateInterval.Second, tempDate, Now) < 3
                         Thread.Sleep(500)
                     End While
-                    If InteractionLayer.Device.IsChannelOpen Then
+                    If Application.InteractionLayer.Device.IsChannelOpen Then
                         tempDate = Now()
                         Dim tmQiRequest As New QueueItem(QueueItem.ITEM_TYPE.READ_DEVICE_PASSWORDS_FLASHLOADER)
                         _requestQueue.enqueue(tmQiRequest)
@@ -193,24 +193,24 @@ Public Class ViewModelDevices
             ' password window closes, the flag is checked again, and the project opens only if
             ' authentication succeeded.
             If _device.IsPswAvailable AndAlso _device.PswEnValue = 1 AndAlso Not _device.isPswAdvAuthenticated Then
-                InteractionLayer.LastPasswordLevel = Common.Constants.PASSWORD_LEVEL.LevelAdvanced
-                InteractionLayer.openWindow(GetType(ViewUserPassword))
+                Application.InteractionLayer.LastPasswordLevel = Common.Constants.PASSWORD_LEVEL.LevelAdvanced
+                Application.InteractionLayer.openWindow(GetType(ViewUserPassword))
                 If Not _device.isPswAdvAuthenticated Then
                     Exit Sub
                 End If
             ElseIf _device.IsPswAvailable AndAlso _device.PswEnValue = 1 AndAlso _device.PswUser IsNot Nothing AndAlso _device.PswUser <> "" AndAlso Not _device.IsPswUserAuthenticated Then
-                InteractionLayer.LastPasswordLevel = Common.Constants.PASSWORD_LEVEL.LevelUser
-                InteractionLayer.openWindow(GetType(ViewUserPassword))
+                Application.InteractionLayer.LastPasswordLevel = Common.Constants.PASSWORD_LEVEL.LevelUser
+                Application.InteractionLayer.openWindow(GetType(ViewUserPassword))
                 If Not _device.IsPswUserAuthenticated Then
                     Exit Sub
                 End If
             ElseIf Not _user.IsAuthenticated Then
-                InteractionLayer.LastRequestedView = "ViewProject"
-                InteractionLayer.openWindow(GetType(ViewUserPassword))
+                Application.InteractionLayer.LastRequestedView = "ViewProject"
+                Application.InteractionLayer.openWindow(GetType(ViewUserPassword))
                 Return
             End If
 
-            InteractionLayer.openWindow(GetType(ViewProject))
+            Application.InteractionLayer.openWindow(GetType(ViewProject))
         Catch ex As Exception
             _log.Error($"{Utility.whoIAm(System.Reflection.MethodBase.GetCurrentMethod())} {ex.Message}{vbCrLf}{ex.StackTrace}")
         End Try
@@ -263,20 +263,20 @@ Public Class ViewModelDevices
 
 
             If _device.IsPswAvailable AndAlso _device.PswEnValue = 1 AndAlso Not _device.isPswAdvAuthenticated Then
-                InteractionLayer.LastPasswordLevel = Common.Constants.PASSWORD_LEVEL.LevelAdvanced
-                InteractionLayer.openWindow(GetType(ViewUserPassword))
+                Application.InteractionLayer.LastPasswordLevel = Common.Constants.PASSWORD_LEVEL.LevelAdvanced
+                Application.InteractionLayer.openWindow(GetType(ViewUserPassword))
                 If Not _device.isPswAdvAuthenticated Then
                     Exit Sub
                 End If
             ElseIf _device.IsPswAvailable AndAlso _device.PswEnValue = 1 AndAlso _device.PswUser IsNot Nothing AndAlso _device.PswUser <> "" AndAlso Not _device.IsPswUserAuthenticated Then
-                InteractionLayer.LastPasswordLevel = Common.Constants.PASSWORD_LEVEL.LevelUser
-                InteractionLayer.openWindow(GetType(ViewUserPassword))
+                Application.InteractionLayer.LastPasswordLevel = Common.Constants.PASSWORD_LEVEL.LevelUser
+                Application.InteractionLayer.openWindow(GetType(ViewUserPassword))
                 If Not _device.IsPswUserAuthenticated Then
                     Exit Sub
                 End If
             ElseIf Not _device.isPswAdvAuthenticated AndAlso Not _user.IsAuthenticated Then
-                InteractionLayer.LastRequestedView = "RunFlashLoader"
-                InteractionLayer.openWindow(GetType(ViewUserPassword))
+                Application.InteractionLayer.LastRequestedView = "RunFlashLoader"
+                Application.InteractionLayer.openWindow(GetType(ViewUserPassword))
                 If Not _user.IsAuthenticated Then
                     Exit Sub
                 End If
@@ -299,7 +299,7 @@ Public Class ViewModelDevices
             extProcess.StartInfo = processStartInfo
             _log.Info($"{Utility.whoIAm(System.Reflection.MethodBase.GetCurrentMethod())} Run FlashLoader {Constants.FlashLoaderPath} {_device.FwUpdateParametri}")
             extProcess.Start()
-            InteractionLayer.openWindow(GetType(ViewHome))
+            Application.InteractionLayer.openWindow(GetType(ViewHome))
         Catch ex As Exception
             _log.Error($"{Utility.whoIAm(System.Reflection.MethodBase.GetCurrentMethod())} {ex.Message}{vbCrLf}{ex.StackTrace}")
         End Try
@@ -340,7 +340,7 @@ Public Class ViewModelDevices
                 item.Measure = _device.MeasureSetClock
                 _requestQueue.enqueue(item)
             Else
-                MessageBoxTop(InteractionLayer.getResource("20028") & Environment.NewLine & _device.LastDeviceRecognitionError, MessageBoxButton.OK, MessageBoxImage.Warning)
+                MessageBoxTop(Application.InteractionLayer.getResource("20028") & Environment.NewLine & _device.LastDeviceRecognitionError, MessageBoxButton.OK, MessageBoxImage.Warning)
             End If
         Catch ex As Exception
             _log.Error($"{Utility.whoIAm(System.Reflection.MethodBase.GetCurrentMethod())} {ex.Message}{vbCrLf}{ex.StackTrace}")
