@@ -205,6 +205,7 @@ Public Class ViewModelDevices
                     Exit Sub
                 End If
             ElseIf Not _user.IsAuthenticated Then
+                Application.InteractionLayer.LastPasswordLevel = Common.Constants.PASSWORD_LEVEL.USER
                 Application.InteractionLayer.LastRequestedView = "ViewProject"
                 Application.InteractionLayer.openWindow(GetType(ViewUserPassword))
                 Return
