@@ -200,7 +200,7 @@ Partial Public Class Model
                     ' earlier rows: a CX02 row has an address and a port, so it must be tested
                     ' before ETHERNET_CLIENT, and a modem has a serial port, so MODEM comes before
                     ' SERIAL.
-                    If Not .IsIndirizzoIPNull AndAlso Not .IsPortaNull AndAlso .IndirizzoIP = CX02IpAddress AndAlso .Porta = CX02Port Then
+                    If Not .IsIndirizzoIPNull AndAlso Not .IsPortaNull AndAlso .IndirizzoIP = Constants.CX02IpAddress AndAlso .Porta = Constants.CX02Port Then
                         lOut.Type = Channel.CHANNEL_TYPE.CX02
                     ElseIf Not .IsIndirizzoIPNull AndAlso Not .IsPortaNull AndAlso .IndirizzoIP <> String.Empty AndAlso .Porta > 0 Then
                         lOut.Type = Channel.CHANNEL_TYPE.ETHERNET_CLIENT
