@@ -45,23 +45,7 @@ Partial Public Class BaseViewModel
 
                 If queueItem.ActionType = QueueItem.ACTION_TYPE.DOWNLOAD_TXT OrElse queueItem.ActionType = QueueItem.ACTION_TYPE.DOWNLOAD_TXT_PRINTABLE Then
                     ' The file dialog must run on the UI thread.
-                    Application.Current.Dispatcher.Invoke(New Action(Sub()
-                                                                          Dim sfd As New Microsoft.Win32.SaveFileDialog()
-                                                                          sfd.InitialDirectory = UserDefaultSaveFolder
-                                                                          ' Named as the offline save names it: timestamp, model code, revision
-                                                                          ' and serial, the last two left out when they are -1.
-                                                                          sfd.FileName = String.Format("{0}_{1}{2}{3}_{4}.txt", String.Format("{0:yyyyMMddHHmmss}", DateTime.Now), _device.CodiceModello, If(_device.NumeroRevisione <> -1, String.Format("_{0}", _device.NumeroRevisione), ""), If(_device.NumeroSeriale <> -1, String.Format("_{0}", _device.NumeroSeriale), ""), If(queueItem.ActionType = QueueItem.ACTION_TYPE.DOWNLOAD_TXT, "setting", "settingPrint"))
-                                                                          sfd.DefaultExt = ".txt"
-                                                                          sfd.Filter = "Text documents (*.txt)|*.txt"
-                                                                          If sfd.ShowDialog().GetValueOrDefault() Then
-                                                                              UserDefaultSaveFolder = Path.GetDirectoryName(sfd.FileName)
-                                                                              If queueItem.ActionType = QueueItem.ACTION_TYPE.DOWNLOAD_TXT Then
-                                                                                  Downloader.downloadParametersTxt(deviceParameters, _device.CodiceModello, _device.IdModello, sfd.FileName)
-                                                                              Else
-                                                                                  Downloader.downloadParametersTxtPrintable(New ObservableCollection(Of Parameter)(deviceParameters), _device.CodiceModello, _device.IdModello, _device.IdDispositivo, _user.Culture, sfd.FileName)
-                                                                              End If
-                                                                          End If
-                                                                      End Sub))
+                    Application.Current.Dispatcher.Invoke(New Action(Sub() saveDeviceParameters(deviceParameters, queueItem.ActionType)))
                 End If
             End If
         Catch ex As Exception
@@ -69,6 +53,26 @@ Partial Public Class BaseViewModel
         Finally
             IsBusy = False
         End Try
+    End Sub
+
+    ''' <summary>
+    ''' Named as the offline save names the file: timestamp, model code, revision and serial, the
+    ''' last two left out when they are -1.
+    ''' </summary>
+    Private Sub saveDeviceParameters(deviceParameters As List(Of Parameter), actionType As QueueItem.ACTION_TYPE)
+        Dim sfd As New Microsoft.Win32.SaveFileDialog()
+        sfd.InitialDirectory = UserDefaultSaveFolder
+        sfd.FileName = String.Format("{0}_{1}{2}{3}_{4}.txt", String.Format("{0:yyyyMMddHHmmss}", DateTime.Now), _device.CodiceModello, If(_device.NumeroRevisione <> -1, String.Format("_{0}", _device.NumeroRevisione), ""), If(_device.NumeroSeriale <> -1, String.Format("_{0}", _device.NumeroSeriale), ""), If(actionType = QueueItem.ACTION_TYPE.DOWNLOAD_TXT, "setting", "settingPrint"))
+        sfd.DefaultExt = ".txt"
+        sfd.Filter = "Text documents (*.txt)|*.txt"
+        If sfd.ShowDialog().GetValueOrDefault() Then
+            UserDefaultSaveFolder = Path.GetDirectoryName(sfd.FileName)
+            If actionType = QueueItem.ACTION_TYPE.DOWNLOAD_TXT Then
+                Downloader.downloadParametersTxt(deviceParameters, _device.CodiceModello, _device.IdModello, sfd.FileName)
+            Else
+                Downloader.downloadParametersTxtPrintable(New ObservableCollection(Of Parameter)(deviceParameters), _device.CodiceModello, _device.IdModello, _device.IdDispositivo, _user.Culture, sfd.FileName)
+            End If
+        End If
     End Sub
 
     ''' <summary>
