@@ -1380,8 +1380,7 @@ Partial Public Class BaseViewModel
     End Function
 
     ''' <summary>
-    ''' Closes the window this view model is the data context of (the dialogs that wire their
-    ''' cancel button to it: ViewLogConfiguration, ViewLanguageSelector).
+    ''' Closes the window this view model is the data context of.
     ''' </summary>
     Public Sub Cancel_Execute()
         Try
