@@ -78,7 +78,7 @@ Public Class ViewChannel
                                     RadioButtonSerial.IsChecked = True
 
                                 Else
-                                    If (_viewModel.Channel.Type = Channel.CHANNEL_TYPE.UNKNOWN) Then
+                                    If (_viewModel.Channel.Type = Channel.CHANNEL_TYPE.UNDEFINED) Then
                                         ' Unknown leaves every button unchecked and hides every
                                         ' field, description included, until the user picks a
                                         ' kind.

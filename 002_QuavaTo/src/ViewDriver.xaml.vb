@@ -18,7 +18,7 @@ Public Class ViewDriver
 
   ''' <summary>
   ''' This follows the same pattern as ViewCulture, plus the download caption, and the XAML binds
-  ''' ButtonDownload to DriverDownload on this view model. A failure is only logged, which leaves
+  ''' ButtonDownload to DownloadOk on this view model. A failure is only logged, which leaves
   ''' the window open with blank captions.
   ''' </summary>
   Private Sub ViewDriver_Loaded(sender As Object, e As RoutedEventArgs) Handles MyBase.Loaded
