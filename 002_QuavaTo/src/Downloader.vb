@@ -132,7 +132,7 @@ Public Class Downloader
                 fileOfflineLog = File.CreateText(fileName)
 
                 For Each col In _dt.Columns
-                    line = $"{line};{col.ColumnName}"
+                    line = $"{line}{If(line = String.Empty, "", ";")}{col.ColumnName}"
                 Next
                 fileOfflineLog.WriteLine(line)
 
@@ -595,9 +595,10 @@ Public Class Downloader
                         fileTrendSeries.WriteLine($"@{serie.Title}{";"}{serie.YAxis.Title}")
 
                         For Each p As DataPoint In serie.Points
-                            ' X is an OLE Automation date. Y is formatted with the current
-                            ' culture, so its decimal separator follows machine settings.
-                            fileTrendSeries.WriteLine($"{Date.FromOADate(p.X).ToString("yyyy/MM/dd HH:mm:ss.fff")}{";"}{p.Y.ToString()}")
+                            ' X is an OLE Automation date, written with the invariant culture as
+                            ' the load parses it. Y is formatted with the current culture, so its
+                            ' decimal separator follows machine settings.
+                            fileTrendSeries.WriteLine($"{Date.FromOADate(p.X).ToString("yyyy/MM/dd HH:mm:ss.fff", Globalization.CultureInfo.InvariantCulture)}{";"}{p.Y.ToString()}")
                         Next
                     Next
                 End If
