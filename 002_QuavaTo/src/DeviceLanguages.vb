@@ -401,7 +401,7 @@ Public Class DeviceLanguages
       table.PrimaryKey = {table.Columns("ID")}
 
       For Each col As DataColumn In _dataTableAvailableLanguages.Columns
-        If index > 4 Then
+        If index >= START_INDEX_COLUMN_LANGUAGES Then
           If Not _selectedLanguages.Any(Function(sl) sl.Descrizione.Equals(col.ColumnName, StringComparison.InvariantCultureIgnoreCase)) Then
             table.Columns.Remove(table.Columns(col.ColumnName))
           End If
