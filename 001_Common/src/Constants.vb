@@ -51,13 +51,14 @@ Public Class Constants
 
     ''' <summary>
     ''' Outcome of the communication with a device (Device.EsitoUltimaLettura, Images\{value}.png).
-    ''' 1 is a working connection.
+    ''' 1 is a working connection; 0 is no connection, or a link closed without error (OK, which
+    ''' ChannelClass.closeConnection leaves).
     ''' </summary>
     Public Enum COMMUNICATION_STATUS As Byte
         NONE = 0
         DISCONNECTED = 0
         CLOSED = 0
-        OK = 1
+        OK = 0
         READY = 1
         SUCCESS = 1
         NO_ERROR = 1
