@@ -1,0 +1,222 @@
+Imports System.Collections.ObjectModel
+Imports QuavaTo.DataSetTableAdapters
+Imports Xunit
+
+''' <summary>
+''' The data jobs through the Model functions that the view models call, on databases made from
+''' Database\QuavaTo.sql. saveCanale and saveUtente take a view model, which cannot load under
+''' Mono: their rows are written through the adapter calls those functions make.
+''' </summary>
+<Collection("Database")>
+Public Class ModelTests
+    Implements IDisposable
+
+    Private ReadOnly _db As New TestDatabase()
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        _db.Dispose()
+    End Sub
+
+    Private Shared Sub Sql(text As String)
+        DataSetAdapterTests.Sql(text)
+    End Sub
+
+    ''' <summary>Measures 5, 6 and 7 defined for model 10 on its model, family and model code.</summary>
+    Private Shared Sub AddMeasures()
+        DataSetAdapterTests.AddDevices()
+        Sql("INSERT INTO Misura (IdModelloMisura, IdModello, IdFamiglia, CodiceModello, IdMisura, UM, Log, Scalabile, IndiceArmonica, IdIndirizzo, Lunghezza, Scala, IdDizionario, Classe, it, en, IDDizionarioBreve, ClasseBreve, itBreve, enBreve) VALUES " &
+            "(1, 10, NULL, NULL, 5, 'V', 1, 0, 0, 1, 2, 1, 'V', 'Misura', 'Tensione', 'Voltage', 'V', 'Misura', 'V', 'V')," &
+            "(2, NULL, 1, NULL, 6, 'A', 1, 0, 0, 2, 2, 1, 'A', 'Misura', 'Corrente', 'Current', 'A', 'Misura', 'I', 'I')," &
+            "(3, NULL, NULL, 'A', 7, 'kW', 1, 0, 0, 3, 2, 1, 'P', 'Misura', 'Potenza', 'Power', 'P', 'Misura', 'P', 'P');")
+    End Sub
+
+    <Fact>
+    Public Sub FreshDatabaseIsReadWithoutError()
+        ' Issue 6: the start and the first windows read the seed rows alone.
+        Dim settings As Dictionary(Of Integer, Setting) = Model.selectImpostazioni()
+        Assert.Equal(6, settings.Count)
+        Assert.False(settings(1).ValoreInt.HasValue)
+        Assert.Equal(String.Empty, settings(3).ValoreString)
+        Assert.Equal({"it", "en"}, Model.selectElenco("en", "Cultura").Select(Function(c) c.Value).ToArray())
+        Assert.Empty(Model.selectAllCanale())
+        Assert.Empty(Model.selectAllGrafico())
+        Assert.Null(Model.selectUtente())
+        Assert.Equal("en", Model.selectUtenteCultura())
+
+        ' An empty settings table gives no dictionary at all.
+        Sql("DELETE FROM Impostazioni")
+        Assert.Null(Model.selectImpostazioni())
+    End Sub
+
+    ''' <summary>
+    ''' J8: saveCanale runs Update1 on the channel's id and Insert1 when that changed no row. A
+    ''' serial or modem channel gets 9600 8N1.
+    ''' </summary>
+    Private Shared Sub SaveChannel(description As String, ip As String, port As Long?, serial As String, phone As String, protocol As Long, id As Long)
+        Dim line As Long? = If(serial Is Nothing, New Long?(), 1)
+        Using ta As New Canale_CRUD_TableAdapter()
+            If ta.Update1(1, description, ip, port, serial, line * 9600, line * 8, line * 0, line, protocol, phone, Nothing, 1, "", id) = 0 Then
+                ta.Insert1(1, description, ip, port, serial, line * 9600, line * 8, line * 0, line, protocol, phone, Nothing, 1, "")
+            End If
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ChannelsOfEveryTypeAreSavedListedFoundAndDeleted()
+        ' J7, J8: a channel of each type; the type follows from the columns that are set.
+        SaveChannel("Adapter CX02", Constants.CX02IpAddress, Constants.CX02Port, Nothing, Nothing, 1, 0)
+        SaveChannel("Plant", Constants.CX02IpAddress, Constants.CX02Port + 1, Nothing, Nothing, 3, 0)
+        SaveChannel("Server", Nothing, 5020, Nothing, Nothing, 3, 0)
+        SaveChannel("Remote", Nothing, Nothing, "COM2", "0123456", 2, 0)
+        SaveChannel("Bench", Nothing, Nothing, "COM3", Nothing, 1, 0)
+        SaveChannel("Adapter CX01", Nothing, Nothing, Nothing, Nothing, 1, 0)
+
+        Dim channels As ObservableCollection(Of Channel) = Model.selectAllCanale()
+        Assert.Equal({Channel.CHANNEL_TYPE.CX02, Channel.CHANNEL_TYPE.ETHERNET_CLIENT, Channel.CHANNEL_TYPE.ETHERNET_SERVER,
+                      Channel.CHANNEL_TYPE.MODEM, Channel.CHANNEL_TYPE.SERIAL, Channel.CHANNEL_TYPE.CX01},
+                     channels.Select(Function(c) c.Type).ToArray())
+        Dim bench As Channel = channels(4)
+        Assert.Equal({"COM3", "9600", "8", "Nessuna", "1", "Modbus RTU"},
+                     {bench.Seriale, bench.VelocitaDescrizione, bench.FormatoDescrizione, bench.ParitaDescrizione, bench.StopBitDescrizione, bench.ProtocolloModbusDescrizione})
+
+        ' A second save of the same channel updates it.
+        SaveChannel("Bench", Nothing, Nothing, "COM4", Nothing, 2, bench.IdCanale)
+        Dim edited As Channel = Model.selectCanaleByIdCanale(bench.IdCanale)
+        Assert.Equal({"Bench", "COM4", "Modbus ASCII"}, {edited.Descrizione, edited.Seriale, edited.ProtocolloModbusDescrizione})
+        Assert.Null(Model.selectCanaleByIdCanale(99))
+
+        Model.deleteCanale(CInt(channels(0).IdCanale))
+        Assert.Equal(channels.Skip(1).Select(Function(c) c.IdCanale).ToArray(), Model.selectAllCanale().Select(Function(c) c.IdCanale).ToArray())
+    End Sub
+
+    <Fact>
+    Public Sub DeletingADeviceDeletesItsProjectFilesAndSelectsTheLastDeviceLeft()
+        ' J9: ViewDevices deletes the project files, then the device, then selects the device
+        ' with the highest id left; none is left after the last one.
+        DataSetAdapterTests.AddDevices()
+        Model.saveProjectFilesByDeviceAndPrjItem(1, ViewModelProject.PROJECT_ITEM.LOGO, "boiler.bmp")
+        Model.saveProjectFilesByDeviceAndPrjItem(2, ViewModelProject.PROJECT_ITEM.LOGO, "pump.bmp")
+
+        Model.deleteProjectFilesBYDevice(2)
+        Assert.Equal(1, Model.deleteDispositivo(2))
+        Assert.Empty(Model.loadProjectFilesByDevice(2))
+        Assert.Single(Model.loadProjectFilesByDevice(1))
+        Assert.Null(Model.deleteDispositivo(1))
+    End Sub
+
+    <Fact>
+    Public Sub TheUserIsSavedOnceAndReadBack()
+        ' J50: saveUtente runs Update1 and inserts only when it changed no row.
+        Dim ta As New Utente_CRUD_TableAdapter()
+        For Each culture As String In {"en", "it"}
+            If ta.Update1("anna", "secret", "anna@example.org", culture) = 0 Then
+                ta.Insert1("anna", "secret", "anna@example.org", culture)
+            End If
+        Next
+        Dim user As User = Model.selectUtente()
+        Assert.Equal({"anna", "secret", "anna@example.org", "it"}, {user.Username, user.Password, user.Email, user.Culture})
+        Assert.Equal("it", Model.selectUtenteCultura())
+    End Sub
+
+    <Fact>
+    Public Sub ListsComeInTheirOrderAndCulture()
+        ' The channel, user and log windows fill their choices from Elenco, ordered by Posizione.
+        Assert.Equal({"1200", "2400", "4800", "9600", "19200", "38400", "57600", "115200"},
+                     Model.selectElenco("en", "VelocitaSeriale").Select(Function(c) c.Value).ToArray())
+        Assert.Equal({"Nessuna", "Dispari", "Pari"}, Model.selectElenco("it", "Parita").Select(Function(c) c.Description).ToArray())
+        Assert.Empty(Model.selectElenco("en", Nothing))
+        Assert.Null(Model.selectElenco("xx", "Parita"))
+
+        Assert.Equal("On input", Model.selectElencoDescrizione("en", "LogStartType", "2"))
+        Assert.Equal(String.Empty, Model.selectElencoDescrizione("en", "LogStartType", "9"))
+        Assert.Null(Model.selectElencoDescrizione("xx", "LogStartType", "2"))
+    End Sub
+
+    <Fact>
+    Public Sub SavedChartsAreEditedListedAndDeleted()
+        ' J39, J40: the chart window saves the chart, then replaces its measures; the chart list
+        ' deletes a chart and its measures.
+        AddMeasures()
+        Dim idTrend As Long = Model.saveGrafico(New Chart(0, 1, "Trend", Nothing))
+        Dim idEnergy As Long = Model.saveGrafico(New Chart(0, 1, "Energy", Nothing))
+        Assert.True(idEnergy > idTrend)
+        Assert.Equal(idTrend, Model.saveGrafico(New Chart(idTrend, 2, "Trend 2", Nothing)))
+
+        Model.insertGraficoMisura(idTrend, New ObservableCollection(Of ChartMeasure) From {
+                                      New ChartMeasure(0, 2, 5, 0, 400, 1, "FF0000", Nothing, Nothing),
+                                      New ChartMeasure(0, 2, 6, 0, 50, 2, "00FF00", Nothing, Nothing)})
+        Model.deleteGraficoMisura(idTrend)
+        Model.insertGraficoMisura(idTrend, New ObservableCollection(Of ChartMeasure) From {
+                                      New ChartMeasure(0, 2, 6, 0, 60, 2, "00FF00", Nothing, Nothing)})
+        Dim measure As ChartMeasure = Assert.Single(Model.selectGraficoMisuraByIdGrafico(idTrend, 2, "it"))
+        Assert.Equal({idTrend, 2, 6, 60, 2}, {measure.IdGrafico, measure.IdDispositivo, measure.IdMisura, measure.Max, measure.Zorder})
+        Assert.Equal({"Corrente", "A", "00FF00"}, {measure.Descrizione, measure.UM, measure.Colore})
+
+        Assert.Equal({"Energy Boiler", "Trend 2 Pump"}, Model.selectAllGrafico().Select(Function(c) c.Descrizione & " " & c.DescrizioneDispositivo).ToArray())
+        Model.deleteGrafico(CInt(idTrend))
+        Model.deleteGraficoMisura(idTrend)
+        Assert.Equal({idEnergy}, Model.selectAllGrafico().Select(Function(c) c.IdGrafico).ToArray())
+        Assert.Empty(Model.selectGraficoMisuraByIdGrafico(idTrend, 2, "it"))
+    End Sub
+
+    <Fact>
+    Public Sub TheLogChartIsMadeOnceThenKeptInStepWithTheLoggedMeasures()
+        ' J36: ShowChart makes the device's chart when it has none; later it removes the measures
+        ' no longer logged and adds the new ones. The chart board reads them by device.
+        AddMeasures()
+        Assert.Null(Model.selectGraficoByIdDispositivo(1))
+        Dim id As Long = Model.saveGrafico(New Chart(0, 1, "Log Boiler", "Boiler"))
+        Model.insertGraficoMisura(id, New ObservableCollection(Of ChartMeasure) From {
+                                      New ChartMeasure(id, 1, 5, 0, 500, 0, "FF0000", "Voltage", "V"),
+                                      New ChartMeasure(id, 1, 6, 0, 500, 1, "00FF00", "Current", "A")})
+
+        Dim chart As Chart = Model.selectGraficoByIdDispositivo(1)
+        Assert.Equal({id.ToString(), "Log Boiler"}, {chart.IdGrafico.ToString(), chart.Descrizione})
+        Model.deleteGraficoMisura(id, 6)
+        Model.insertGraficoMisura(id, New ChartMeasure(id, 1, 7, 0, 300, 2, "0000FF", "Power", "kW"))
+        Assert.Equal({"Voltage", "Power"}, Model.selectGraficoMisuraByIdDispositivo(1, "en").OrderBy(Function(m) m.Zorder).Select(Function(m) m.Descrizione).ToArray())
+        Assert.Empty(Model.selectGraficoMisuraByIdDispositivo(2, "en"))
+    End Sub
+
+    <Fact>
+    Public Sub OfflineMeasuresAreFoundByTypeOnEveryLevelOfTheModel()
+        ' J30 reads the built-in logger's measures, J37 the waveform's; a maximum gets " (MAX)".
+        AddMeasures()
+        Sql("INSERT INTO ModelloMisuraOffline (IdModello, IdMisura, IndiceMisura, Tipo) VALUES (10, 5, 0, 4), (10, 6, 1, 4), (10, 7, 0, 5), (10, 5, 3, 2)")
+
+        Dim waveform As ObservableCollection(Of MeasureOffline) = Model.selectMisureOfflineByTipo(1, Constants.MODELLO_MISURA_TIPO_CARICAMENTO_OFFLINE.FORME_D_ONDA, "en")
+        Assert.Equal({"Voltage 0 V", "Current 1 A"}, waveform.OrderBy(Function(m) m.IndiceMisura).Select(Function(m) $"{m.Descrizione} {m.IndiceMisura} {m.UM}").ToArray())
+        Dim builtIn As MeasureOffline = Assert.Single(Model.selectMisureOfflineByTipo(1, Constants.MODELLO_MISURA_TIPO_CARICAMENTO_OFFLINE.DATALOG_INTEGRATO, "it"))
+        Assert.Equal("Potenza", builtIn.Descrizione)
+        Assert.Equal(5S, builtIn.Tipo)
+        Assert.Equal("Voltage (MAX)", Assert.Single(Model.selectMisureOfflineByTipo(1, Enumerators.MeasureType.MAX, "en")).Descrizione)
+        Assert.Empty(Model.selectMisureOfflineByTipo(2, Constants.MODELLO_MISURA_TIPO_CARICAMENTO_OFFLINE.FORME_D_ONDA, "en"))
+        Assert.Null(Model.selectMisureOfflineByTipo(1, Constants.MODELLO_MISURA_TIPO_CARICAMENTO_OFFLINE.FORME_D_ONDA, "en]"))
+
+        ' Device.FormeOnda and DatalogIntegrato follow these.
+        Assert.True(Model.existModelloMisuraOfflineByTipo(10, Constants.MODELLO_MISURA_TIPO_CARICAMENTO_OFFLINE.FORME_D_ONDA))
+        Assert.False(Model.existModelloMisuraOfflineByTipo(20, Constants.MODELLO_MISURA_TIPO_CARICAMENTO_OFFLINE.FORME_D_ONDA))
+    End Sub
+
+    <Fact>
+    Public Sub ProjectItemsComeFromTheModelAndProjectFilesAreSavedOncePerItem()
+        ' J43-J45: the project window's items and the file saved for each; a second save of the
+        ' same item fails on the key and updates the name.
+        DataSetAdapterTests.AddDevices()
+        Sql("INSERT INTO TabellaConfigurazione (IdTabellaConfigurazione, IdConfigurazione, Len, IndirizzoModbus) VALUES " &
+            "(100, 'TEXT', 40, '5000'), (100, 'N_OLIO', 0, '4100'), (100, 'N_AUX', 3, '4000'), (100, 'PLC', 1, '6000'), (100, 'PID', 1, '6100'), (100, 'LOGO', 16, '3000'), (200, 'LOGO', 16, '3000')")
+        Assert.Equal({"LOGO", "ANALOG_SENSORS", "PLC", "INFO_PAGE"}, Model.loadProjectItems(1).ToArray())
+        Assert.Equal({"LOGO"}, Model.loadProjectItems(2).ToArray())
+        Assert.Empty(Model.loadProjectItems(3))
+
+        Model.saveProjectFilesByDeviceAndPrjItem(1, ViewModelProject.PROJECT_ITEM.LOGO, "logo.bmp")
+        Model.saveProjectFilesByDeviceAndPrjItem(1, ViewModelProject.PROJECT_ITEM.INFO_PAGE, "info.txt")
+        Model.saveProjectFilesByDeviceAndPrjItem(1, ViewModelProject.PROJECT_ITEM.LOGO, "logo2.bmp")
+        Model.saveProjectFilesByDeviceAndPrjItem(2, ViewModelProject.PROJECT_ITEM.LOGO, "pump.bmp")
+        Dim files As Dictionary(Of Integer, String) = Model.loadProjectFilesByDevice(1)
+        Assert.Equal(2, files.Count)
+        Assert.Equal("logo2.bmp", files(ViewModelProject.PROJECT_ITEM.LOGO))
+        Assert.Equal("info.txt", files(ViewModelProject.PROJECT_ITEM.INFO_PAGE))
+    End Sub
+
+End Class
