@@ -119,15 +119,22 @@ Partial Public Class BaseViewModel
     ''' </summary>
     Private Function isParameterWriteDone(ByVal queueItem As QueueItem) As Boolean
         Dim result As Boolean = queueItem.Messages Is Nothing OrElse queueItem.Messages.FindAll(Function(m) TypeOf m.Tag Is Parameter).TrueForAll(Function(m) m.isRequestAndAnswerEqual())
-        If result Then
+        showOutcome(result)
+        Return result
+    End Function
+
+    ''' <summary>
+    ''' Shows in Message that a write to the device succeeded (951) or failed (952).
+    ''' </summary>
+    Private Sub showOutcome(ByVal success As Boolean)
+        If success Then
             Message = String.Format("[{0}] {1}", DateTime.Now.ToString(), Application.InteractionLayer.getResource("951"))
             MessageStyle = Application.Current.Resources("TextblockStyleSuccess")
         Else
             Message = String.Format("[{0}] {1}", DateTime.Now.ToString(), Application.InteractionLayer.getResource("952"))
             MessageStyle = Application.Current.Resources("TextblockStyleError")
         End If
-        Return result
-    End Function
+    End Sub
 
     ''' <summary>
     ''' With device passwords enabled the passwords are read again before writing, so the values
@@ -176,13 +183,7 @@ Partial Public Class BaseViewModel
                     MenusParameters = Model.selectMenuParametro(_device.IdDispositivo, Me.User.Culture)
                 End If
             End If
-            If queueItem.Messages(0).isRequestAndAnswerEqual Then
-                Message = String.Format("[{0}] {1}", DateTime.Now.ToString(), Application.InteractionLayer.getResource("951"))
-                MessageStyle = Application.Current.Resources("TextblockStyleSuccess")
-            Else
-                Message = String.Format("[{0}] {1}", DateTime.Now.ToString(), Application.InteractionLayer.getResource("952"))
-                MessageStyle = Application.Current.Resources("TextblockStyleError")
-            End If
+            showOutcome(queueItem.Messages(0).isRequestAndAnswerEqual)
             ParametersAll = New Hashtable()
             Parameters = Nothing
         Catch ex As Exception
@@ -218,8 +219,7 @@ Partial Public Class BaseViewModel
                 End If
                 _requestQueue.enqueue(request)
             Else
-                Message = String.Format("[{0}] {1}", DateTime.Now.ToString(), Application.InteractionLayer.getResource("952"))
-                MessageStyle = Application.Current.Resources("TextblockStyleError")
+                showOutcome(False)
             End If
         Catch ex As Exception
             _log.Error(String.Format("{0} {1}{2}{3}", Utility.whoIAm(MethodBase.GetCurrentMethod), ex.Message, vbCrLf, ex.StackTrace))
@@ -356,13 +356,7 @@ Partial Public Class BaseViewModel
                 isClockSet = queueItem.Messages(0).isRequestAndAnswerEqual
             End If
 
-            If isClockSet Then
-                Message = String.Format("[{0}] {1}", DateTime.Now.ToString(), Application.InteractionLayer.getResource("951"))
-                MessageStyle = Application.Current.Resources("TextblockStyleSuccess")
-            Else
-                Message = String.Format("[{0}] {1}", DateTime.Now.ToString(), Application.InteractionLayer.getResource("952"))
-                MessageStyle = Application.Current.Resources("TextblockStyleError")
-            End If
+            showOutcome(isClockSet)
         Catch ex As Exception
             _log.Error(String.Format("{0} {1}{2}{3}", Utility.whoIAm(MethodBase.GetCurrentMethod), ex.Message, vbCrLf, ex.StackTrace))
         End Try
