@@ -3,6 +3,8 @@ Imports System.Reflection
 Imports System.Windows
 Imports Common
 Imports ModbusProtocol
+Imports QuavaTo.Constants.Common
+Imports QuavaTo.Constants.History
 Imports System.Data.SQLite
 Imports Application = QuavaTo.Application
 Imports System.Collections.ObjectModel

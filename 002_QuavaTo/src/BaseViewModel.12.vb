@@ -76,9 +76,8 @@ Partial Public Class BaseViewModel
     End Sub
 
     ''' <summary>
-    ''' A write that ran to its end closed the link after the reboot (DISCONNECT), so the answer
-    ''' carries no messages. Otherwise every parameter write must be echoed. On success the
-    ''' menu's parameters no longer count as changed.
+    ''' Every parameter write must be echoed. On success the menu's parameters no longer count as
+    ''' changed.
     ''' </summary>
     Private Sub manageParameterWrite(ByVal queueItem As QueueItem)
         Try
@@ -118,7 +117,7 @@ Partial Public Class BaseViewModel
     ''' Shows the outcome of a parameter write in Message and returns it.
     ''' </summary>
     Private Function isParameterWriteDone(ByVal queueItem As QueueItem) As Boolean
-        Dim result As Boolean = queueItem.Messages Is Nothing OrElse queueItem.Messages.FindAll(Function(m) TypeOf m.Tag Is Parameter).TrueForAll(Function(m) m.isRequestAndAnswerEqual())
+        Dim result As Boolean = queueItem.Messages IsNot Nothing AndAlso queueItem.Messages.FindAll(Function(m) TypeOf m.Tag Is Parameter).TrueForAll(Function(m) m.isRequestAndAnswerEqual())
         showOutcome(result)
         Return result
     End Function
@@ -538,7 +537,7 @@ Partial Public Class BaseViewModel
     ''' the record time in seconds since 1990. Record n (1-based) is slot n - 1. Reading all
     ''' (NumWaveFormToRead 255) goes on with the samples of every record.
     ''' </summary>
-    Private Sub manageWaveFormReadHeaderDate(ByVal queueItem As QueueItem)
+    Private Sub manageWaveFormHeaderDate(ByVal queueItem As QueueItem)
         Dim nextQueueItem As QueueItem = Nothing
         Dim waveformList As New ObservableCollection(Of WaveForm)
         Dim waveform As WaveForm

@@ -369,7 +369,7 @@ Partial Public Class BaseViewModel
                     Case QueueItem.ITEM_TYPE.LOG_OFFLINE_SET_START_TYPE : manageLogOfflineSetStartType(item)
                     Case QueueItem.ITEM_TYPE.LOG_OFFLINE_WRITE_CONFIGURATION : manageLogOfflineWriteConfiguration()
                     Case QueueItem.ITEM_TYPE.LOG_OFFLINE_READ_BASE_ADDRESS_WAVEFORM : manageWaveFormReadBaseAddress(item)
-                    Case QueueItem.ITEM_TYPE.LOG_OFFLINE_READ_HEADER_DATE_WAVEFORM : manageWaveFormReadHeaderDate(item)
+                    Case QueueItem.ITEM_TYPE.LOG_OFFLINE_READ_HEADER_DATE_WAVEFORM : manageWaveFormHeaderDate(item)
                     Case QueueItem.ITEM_TYPE.LOG_OFFLINE_READ_WAVEFORM : manageWaveFormRead(item)
                     Case QueueItem.ITEM_TYPE.LOG_OFFLINE_SET_DAYLIGHT_SAVINGTIME : manageLogOfflineSetDaylightSavingTime(item)
                     Case QueueItem.ITEM_TYPE.LOG_OFFLINE_SET_SYNC_WITH_CLOCK : manageLogOfflineSetSyncWithClock(item)

@@ -211,9 +211,11 @@ Partial Public Class ChannelClass
                             ' The whole list is kept in _tmpMessages and the connection is closed,
                             ' with the reason the loader set (CLOSED_AFTER_DEVICE_REBOOT after a
                             ' reboot). RESET_USB, CLOSE_CONNECTION_SLAVE and DISCONNECT end their
-                            ' lists; the closing empties the USB adapter's queue on CX01.
+                            ' lists; the closing empties the USB adapter's queue on CX01. The close
+                            ' clears _messages, so the list is put back for the answer to carry.
                             _tmpMessages = _messages
                             closeConnection(False)
+                            _messages = _tmpMessages
                         Else
 
                             ' A message skipped here gets no attempt and no progress report.
