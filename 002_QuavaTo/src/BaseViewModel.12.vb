@@ -477,6 +477,30 @@ Partial Public Class BaseViewModel
 
 #End Region
 
+#Region "Indicator pages"
+
+    ''' <summary>
+    ''' An indicator page shows the measures of its indicators, in their Z order, each with the
+    ''' indicator's type and, when set, its own description. It is written as buildPage writes a
+    ''' measure page; the page replaces a widget it already shows, so a refresh writes it again.
+    ''' </summary>
+    Private Function buildPageIndicators(messages As List(Of ModbusProtocol.Message), indicators As List(Of Indicator)) As String
+        Dim pageMessages As New List(Of ModbusProtocol.Message)
+        If messages Is Nothing OrElse indicators Is Nothing Then Return String.Empty
+        For Each ind As Indicator In indicators.OrderBy(Function(i) i.Z_order)
+            Dim msg As ModbusProtocol.Message = messages.Find(Function(m) m.MeasureId = ind.IdMeasure)
+            If msg IsNot Nothing AndAlso Not pageMessages.Contains(msg) Then
+                If Not String.IsNullOrEmpty(ind.IndicatorType) Then msg.IndicatorType = ind.IndicatorType
+                If Not String.IsNullOrEmpty(ind.CustomDescription) Then msg.DescriptionShort = ind.CustomDescription
+                msg.IndicatorOrder = pageMessages.Count
+                pageMessages.Add(msg)
+            End If
+        Next
+        Return buildPage(pageMessages)
+    End Function
+
+#End Region
+
 #Region "Trend"
 
     ''' <summary>

@@ -591,10 +591,10 @@ Partial Public Class BaseViewModel
                             End If
                         End While
 
-                        retValue = buildPage(receivedItem.Messages)
+                        retValue = buildPageIndicators(receivedItem.Messages, Model.selectPaginaIndicatori(_device.IdDispositivo, receivedItem.IdPageIndicators))
                     Else
                         'rebuild contain page
-                        retValue = rebuildPage(receivedItem.Messages)
+                        retValue = buildPageIndicators(receivedItem.Messages, Model.selectPaginaIndicatori(_device.IdDispositivo, receivedItem.IdPageIndicators))
                     End If
                 End If
             End If
