@@ -52,7 +52,8 @@ Public Class Constants
     ''' <summary>
     ''' Outcome of the communication with a device (Device.EsitoUltimaLettura, Images\{value}.png).
     ''' 1 is a working connection; 0 is no connection, or a link closed without error (OK, which
-    ''' ChannelClass.closeConnection leaves).
+    ''' ChannelClass.closeConnection leaves). Of the two names that each window's DeviceSelect toggle
+    ''' (and setConnectLabel's first label) compares with, one is 1: a working link is disconnected.
     ''' </summary>
     Public Enum COMMUNICATION_STATUS As Byte
         NONE = 0
@@ -68,6 +69,9 @@ Public Class Constants
         COMMUNICATION_SUCCESS = 1
         ESITO_POSITIVO = 1
         SUCCEEDED = 1
+        BAUDRATE = 1
+        CONNECTION_ERROR = 1
+        ERROR_WRONG_CHECKSUM = 1
         CONNECTING = 2
         BUSY = 2
         ONGOING = 2
@@ -76,12 +80,9 @@ Public Class Constants
         COMPLETED_WITH_TIMEOUT_ERROR = 3
         ESITO_NEGATIVO = 3
         FAILED = 3
-        CONNECTION_ERROR = 3
         DEVICE_READ_ERROR = 3
         OUT_OF_MEASUREMENT_RANGE = 3
         ERROR_UNMANAGED_MESSAGE = 4
-        ERROR_WRONG_CHECKSUM = 4
-        BAUDRATE = 4
         DEVICE_CONNECTED_IDENTIFIED_WRONG_MODEL = 5
         OFFLINE = 6
     End Enum

@@ -75,6 +75,16 @@ Partial Public Class BaseViewModel
     Protected Sub RaisePropertyChanged(ByVal propertyName As String)
         RaiseEvent PropertyChanged(Me, New System.ComponentModel.PropertyChangedEventArgs(propertyName))
     End Sub
+
+    ''' <summary>
+    ''' Hands this view model's queues to the channel again, after a dialog has used queues of its own.
+    ''' </summary>
+    Public Sub attachQueues()
+        If _channelClass IsNot Nothing AndAlso _requestQueue IsNot Nothing Then
+            _channelClass.RequestQueue = _requestQueue
+            _channelClass.AnswerQueue = _answerQueue
+        End If
+    End Sub
 #End Region
 
 #Region "Properties"

@@ -329,15 +329,6 @@ Public Class InteractionLayer
 
     Public Property Settings As Dictionary(Of Int32, Setting)
 
-    ''' <summary>
-    ''' The shared instance, for XAML that reaches it through x:Static (ViewMessageBox.xaml).
-    ''' </summary>
-    Public Shared ReadOnly Property Instance As InteractionLayer
-        Get
-            Return Application.InteractionLayer
-        End Get
-    End Property
-
     Public Property LangCodePage As UInt32
         Get
             Return _langCodePage
@@ -865,17 +856,16 @@ Public Class InteractionLayer
                             _log.Info($"{Utility.whoIAm(MethodBase.GetCurrentMethod())} Open {GetType(ViewUserPassword).Name}")
                             Dim ViewUserPassword As New ViewUserPassword
 
-                            ' The dialog title depends on the last password level, or becomes a
-                            ' fixed two-part text when a password change is pending. A level not
-                            ' listed here skips initModalWindow, so the dialog opens without
-                            ' title, owner or modal style.
+                            ' The dialog title depends on the last password level (the application
+                            ' user's, the device user's or the device advanced one), or becomes a
+                            ' fixed two-part text when a password change is pending.
                             If Application.InteractionLayer.UserChangePassword = Common.Constants.USER_CHANGE_PASSWORD.NO_CHANGE Then
                                 Select Case Application.InteractionLayer.LastPasswordLevel
                                     Case Common.Constants.PASSWORD_LEVEL.NONE, Common.Constants.PASSWORD_LEVEL.SYNERGY
                                         initModalWindow(ViewUserPassword, $"{ApplicationTitle} v{Assembly.GetExecutingAssembly().GetName().Version.ToString()} - {getResource("1076")}")
                                     Case Common.Constants.PASSWORD_LEVEL.VIEWER
                                         initModalWindow(ViewUserPassword, $"{ApplicationTitle} v{Assembly.GetExecutingAssembly().GetName().Version.ToString()} - {getResource("1366")}")
-                                    Case Common.Constants.PASSWORD_LEVEL.USER
+                                    Case Common.Constants.PASSWORD_LEVEL.ADVANCED, Common.Constants.PASSWORD_LEVEL.SETTINGS
                                         initModalWindow(ViewUserPassword, $"{ApplicationTitle} v{Assembly.GetExecutingAssembly().GetName().Version.ToString()} - {getResource("1367")}")
                                 End Select
                             Else
@@ -891,6 +881,13 @@ Public Class InteractionLayer
                             initWindow(viewWaveform, $"{ApplicationTitle} v{Assembly.GetExecutingAssembly().GetName().Version.ToString()} - {getResource("20076")}")
                             viewWaveform.Show()
                     End Select
+                    ' A dialog's view model attaches queues of its own to the channel (createQueues):
+                    ' once the dialog is closed, the main window's view model gets its own back.
+                    If type IsNot _currentMainWindow Then
+                        For Each w As Window In Application.Current.Windows
+                            If w.GetType() Is _currentMainWindow AndAlso TypeOf w.DataContext Is BaseViewModel Then CType(w.DataContext, BaseViewModel).attachQueues()
+                        Next
+                    End If
                 Else
                     _log.Info($"{Utility.whoIAm(MethodBase.GetCurrentMethod())} Device not SET - Open {GetType(ViewDevices).Name}")
                     ResetMessagesAndQueue()

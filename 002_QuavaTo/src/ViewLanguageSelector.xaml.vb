@@ -92,7 +92,7 @@ Public Class ViewModelLanguageSelector
         Try
             _add = New DelegateCommand(AddressOf Add_Execute, AddressOf Add_CanExecute)
             _remove = New DelegateCommand(AddressOf Remove_Execute, AddressOf Remove_CanExecute)
-            _cancel = New DelegateCommand(AddressOf CancelCommand_Execute, AddressOf CancelCommand_CanExecute)
+            _cancel = New DelegateCommand(AddressOf Cancel_Execute, AddressOf Cancel_CanExecute)
             _ok = New DelegateCommand(AddressOf Ok_Execute, AddressOf Ok_CanExecute)
 
 

@@ -157,7 +157,7 @@ Public Class ViewModelPage
     Public Sub ExecCommand(ByVal commandToExec As Command)
         Try
             If _device.IsPswAvailable AndAlso _device.PswEnValue = 1 AndAlso
-                        Utility.getPasswordLevel(_commandSelected.Psw) = Common.Constants.PASSWORD_LEVEL.ROOT_PASSWORD Then
+                        Utility.getPasswordLevel(commandToExec.Psw) = Common.Constants.PASSWORD_LEVEL.ROOT_PASSWORD Then
                 ' Root level accepts either user or advanced device authentication. The state
                 ' is checked again after the password window returns, and the command is
                 ' dropped if it still fails.
@@ -169,7 +169,7 @@ Public Class ViewModelPage
                     End If
                 End If
             ElseIf _device.IsPswAvailable AndAlso _device.PswEnValue = 1 AndAlso
-                        Utility.getPasswordLevel(_commandSelected.Psw) = Common.Constants.PASSWORD_LEVEL.USER_PASSWORD Then
+                        Utility.getPasswordLevel(commandToExec.Psw) = Common.Constants.PASSWORD_LEVEL.USER_PASSWORD Then
                 ' User level accepts only user authentication.
                 If (Not _device.IsPswUserAuthenticated) Then
                     Application.InteractionLayer.LastPasswordLevel = Common.Constants.PASSWORD_LEVEL.USER_PASSWORD
@@ -179,7 +179,7 @@ Public Class ViewModelPage
                     End If
                 End If
             ElseIf _device.IsPswAvailable AndAlso _device.PswEnValue = 1 AndAlso
-                        Utility.getPasswordLevel(_commandSelected.Psw) = Common.Constants.PASSWORD_LEVEL.ADVANCED_PASSWORD Then
+                        Utility.getPasswordLevel(commandToExec.Psw) = Common.Constants.PASSWORD_LEVEL.ADVANCED_PASSWORD Then
                 ' Advanced level accepts only advanced authentication.
                 If (Not _device.isPswAdvAuthenticated) Then
                     Application.InteractionLayer.LastPasswordLevel = Common.Constants.PASSWORD_LEVEL.ADVANCED_PASSWORD
@@ -189,7 +189,7 @@ Public Class ViewModelPage
                     End If
                 End If
             ElseIf _device.IsPswAvailable AndAlso _device.PswEnValue = 1 AndAlso
-                        Utility.getPasswordLevel(_commandSelected.Psw) = Common.Constants.PASSWORD_LEVEL.WIFI_PASSWORD Then
+                        Utility.getPasswordLevel(commandToExec.Psw) = Common.Constants.PASSWORD_LEVEL.WIFI_PASSWORD Then
                 ' Any one of the three authentications skips the prompt. After the prompt,
                 ' only the application user's login lets the command through.
                 If (Not _device.IsPswUserAuthenticated And Not _device.isPswAdvAuthenticated And Not _user.IsAuthenticated) Then

@@ -40,8 +40,8 @@ Public Class ViewModelAlarm
 	End Function
 
 	''' <summary>
-	''' As on the events page: a failed last read or connection disconnects; otherwise it connects
-	''' and queues a keep-alive and then the alarm read.
+	''' As on the events page: a working link (or a failed last read) is disconnected; otherwise it
+	''' connects and queues a keep-alive and then the alarm read.
 	''' </summary>
 	Public Sub DeviceSelect_Execute()
 		Try

@@ -276,6 +276,7 @@ Public Class ViewModelDevices
                     Exit Sub
                 End If
             ElseIf Not _device.isPswAdvAuthenticated AndAlso Not _user.IsAuthenticated Then
+                Application.InteractionLayer.LastPasswordLevel = Common.Constants.PASSWORD_LEVEL.USER
                 Application.InteractionLayer.LastRequestedView = "RunFlashLoader"
                 Application.InteractionLayer.openWindow(GetType(ViewUserPassword))
                 If Not _user.IsAuthenticated Then

@@ -58,8 +58,8 @@ Public Class ViewModelEvent
 
 	Public Sub DeviceSelect_Execute()
 		Try
-			' A failed last read or connection turns this command into a disconnect; otherwise it
-			' reconnects and rereads.
+			' A working link (or a failed last read) turns this command into a disconnect; otherwise it
+			' connects and reads.
 			If (Me.Device.EsitoUltimaLettura = Common.Constants.COMMUNICATION_STATUS.DEVICE_READ_ERROR) Or (Me.Device.EsitoUltimaLettura = Common.Constants.COMMUNICATION_STATUS.CONNECTION_ERROR) Then
 				disconnect(False)
 			Else

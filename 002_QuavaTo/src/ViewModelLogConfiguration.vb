@@ -100,7 +100,7 @@ Partial Public Class ViewModelLogConfiguration
         Try
             _add = New DelegateCommand(AddressOf Add_Execute, AddressOf Add_CanExecute)
             _remove = New DelegateCommand(AddressOf Remove_Execute, AddressOf Remove_CanExecute)
-            _cancel = New DelegateCommand(AddressOf CancelCommand_Execute, AddressOf CancelCommand_CanExecute)
+            _cancel = New DelegateCommand(AddressOf Cancel_Execute, AddressOf Cancel_CanExecute)
             _ok = New DelegateCommand(AddressOf Ok_Execute, AddressOf Ok_CanExecute)
 
             ' Assigning the list also selects its first entry, which loads Measures for that
