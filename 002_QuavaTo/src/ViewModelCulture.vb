@@ -254,6 +254,9 @@ Public Class ViewModelCulture
               ' 11 - ParametroEnumeratore
               sqlCommand = New SQLiteCommand(String.Format(sql, "ParametroEnumeratore", culture), sqlConnection)
               sqlCommand.ExecuteNonQuery()
+              ' 11b - PaginaIndicatore (page names, Model.selectPaginaIndicatoriMenu)
+              sqlCommand = New SQLiteCommand(String.Format(sql, "PaginaIndicatore", culture), sqlConnection)
+              sqlCommand.ExecuteNonQuery()
 
               ' 12 - Cultura
               taElenco = New DataSetTableAdapters.Elenco_TableAdapter
@@ -315,6 +318,8 @@ Public Class ViewModelCulture
               _backgroundWorker.ReportProgress(80)
 
               sqlCommand.CommandText = String.Format(col2, "ParametroEnumeratore", culture)
+              sqlCommand.ExecuteNonQuery()
+              sqlCommand.CommandText = String.Format(col2, "PaginaIndicatore", culture)
               sqlCommand.ExecuteNonQuery()
               _backgroundWorker.ReportProgress(90)
             End If

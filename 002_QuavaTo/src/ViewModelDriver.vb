@@ -85,9 +85,10 @@ Public Class ViewModelDriver
 
     Public ReadOnly Property ButtonDownloadVisibility() As Visibility
         Get
-            ' The download button is shown only when Xpress.exe.config exists in the application
-            ' folder. Otherwise only the import from a local file is offered.
-            If Not File.Exists(String.Format("{0}Xpress.exe.config", AppDomain.CurrentDomain.BaseDirectory)) Then
+            ' The download button is shown only when the program's own configuration file (which
+            ' holds urlDriver) exists in the application folder. Otherwise only the import from a
+            ' local file is offered.
+            If Not File.Exists(AppDomain.CurrentDomain.SetupInformation.ConfigurationFile) Then
                 Return Visibility.Collapsed
             Else
                 Return Visibility.Visible
@@ -2145,6 +2146,8 @@ Public Class ViewModelDriver
 
                                 'com.11
                                 SQLiteCommand.CommandText = String.Format(sql, "ParametroEnumeratore", nomeColonna)
+                                SQLiteCommand.ExecuteNonQuery()
+                                SQLiteCommand.CommandText = String.Format(sql, "PaginaIndicatore", nomeColonna)
                                 SQLiteCommand.ExecuteNonQuery()
                                 _backgroundWorker.ReportProgress(100)
 

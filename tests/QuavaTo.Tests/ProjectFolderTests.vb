@@ -6,10 +6,9 @@ Imports Xunit
 ''' J44: the project folder zipped as ViewModelProject.SavePrjFolder_Execute zips it, then listed and
 ''' partly extracted through FileSelector as ImportPrjFolder and OKFileSelector use it.
 ''' J45: the info page text saved and loaded (InfoPage, as SaveInfoPage/ImportInfoPage and the
-''' INFO_TEXT_WRITE buffer use it), and the file names a device keeps for its logo and info page
-''' (Model, as ImportLogo/SaveInfoPage record them and the project window reads them back).
+''' INFO_TEXT_WRITE buffer use it). The file names a device keeps for its logo and info page are
+''' in ModelTests.
 ''' </summary>
-<Collection("Database")>
 Public Class ProjectFolderTests
     Implements IDisposable
 
@@ -115,19 +114,4 @@ Public Class ProjectFolderTests
         Assert.Equal(320, cut.Buffer.Length)
     End Sub
 
-    <Fact>
-    Public Sub FileChosenForALogoOrInfoPageIsKeptPerDevice()
-        Using db As New TestDatabase()
-            Model.saveProjectFilesByDeviceAndPrjItem(7, ViewModelProject.PROJECT_ITEM.LOGO, "First.bmp")
-            Model.saveProjectFilesByDeviceAndPrjItem(7, ViewModelProject.PROJECT_ITEM.INFO_PAGE, "Shop.ipg")
-            ' Choosing again replaces the name kept for that item.
-            Model.saveProjectFilesByDeviceAndPrjItem(7, ViewModelProject.PROJECT_ITEM.LOGO, "Second.bmp")
-            Model.saveProjectFilesByDeviceAndPrjItem(8, ViewModelProject.PROJECT_ITEM.LOGO, "Other.bmp")
-
-            Dim files As Dictionary(Of Integer, String) = Model.loadProjectFilesByDevice(7)
-            Assert.Equal(2, files.Count)
-            Assert.Equal("Second.bmp", files(ViewModelProject.PROJECT_ITEM.LOGO))
-            Assert.Equal("Shop.ipg", files(ViewModelProject.PROJECT_ITEM.INFO_PAGE))
-        End Using
-    End Sub
 End Class

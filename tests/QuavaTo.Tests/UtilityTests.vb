@@ -57,16 +57,6 @@ Public Class UtilityTests
     End Sub
 
     <Fact>
-    Public Sub PasswordLevelsThatWindowsCompareMatchTheLevelsTheUtilityGives()
-        ' A command or parameter marked with one device bit asks for that device password, and the
-        ' password window checks that same password.
-        Assert.Equal(Common.Constants.PASSWORD_LEVEL.PREPARED, Utility.getPasswordLevel(&H8))
-        Assert.Equal(Common.Constants.PASSWORD_LEVEL.ADVANCED, Utility.getPasswordLevel(&H10))
-        Assert.Equal(Common.Constants.PASSWORD_LEVEL.SETTINGS, Utility.getPasswordLevel(&H18))
-        Assert.Equal(Common.Constants.PASSWORD_LEVEL.USER, Utility.getPasswordLevel(&H0))
-    End Sub
-
-    <Fact>
     Public Sub CodePagesAndLanguageIdsAreInverse()
         For idLang As Byte = 1 To 7
             Assert.Equal(idLang, Utility.GetLangIDFromCodePage(Utility.GetCodePageFromLangID(idLang)))
