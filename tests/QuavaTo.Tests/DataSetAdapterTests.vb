@@ -43,8 +43,8 @@ Public Class DataSetAdapterTests
 
     <Fact>
     Public Sub DevicesAreSavedAndReadByTheQueriesOfTheDeviceList()
-        ' J13: saveDispositivo runs Update2 on the device's id, and on no row changed Insert2 and
-        ' GetMaxIDDispositivo for the new id; an update clears IdModelloReale. J9: the device list
+        ' J13: the queries saveDispositivo runs: Insert2 and GetMaxIDDispositivo for a new device,
+        ' Update2 and UpdateIdModelloReale for an edit. J9: the device list
         ' (selectAllDispositivo, selectDispositivoByIdDispositivo) reads GetData or
         ' GetDataByIdDispositivo, copies each row with getDevice, whose unchecked columns must not be
         ' null, and takes each configuration address and length from Model.selectCfg.
@@ -52,16 +52,11 @@ Public Class DataSetAdapterTests
         ' The driver import writes the configuration rows.
         Assert.Equal(1, New TabellaConfigurazione_TableAdapter().Insert1(200, "LOGO", "3000", 16))
         Dim ta As New Dispositivo_CRUD_TableAdapter()
-        Dim newId As Integer? = Nothing
-        For Each description As String In {"Fan", "Fan 2"}
-            If ta.Update2(20, 1, 1, description, 3, 500, 400, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, 1, 0, 0, 2, 333, If(newId, 0)) = 0 Then
-                Assert.Equal(1, ta.Insert2(20, 1, 1, description, 3, 500, 400, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, 1, 0, 0, 2, 333))
-                newId = CInt(ta.GetMaxIDDispositivo())
-            Else
-                Assert.Equal(1, ta.UpdateIdModelloReale(Nothing, newId.Value))
-            End If
-        Next
+        Assert.Equal(1, ta.Insert2(20, 1, 1, "Fan", 3, 500, 400, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, 1, 0, 0, 2, 333))
+        Dim newId As Integer = CInt(ta.GetMaxIDDispositivo())
         Assert.Equal(3, newId)
+        Assert.Equal(1, ta.Update2(20, 1, 1, "Fan 2", 3, 500, 400, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, 1, 0, 0, 2, 333, newId))
+        Assert.Equal(1, ta.UpdateIdModelloReale(Nothing, newId))
 
         Dim devices As DataSet.Dispositivo_CRUDDataTable = ta.GetData()
         Assert.Equal({"Fan 2", "Pump", "Boiler"}, devices.Select(Function(r) r.Descrizione).ToArray())

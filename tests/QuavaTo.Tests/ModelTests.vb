@@ -5,7 +5,7 @@ Imports Xunit
 ''' <summary>
 ''' The data jobs through the Model functions that the view models call, on databases made from
 ''' Database\QuavaTo.sql. saveCanale and saveUtente take a view model, which cannot load under
-''' Mono: their rows are written through the adapter calls those functions make.
+''' Mono: their rows are written through the adapter queries those functions run.
 ''' </summary>
 <Collection("Database")>
 Public Class ModelTests
@@ -49,27 +49,24 @@ Public Class ModelTests
     End Sub
 
     ''' <summary>
-    ''' J8: saveCanale runs Update1 on the channel's id and Insert1 when that changed no row. A
-    ''' serial or modem channel gets 9600 8N1.
+    ''' J8: a new channel as saveCanale inserts it (Insert1); a serial or modem channel gets 9600 8N1.
     ''' </summary>
-    Private Shared Sub SaveChannel(description As String, ip As String, port As Long?, serial As String, phone As String, protocol As Long, id As Long)
+    Private Shared Sub AddChannel(description As String, ip As String, port As Long?, serial As String, phone As String, protocol As Long)
         Dim line As Long? = If(serial Is Nothing, New Long?(), 1)
         Using ta As New Canale_CRUD_TableAdapter()
-            If ta.Update1(1, description, ip, port, serial, line * 9600, line * 8, line * 0, line, protocol, phone, Nothing, 1, "", id) = 0 Then
-                ta.Insert1(1, description, ip, port, serial, line * 9600, line * 8, line * 0, line, protocol, phone, Nothing, 1, "")
-            End If
+            ta.Insert1(1, description, ip, port, serial, line * 9600, line * 8, line * 0, line, protocol, phone, Nothing, 1, "")
         End Using
     End Sub
 
     <Fact>
     Public Sub ChannelsOfEveryTypeAreSavedListedFoundAndDeleted()
         ' J7, J8: a channel of each type; the type follows from the columns that are set.
-        SaveChannel("Adapter CX02", Constants.CX02IpAddress, Constants.CX02Port, Nothing, Nothing, 1, 0)
-        SaveChannel("Plant", Constants.CX02IpAddress, Constants.CX02Port + 1, Nothing, Nothing, 3, 0)
-        SaveChannel("Server", Nothing, 5020, Nothing, Nothing, 3, 0)
-        SaveChannel("Remote", Nothing, Nothing, "COM2", "0123456", 2, 0)
-        SaveChannel("Bench", Nothing, Nothing, "COM3", Nothing, 1, 0)
-        SaveChannel("Adapter CX01", Nothing, Nothing, Nothing, Nothing, 1, 0)
+        AddChannel("Adapter CX02", Constants.CX02IpAddress, Constants.CX02Port, Nothing, Nothing, 1)
+        AddChannel("Plant", Constants.CX02IpAddress, Constants.CX02Port + 1, Nothing, Nothing, 3)
+        AddChannel("Server", Nothing, 5020, Nothing, Nothing, 3)
+        AddChannel("Remote", Nothing, Nothing, "COM2", "0123456", 2)
+        AddChannel("Bench", Nothing, Nothing, "COM3", Nothing, 1)
+        AddChannel("Adapter CX01", Nothing, Nothing, Nothing, Nothing, 1)
 
         Dim channels As ObservableCollection(Of Channel) = Model.selectAllCanale()
         Assert.Equal({Channel.CHANNEL_TYPE.CX02, Channel.CHANNEL_TYPE.ETHERNET_CLIENT, Channel.CHANNEL_TYPE.ETHERNET_SERVER,
@@ -79,8 +76,10 @@ Public Class ModelTests
         Assert.Equal({"COM3", "9600", "8", "Nessuna", "1", "Modbus RTU"},
                      {bench.Seriale, bench.VelocitaDescrizione, bench.FormatoDescrizione, bench.ParitaDescrizione, bench.StopBitDescrizione, bench.ProtocolloModbusDescrizione})
 
-        ' A second save of the same channel updates it.
-        SaveChannel("Bench", Nothing, Nothing, "COM4", Nothing, 2, bench.IdCanale)
+        ' An edit of the channel, as saveCanale updates it (Update1 on its id).
+        Using ta As New Canale_CRUD_TableAdapter()
+            Assert.Equal(1, ta.Update1(1, "Bench", Nothing, Nothing, "COM4", 9600, 8, 0, 1, 2, Nothing, Nothing, 1, "", bench.IdCanale))
+        End Using
         Dim edited As Channel = Model.selectCanaleByIdCanale(bench.IdCanale)
         Assert.Equal({"Bench", "COM4", "Modbus ASCII"}, {edited.Descrizione, edited.Seriale, edited.ProtocolloModbusDescrizione})
         Assert.Null(Model.selectCanaleByIdCanale(99))
@@ -106,13 +105,11 @@ Public Class ModelTests
 
     <Fact>
     Public Sub TheUserIsSavedOnceAndReadBack()
-        ' J50: saveUtente runs Update1 and inserts only when it changed no row.
+        ' J50: the queries saveUtente runs: Insert1 for the first save, Update1 for the next.
         Dim ta As New Utente_CRUD_TableAdapter()
-        For Each culture As String In {"en", "it"}
-            If ta.Update1("anna", "secret", "anna@example.org", culture) = 0 Then
-                ta.Insert1("anna", "secret", "anna@example.org", culture)
-            End If
-        Next
+        Assert.Equal(0, ta.Update1("anna", "secret", "anna@example.org", "en"))
+        Assert.Equal(1, ta.Insert1("anna", "secret", "anna@example.org", "en"))
+        Assert.Equal(1, ta.Update1("anna", "secret", "anna@example.org", "it"))
         Dim user As User = Model.selectUtente()
         Assert.Equal({"anna", "secret", "anna@example.org", "it"}, {user.Username, user.Password, user.Email, user.Culture})
         Assert.Equal("it", Model.selectUtenteCultura())
