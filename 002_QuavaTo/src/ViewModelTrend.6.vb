@@ -309,6 +309,7 @@ Partial Public Class ViewModelTrend
                     CType(PlotModel.Series(idxLine), LineSeries).Points.Add(New DataPoint(currentTime, trendingMeasure.Value.Value.Value))
                 End If
             Next
+            PlotModel.InvalidatePlot(True)
 
         Catch ex As Exception
             _log.Error($"{Utility.whoIAm(System.Reflection.MethodBase.GetCurrentMethod())} {ex.Message}" & vbCrLf & ex.StackTrace)
