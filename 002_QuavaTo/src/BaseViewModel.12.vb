@@ -483,9 +483,12 @@ Partial Public Class BaseViewModel
     ''' An indicator page shows the measures of its indicators, in their Z order, each with the
     ''' indicator's type and, when set, its own description. It is written as buildPage writes a
     ''' measure page; the page replaces a widget it already shows, so a refresh writes it again.
+    ''' The command of an indicator (PaginaIndicatore.Comando) follows as setCommand, which a click
+    ''' on its widget sends back as the indicator field (ObjectForScriptingHelper).
     ''' </summary>
     Private Function buildPageIndicators(messages As List(Of ModbusProtocol.Message), indicators As List(Of Indicator)) As String
         Dim pageMessages As New List(Of ModbusProtocol.Message)
+        Dim commands As String = String.Empty
         If messages Is Nothing OrElse indicators Is Nothing Then Return String.Empty
         For Each ind As Indicator In indicators.OrderBy(Function(i) i.Z_order)
             Dim msg As ModbusProtocol.Message = messages.Find(Function(m) m.MeasureId = ind.IdMeasure)
@@ -493,10 +496,12 @@ Partial Public Class BaseViewModel
                 If Not String.IsNullOrEmpty(ind.IndicatorType) Then msg.IndicatorType = ind.IndicatorType
                 If Not String.IsNullOrEmpty(ind.CustomDescription) Then msg.DescriptionShort = ind.CustomDescription
                 msg.IndicatorOrder = pageMessages.Count
+                If Not String.IsNullOrEmpty(ind.Command) Then commands += ModbusProtocol.PseudoFunction.Character.Section + String.Format("setCommand@{0}@{1}", msg.MeasureId.ToString, ind.Command)
                 pageMessages.Add(msg)
             End If
         Next
-        Return buildPage(pageMessages)
+        Dim result As String = buildPage(pageMessages)
+        Return If(result = String.Empty, result, result + commands)
     End Function
 
 #End Region
