@@ -42,6 +42,7 @@ Class Application
                 .ParameterEnumerator = Model.selectParametroEnumeratore(culture)
                 .ParameterCkbEnumerator = Model.selectMenuParametroCkb(culture)
                 .Colors = Model.selectColors()
+                .setUser(culture)
                 ' The default ANSI code page of the keyboard layout's language.
                 .LangCodePage = CUInt(InputLanguageManager.Current.CurrentInputLanguage.TextInfo.ANSICodePage)
                 .setApplicationTitle()

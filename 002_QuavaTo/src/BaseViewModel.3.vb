@@ -114,8 +114,8 @@ Partial Public Class BaseViewModel
                 Application.InteractionLayer.User = _user
             End If
 
-            ' When the database returns no user, only this view model gets the empty User. The
-            ' shared InteractionLayer.User stays Nothing, so the next call queries again.
+            ' The start has already given InteractionLayer its User (setUser), saved or new, so
+            ' every view model takes that one object above.
             If _user Is Nothing Then
                 _user = New User
             End If

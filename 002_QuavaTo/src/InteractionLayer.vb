@@ -520,6 +520,14 @@ Public Class InteractionLayer
         End Try
     End Sub
 
+    ''' <summary>
+    ''' The one User of the session, which every view model takes in loadUser: the saved account,
+    ''' or a new one in the start's culture while none is saved.
+    ''' </summary>
+    Public Sub setUser(culture As String)
+        _user = If(Model.selectUtente(), New User With {.Culture = culture})
+    End Sub
+
     Public Sub setApplicationTitle()
         Dim objSetting As Setting = Nothing
         Try

@@ -142,6 +142,10 @@ Public Class ViewModelCulture
           _backgroundWorker.WorkerReportsProgress = True
 
           _backgroundWorker.RunWorkerAsync()
+        Else
+          ' A cancelled dialog starts no worker, so its RunWorkerCompleted cannot enable them again.
+          ButtonImportEnabled = True
+          ButtonCancelEnabled = True
         End If
       End If
     Catch ex As Exception

@@ -45,8 +45,9 @@ Public Class ViewModelDevices
     End Property
 
     ''' <summary>
-    ''' Every CanExecute here returns True, so the buttons stay enabled. Each Execute checks its own
-    ''' preconditions.
+    ''' Every CanExecute here returns True, so only the IsEnabled bindings of ViewDevices (firmware
+    ''' update and set clock, read from the selected Device) disable a button. Each Execute checks its
+    ''' own preconditions.
     ''' </summary>
     Public Function DeviceNew_CanExecute() As Boolean
         Return True

@@ -3,8 +3,8 @@ Imports Xunit
 ''' <summary>
 ''' J1: the shared InteractionLayer as the start fills it. Application (a WPF Application) cannot
 ''' load under Mono, so Start does what Application_Startup does with the parts that load: the
-''' user's culture, its Risorsa texts, the settings and the measure enumerators from Model, then
-''' the title and the run mode.
+''' user's culture, its Risorsa texts, the settings and the measure enumerators from Model, the
+''' session's User, then the title and the run mode.
 ''' </summary>
 <Collection("Database")>
 Public Class InteractionLayerTests
@@ -22,6 +22,7 @@ Public Class InteractionLayerTests
         layer.Resources = Model.selectDizionario2(culture)
         layer.Settings = Model.selectImpostazioni()
         layer.MeasureEnumerator = Model.selectMisuraEnumeratore(culture)
+        layer.setUser(culture)
         layer.setApplicationTitle()
         layer.setSwMode()
         Return layer
@@ -66,6 +67,20 @@ Public Class InteractionLayerTests
         Assert.Equal("QuavaTo", layer.ApplicationTitle)
         Assert.Equal(Common.Constants.SW_MODE.VIEWER_ENABLED, layer.RunSwMode)
         Assert.Null(layer.getSetting(4))
+    End Sub
+
+    <Fact>
+    Public Sub TheSessionGetsTheSavedUserOrANewOneInTheStartsCulture()
+        ' J50: with no saved account every window works on one new User, whose password the
+        ' password window sets for the user window's save.
+        Dim layer As InteractionLayer = Start()
+        Assert.Equal({String.Empty, String.Empty, "en"}, {layer.User.Username, layer.User.Password, layer.User.Culture})
+        layer.setUser("it")
+        Assert.Equal("it", layer.User.Culture)
+
+        DataSetAdapterTests.Sql("INSERT INTO Utente VALUES ('anna', 'secret', 'anna@example.org', 'de')")
+        Dim user As User = Start().User
+        Assert.Equal({"anna", "secret", "de"}, {user.Username, user.Password, user.Culture})
     End Sub
 
     <Fact>
