@@ -87,8 +87,10 @@ Public Class ViewModelProject
 
     Private _templateFolder As String
     Private _fontFolder As String
-    Private _imageLogoWidth As Integer
-    Private _imageLogoHeight As Integer
+    ' Twice the 128x80 logo that manageLogoRead writes, so a logo read into a project without
+    ' Logo.bmp has a size before loadLogo or ImportLogo sets one.
+    Private _imageLogoWidth As Integer = 256
+    Private _imageLogoHeight As Integer = 160
 
     Private _currentFilenameLOGO As String = String.Empty
     Private _currentFilenameSENS As String = String.Empty
@@ -772,9 +774,9 @@ Public Class ViewModelProject
 
             End If
 
-            ' The order matters: _projectFilesDevice, _templateFolder and _fontFolder must all be
-            ' set before MenuItemSelected is assigned below, because loadLogo and the language
-            ' case read them.
+            ' The order matters: _projectFilesDevice, _templateFolder, _fontFolder and
+            ' _projectMainFolder must all be set before MenuItemSelected is assigned below, because
+            ' loadLogo and the language case read them.
             _menuItems = Model.loadMenuProject(Me.Device.IdDispositivo)
 
             _projectItems = New ProjectItems(Model.loadProjectItems(Me.Device.IdDispositivo))
@@ -816,6 +818,7 @@ Public Class ViewModelProject
             copyAllTemplateFiles()
 
             _fontFolder = String.Format("{0}Repository\Projects\Fonts", AppDomain.CurrentDomain.BaseDirectory)
+            _projectMainFolder = String.Format("{0}Repository\Projects", AppDomain.CurrentDomain.BaseDirectory)
 
             _projectFilesDevice = Model.loadProjectFilesByDevice(_device.IdDispositivo)
 
