@@ -30,9 +30,10 @@ Public Class ProtocolModbus
     Public ReadOnly Property Format As String
 
     ''' <summary>
-    ''' The data of an answer: for RTU, and for a "BUFFER" read or a log record (function 23) in
-    ''' every framing, the data bytes alone (after the byte count of a read); otherwise for ASCII
-    ''' and TCP the whole received frame, ASCII as its characters.
+    ''' The data of an answer: for RTU, for ASCII and TCP answers read with a format (a value, a
+    ''' text, a parameter-service answer), and for a "BUFFER" read or a log record (function 23) in
+    ''' every framing, the data bytes alone (after the byte count of a read); otherwise (the slave
+    ''' id, the event counter, and MODEM) the whole received frame, ASCII as its characters.
     ''' </summary>
     Public ReadOnly Property Buffer As Byte()
 
@@ -115,7 +116,8 @@ Public Class ProtocolModbus
                 Array.Copy(_pdu, 1, data, 0, data.Length)
         End Select
 
-        If protocol = Constants.MODBUS_PROTOCOL.RTU OrElse format = "BUFFER" OrElse _ModbusFunction = Constants.MODBUS_FUNCTION.READ_WRITE_MULTIPLE_REGISTERS Then
+        If protocol = Constants.MODBUS_PROTOCOL.RTU OrElse format = "BUFFER" OrElse _ModbusFunction = Constants.MODBUS_FUNCTION.READ_WRITE_MULTIPLE_REGISTERS OrElse
+           (protocol <> Constants.MODBUS_PROTOCOL.MODEM AndAlso Not String.IsNullOrEmpty(format)) Then
             _Buffer = data
         Else
             _Buffer = frame

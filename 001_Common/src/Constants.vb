@@ -81,10 +81,10 @@ Public Class Constants
         ESITO_NEGATIVO = 3
         FAILED = 3
         DEVICE_READ_ERROR = 3
-        OUT_OF_MEASUREMENT_RANGE = 3
         ERROR_UNMANAGED_MESSAGE = 4
         DEVICE_CONNECTED_IDENTIFIED_WRONG_MODEL = 5
         OFFLINE = 6
+        OUT_OF_MEASUREMENT_RANGE = 7
     End Enum
 
     ''' <summary>

@@ -289,7 +289,7 @@ Partial Public Class BaseViewModel
         ' Takes the string's 1252 bytes and reads them under the target code page, mapping byte
         ' for byte; the other branch reverses this. With 1252 on both sides the string is
         ' unchanged. Empty or whitespace input returns Nothing, not the input.
-        If encAction = Constants.ENCODING_DIRECTION.WRITE_TO_DEVICE Then
+        If encAction = Constants.ENCODING_DIRECTION.READ_FROM_DEVICE Then
             Return If(String.IsNullOrWhiteSpace(stringToEncode), Nothing, Text.Encoding.GetEncoding(CInt(originalEncoding)).GetString(System.Text.Encoding.GetEncoding(CInt("1252")).GetBytes(stringToEncode)))
         Else
             Return If(String.IsNullOrWhiteSpace(stringToEncode), Nothing, Text.Encoding.GetEncoding(CInt("1252")).GetString(System.Text.Encoding.GetEncoding(CInt(originalEncoding)).GetBytes(stringToEncode)))

@@ -124,20 +124,16 @@ Partial Public Class BaseViewModel
                             myAsciiValue = Nothing
                             Dim p As Parameter
                             If (_message.AnswerP.Format = "STR" Or _message.AnswerP.Format = "STROFF") Then
-                                ' Metering reads decode the raw reply buffer. The data start
-                                ' offset and the position of the byte count depend on the framing.
+                                ' Metering reads decode the reply buffer. In every channel framing it
+                                ' holds the data: the 8-byte parameter code, the value length at 8
+                                ' and the value from 9. A MODEM buffer is the whole frame.
                                 ' Other algorithms already carry the parsed StrData or Value.
                                 If (_message.ParameterAlgo = ModbusProtocol.Constants.PARAMETER_ALGORITHM.READ_METERING) Then
                                     Select Case _message.AnswerP.ModbusProtocol
                                         Case ModbusProtocol.Constants.MODBUS_PROTOCOL.MODEM
                                             myAsciiValue = Common.Utility.convertToStringModem(3, _message.AnswerP.Buffer, _message.AnswerP.Buffer(2))
                                             valueStr = GetEncodedString(myAsciiValue, Constants.ENCODING_DIRECTION.READ_FROM_DEVICE)
-                                        Case ModbusProtocol.Constants.MODBUS_PROTOCOL.ASCII
-                                            ' In ASCII framing the byte count is itself two ASCII
-                                            ' characters starting at position 5.
-                                            myAsciiValue = Common.Utility.convertAsciiToStringModem(7, _message.AnswerP.Buffer, Common.Utility.convertAsciiToInteger(5, _message.AnswerP.Buffer, 2))
-                                            valueStr = GetEncodedString(myAsciiValue, Constants.ENCODING_DIRECTION.READ_FROM_DEVICE)
-                                        Case ModbusProtocol.Constants.MODBUS_PROTOCOL.RTU
+                                        Case ModbusProtocol.Constants.MODBUS_PROTOCOL.RTU, ModbusProtocol.Constants.MODBUS_PROTOCOL.ASCII, ModbusProtocol.Constants.MODBUS_PROTOCOL.TCP
                                             myAsciiValue = Common.Utility.convertToStringModem(9, _message.AnswerP.Buffer, _message.AnswerP.Buffer(8))
                                             valueStr = GetEncodedString(myAsciiValue, Constants.ENCODING_DIRECTION.READ_FROM_DEVICE)
                                     End Select
@@ -150,9 +146,7 @@ Partial Public Class BaseViewModel
                                     Select Case _message.AnswerP.ModbusProtocol
                                         Case ModbusProtocol.Constants.MODBUS_PROTOCOL.MODEM
                                             value = Common.Utility.convertToLongModem(3, _message.AnswerP.Buffer, _message.AnswerP.Buffer(2))
-                                        Case ModbusProtocol.Constants.MODBUS_PROTOCOL.ASCII
-                                            value = Common.Utility.convertAsciiToLongModem(7, _message.AnswerP.Buffer, Common.Utility.convertAsciiToInteger(5, _message.AnswerP.Buffer, 2))
-                                        Case ModbusProtocol.Constants.MODBUS_PROTOCOL.RTU
+                                        Case ModbusProtocol.Constants.MODBUS_PROTOCOL.RTU, ModbusProtocol.Constants.MODBUS_PROTOCOL.ASCII, ModbusProtocol.Constants.MODBUS_PROTOCOL.TCP
                                             value = Common.Utility.convertToLongModem(9, _message.AnswerP.Buffer, _message.AnswerP.Buffer(8))
                                     End Select
                                 Else

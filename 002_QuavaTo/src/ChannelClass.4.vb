@@ -254,7 +254,7 @@ Partial Public Class ChannelClass
                                 Else
                                     If _lastSentResult = MESSAGE_SENT_RESULT.SENT Then
                                         If receiveMessage(_messages(k)) Then
-                                            If _messages(k).SpecialType = Message.SPECIAL_TYPE.NONE Then
+                                            If isAnsweredMessageDone(_messages(k)) Then
                                                 Exit While
                                             Else
                                                 Select Case _messages(k).SpecialType
@@ -387,6 +387,14 @@ resumeProcess:
                                      ex.Message, vbCrLf, ex.StackTrace))
         End Try
         Return result
+    End Function
+
+    ''' <summary>
+    ''' True when an answered message needs no further send: a plain one and a LOG step of the
+    ''' logger reads. A FLASHLOADER step is sent again with the message before it (sendMessages).
+    ''' </summary>
+    Private Function isAnsweredMessageDone(currentMessage As Message) As Boolean
+        Return currentMessage.SpecialType = Message.SPECIAL_TYPE.NONE OrElse currentMessage.SpecialType = Message.SPECIAL_TYPE.LOG
     End Function
 
     ''' <summary>

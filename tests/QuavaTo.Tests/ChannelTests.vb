@@ -144,6 +144,23 @@ Public Class ChannelTests
     End Sub
 
     <Fact>
+    Public Sub AnAnsweredLogStepIsDoneAndNotSentAgain()
+        ' J31, J34: loadMessageReadLogOffline tags the two 0x21F7 reads LOG; sendMessages sends a
+        ' message until it is answered and done, then goes on to the next one, so the read ends
+        ' and its answer reaches manageLogOfflineReadConfiguration.
+        Dim channel As ChannelClass = OpenChannel(3)
+        Dim read As Message = ReadRequest(ModbusProtocol.Constants.MODBUS_PROTOCOL.TCP, &H21F7, 1)
+        read.SpecialType = Message.SPECIAL_TYPE.LOG
+
+        Assert.Equal("SENT", Send(channel, read))
+        Assert.Equal(read.RequestP.BufferTCP, DeviceReceived())
+        _device.Send(TcpReadAnswer(read.RequestP.TransactionIdentifier, 0, 1))
+
+        Assert.True(Receive(channel, read))
+        Assert.True(CBool(GetType(ChannelClass).GetMethod("isAnsweredMessageDone", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(channel, {read})))
+    End Sub
+
+    <Fact>
     Public Sub AnswersReachTheHandlerOneByOneInTheOrderTheChannelQueuedThem()
         ' ChannelClass.run queues READING, a progress item per message, IDLE and the answer; the
         ' view model's handler dequeues one item per event, on the channel's thread.

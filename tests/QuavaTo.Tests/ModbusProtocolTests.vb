@@ -76,8 +76,8 @@ Public Class ModbusProtocolTests
 
     <Fact>
     Public Sub AsciiAnswersHoldTheReceivedCharactersInBuffer()
-        ' getIdModello reads the code at characters 7-8 and the revision at 9-10; the metering decoder
-        ' reads the byte count at 5-6.
+        ' getIdModello reads the code at characters 7-8 and the revision at 9-10, after the byte count
+        ' at 5-6.
         Dim slaveId As New ProtocolModbus(AsciiFrame(":0111031F0200CA"), ASCII, Nothing)
         Assert.Equal(AsciiFrame(":0111031F0200CA"), slaveId.Buffer)
         Assert.Equal("1F02", Encoding.ASCII.GetString(slaveId.Buffer, 7, 4))
@@ -104,6 +104,19 @@ Public Class ModbusProtocolTests
         Dim record As New ProtocolModbus(FromHex("00 07 00 00 00 0B 01 17 08 00 01 51 80 FF FF FF FE"), TCP, Nothing)
         Assert.Equal(New DateTime(1990, 1, 2), Common.Utility.fromS1990ToDate(record.Buffer, 0, 4))
         Assert.Equal(-2.0, ProtocolModbus.getData(record.Buffer.Skip(4).ToArray(), 4, record.ModbusProtocol, "SL"))
+    End Sub
+
+    ' A parameter-service answer (J22, J25, J27, the device passwords): the 8-byte code "P0102000",
+    ' the value length 2, the value 300 and a padding byte, read with the parameter's format.
+    ' getParameters reads the length at Buffer(8) and the value from Buffer(9) in every framing.
+    <Theory>
+    <InlineData(RTU, "01 03 0C 50 30 31 30 32 30 30 30 02 01 2C 00 12 09")>
+    <InlineData(ASCII, ":01030C503031303230303002012C001E")>
+    <InlineData(TCP, "00 07 00 00 00 0F 01 03 0C 50 30 31 30 32 30 30 30 02 01 2C 00")>
+    Public Sub AParameterServiceAnswerGivesItsValueInEveryFraming(protocol As Long, frame As String)
+        Dim answer As New ProtocolModbus(If(protocol = ASCII, AsciiFrame(frame), FromHex(frame)), protocol, "UI")
+
+        Assert.Equal(300L, Common.Utility.convertToLongModem(9, answer.Buffer, answer.Buffer(8)))
     End Sub
 
     <Fact>
