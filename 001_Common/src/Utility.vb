@@ -453,34 +453,6 @@ Public Class Utility
     End Function
 
     ''' <summary>
-    ''' Reads length characters of a Modbus ASCII frame from offset as one hexadecimal number, so
-    ''' two characters give one byte.
-    ''' </summary>
-    Public Shared Function convertAsciiToInteger(ByVal offset As Integer, ByVal buffer As Byte(), ByVal length As Integer) As Integer
-        Return Convert.ToInt32(System.Text.Encoding.ASCII.GetString(buffer, offset, length), 16)
-    End Function
-
-    ''' <summary>
-    ''' Like convertToLongModem on a Modbus ASCII frame, where each of the length bytes is sent as
-    ''' two hexadecimal characters from offset.
-    ''' </summary>
-    Public Shared Function convertAsciiToLongModem(ByVal offset As Integer, ByVal buffer As Byte(), ByVal length As Integer) As Long
-        Return convertToLong(0, fromAsciiToBytes(offset, buffer, length), length)
-    End Function
-
-    Public Shared Function convertAsciiToStringModem(ByVal offset As Integer, ByVal buffer As Byte(), ByVal length As Integer) As String
-        Return System.Text.Encoding.GetEncoding(1252).GetString(fromAsciiToBytes(offset, buffer, length))
-    End Function
-
-    Private Shared Function fromAsciiToBytes(ByVal offset As Integer, ByVal buffer As Byte(), ByVal length As Integer) As Byte()
-        Dim ret(length - 1) As Byte
-        For i As Integer = 0 To length - 1
-            ret(i) = CByte(convertAsciiToInteger(offset + (i * 2), buffer, 2))
-        Next
-        Return ret
-    End Function
-
-    ''' <summary>
     ''' Bits maskBegin to maskEnd of value (bit 0 the least significant), moved down to bit 0: the
     ''' mask "4,7" takes the second nibble, so &amp;H5A gives 5.
     ''' </summary>

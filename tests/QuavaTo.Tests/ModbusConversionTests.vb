@@ -40,12 +40,6 @@ Public Class ModbusConversionTests
         Dim service As Byte() = Encoding.ASCII.GetBytes("P0102000").Concat({CByte(2), CByte(&H1), CByte(&H2C)}).ToArray()
         Assert.Equal(300L, Utility.convertToLongModem(9, service, service(8)))
         Assert.Equal("P0102000", Utility.convertToStringModem(0, service, 8))
-
-        ' In a Modbus ASCII frame each byte is two characters: byte count at 5, data from 7.
-        Dim frame As Byte() = Encoding.ASCII.GetBytes(":01030241E8" & vbCrLf)
-        Assert.Equal(2, Utility.convertAsciiToInteger(5, frame, 2))
-        Assert.Equal(&H41E8L, Utility.convertAsciiToLongModem(7, frame, 2))
-        Assert.Equal("Aè", Utility.convertAsciiToStringModem(7, frame, 2))
     End Sub
 
     <Fact>

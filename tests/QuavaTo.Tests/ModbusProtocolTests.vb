@@ -81,7 +81,6 @@ Public Class ModbusProtocolTests
         Dim slaveId As New ProtocolModbus(AsciiFrame(":0111031F0200CA"), ASCII, Nothing)
         Assert.Equal(AsciiFrame(":0111031F0200CA"), slaveId.Buffer)
         Assert.Equal("1F02", Encoding.ASCII.GetString(slaveId.Buffer, 7, 4))
-        Assert.Equal(3, Common.Utility.convertAsciiToInteger(5, slaveId.Buffer, 2))
 
         ' A text is read in code page 1252, and a "BUFFER" read keeps its data bytes.
         Dim text As Byte() = AsciiFrame(":01030441E8005A75")
