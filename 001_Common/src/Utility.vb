@@ -117,7 +117,7 @@ Public Class Utility
         Try
             File.WriteAllText(fileName, text)
         Catch ex As Exception
-
+            Throw
         End Try
     End Sub
 

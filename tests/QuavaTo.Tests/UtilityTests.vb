@@ -65,4 +65,10 @@ Public Class UtilityTests
         Assert.Equal(1252UI, Utility.GetCodePageFromLangID(99))
         Assert.Equal(CByte(0), Utility.GetLangIDFromCodePage(65001))
     End Sub
+
+    <Fact>
+    Public Sub TextThatCannotBeSavedThrows()
+        Dim fileName As String = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString("N"), "chart01.html")
+        Assert.Throws(Of IO.DirectoryNotFoundException)(Sub() Utility.saveTxtFile(fileName, "<html></html>"))
+    End Sub
 End Class
