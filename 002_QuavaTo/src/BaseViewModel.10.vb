@@ -104,9 +104,9 @@ Partial Public Class BaseViewModel
                                                     ' starting at offset 7. The 1-based position p is
                                                     ' read from characters 7+(p-1)*2 and the next; for
                                                     ' example, p = 3 reads buffer(11) and buffer(12).
-                                                    famigliaCliente = Int64.Parse(Chr(.Buffer(7 + ((modello.FCPosPayload - 1) * 2))) & Chr(.Buffer(7 + ((modello.FCPosPayload - 1) * 2) + 1)))
-                                                    cliente = Int64.Parse(Chr(.Buffer(7 + ((modello.CCPosPayload - 1) * 2))) & Chr(.Buffer(7 + ((modello.CCPosPayload - 1) * 2) + 1)))
-                                                    If modello.FPosPayLoad > 0 Then fPosPayload = Byte.Parse(Chr(.Buffer(7 + ((modello.FPosPayLoad - 1) * 2))) & Chr(.Buffer(7 + ((modello.FPosPayLoad - 1) * 2) + 1)))
+                                                    famigliaCliente = Convert.ToInt64(Chr(.Buffer(7 + ((modello.FCPosPayload - 1) * 2))) & Chr(.Buffer(7 + ((modello.FCPosPayload - 1) * 2) + 1)), 16)
+                                                    cliente = Convert.ToInt64(Chr(.Buffer(7 + ((modello.CCPosPayload - 1) * 2))) & Chr(.Buffer(7 + ((modello.CCPosPayload - 1) * 2) + 1)), 16)
+                                                    If modello.FPosPayLoad > 0 Then fPosPayload = Convert.ToByte(Chr(.Buffer(7 + ((modello.FPosPayLoad - 1) * 2))) & Chr(.Buffer(7 + ((modello.FPosPayLoad - 1) * 2) + 1)), 16)
                                                 End With
 
                                             Case ModbusProtocol.Constants.MODBUS_PROTOCOL.RTU
