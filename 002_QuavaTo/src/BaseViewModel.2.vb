@@ -374,6 +374,7 @@ Partial Public Class BaseViewModel
                     ' uses the normal minimum field.
                     If Me._parameterSelected.Tipo = "OFFLCOS" Then
                         ParameterMinValueOffCosVisibility = Visibility.Visible
+                        ParameterMinValueVisibility = Visibility.Hidden
                     Else
                         ParameterMinValueVisibility = Visibility.Visible
                         ParameterMinValueOffCosVisibility = Visibility.Hidden
