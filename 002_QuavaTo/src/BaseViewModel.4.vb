@@ -44,7 +44,9 @@ Partial Public Class BaseViewModel
             Application.InteractionLayer.Device = _device
             Application.InteractionLayer.DeviceLanguages = _deviceLanguages
             Application.InteractionLayer.FilesSelectorList = _fileSelectorList
-            Application.InteractionLayer.LastIdDeviceConnected = Application.InteractionLayer.Device.IdDispositivo
+            If Application.InteractionLayer.Device IsNot Nothing Then
+                Application.InteractionLayer.LastIdDeviceConnected = Application.InteractionLayer.Device.IdDispositivo
+            End If
             Application.InteractionLayer.ClosedReason = closeReason
             If _device IsNot Nothing Then
                 Application.InteractionLayer.saveSetting(1, _device.IdDispositivo, String.Empty)
