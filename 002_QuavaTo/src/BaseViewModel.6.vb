@@ -198,7 +198,7 @@ Partial Public Class BaseViewModel
 
                     sfd.InitialDirectory = UserDefaultSaveFolder
                     sfd.FileName = String.Format("{0}_{1}.xlsx", outDevice.Descrizione, String.Format("{0:yyyyMMddHHmmss}", DateTime.Now))
-                    sfd.DefaultExt = ".txt"
+                    sfd.DefaultExt = ".xlsx"
                     sfd.Filter = "Excel files (*.xlsx)|*.xlsx"
 
                     If sfd.ShowDialog() Then
@@ -281,7 +281,7 @@ Partial Public Class BaseViewModel
                                                           idxImg = 0
                                                           ReDim imgByte(msg.AnswerP.Buffer.Length - 1)
                                                       Else
-                                                          idxImg = idxImg + msg.AnswerP.Buffer.Length
+                                                          idxImg = imgByte.Length
 
                                                           ReDim Preserve imgByte(imgByte.Length + msg.AnswerP.Buffer.Length - 1)
                                                       End If
