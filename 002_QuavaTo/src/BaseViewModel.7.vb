@@ -26,6 +26,7 @@ Partial Public Class BaseViewModel
             If (Not messages Is Nothing AndAlso messages.Count > 0) Then
                 Dim PageNewLine As String = "0"
                 For Each msg As ModbusProtocol.Message In messages
+                    Try
                     Dim min, max, rangeMed, RangeSize As Long
                     min = 0
                     max = If(Not msg.FsIndicator Is Nothing, msg.FsIndicator.ToString, getMax(msg.UM))
@@ -85,11 +86,14 @@ Partial Public Class BaseViewModel
                             End Select
                         End If
                     End If
+                    Catch ex As Exception
+                        _log.Error(String.Format("{0} {1}{2}{3}", Utility.whoIAm(MethodBase.GetCurrentMethod), ex.Message, vbNewLine, ex.StackTrace))
+                    End Try
                 Next
             End If
         Catch ex As Exception
-            ' The pieces appended before the exception are still returned, so a failure can leave
-            ' a shortened page.
+            ' A reading that throws (an "E" without enumerator id, an "F" without precision) is
+            ' skipped alone; a failure outside the loop returns the pieces appended before it.
             _log.Error(String.Format("{0} {1}{2}{3}", Utility.whoIAm(MethodBase.GetCurrentMethod), ex.Message, vbNewLine, ex.StackTrace))
         End Try
         Return result

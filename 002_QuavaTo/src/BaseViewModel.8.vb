@@ -31,9 +31,10 @@ Partial Public Class BaseViewModel
             If (messages IsNot Nothing AndAlso messages.Count > 0) Then
 
                 For Each msg In messages
+                    Try
 
                     Dim start As Long = 0
-                    ' A non-numeric full scale throws here, which empties the whole result.
+                    ' A message that throws (an "E" without enumerator id, an "F" without precision) is skipped alone.
                     Dim finish As Long = CLng(If(msg.FsIndicator IsNot Nothing, msg.FsIndicator.ToString(), getMax(msg.UM)))
                     Dim min As Long = getMin(msg.UM, finish)
 
@@ -88,12 +89,15 @@ Partial Public Class BaseViewModel
                             End Select
                         End If
                     End If
+                    Catch ex As Exception
+                        _log.Error(String.Format("{0} {1}{2}{3}", Common.Utility.whoIAm(MethodBase.GetCurrentMethod()), ex.Message, vbCrLf, ex.StackTrace))
+                    End Try
                 Next
 
             End If
 
         Catch ex As Exception
-            ' Any failure drops every command, not only the faulty message.
+            ' A failure outside a single message drops every command.
             result = String.Empty
             _log.Error(String.Format("{0} {1}{2}{3}", Common.Utility.whoIAm(MethodBase.GetCurrentMethod()), ex.Message, vbCrLf, ex.StackTrace))
         End Try
