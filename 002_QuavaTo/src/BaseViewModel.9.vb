@@ -41,7 +41,7 @@ Partial Public Class BaseViewModel
                 End If
             End If
 
-            If um.ToLower.Contains("VA".ToLower) Then
+            If um.ToLower.Contains("VA".ToLower) AndAlso Not um.ToLower.Contains("VAR".ToLower) Then
                 If _device.KVA_NV IsNot Nothing Then
                     Return _device.KVA_NV
                 End If
@@ -81,7 +81,7 @@ Partial Public Class BaseViewModel
                 End If
             End If
 
-            If um.ToLower.Contains("VA".ToLower) Then
+            If um.ToLower.Contains("VA".ToLower) AndAlso Not um.ToLower.Contains("VAR".ToLower) Then
                 If _device.KVA_Max IsNot Nothing Then
                     Return _device.KVA_Max
                 End If
