@@ -72,7 +72,7 @@ Partial Public Class BaseViewModel
                 ' Each 4-byte group gives one value, with byte 1 of the group as the high byte and
                 ' byte 3 as the low byte; bytes 0 and 2 are not used. For example the group 00 01
                 ' 00 2C gives 1 * 256 + 44 = 300.
-                For el = 1 To sensorBuffer.Length - 4 Step 4
+                For el = 1 To sensorBuffer.Length - 3 Step 4
                     curve = sensorBuffer(el) * 256 + sensorBuffer(el + 2) * 1
                     sensorCurveBuffer(curveIdx) = curve
                     curveIdx += 1
@@ -123,18 +123,18 @@ Partial Public Class BaseViewModel
                             sensLabel4 &= If(sensorNames(nameIdx) = 255, "", Chr(sensorNames(nameIdx)))
                         End If
                     Next
-                    ' The blank test runs before zero bytes are removed, so a name made only of
-                    ' zero bytes passes and is stored as an empty label.
-                    If Not String.IsNullOrWhiteSpace(sensLabel1) Then
+                    ' Zero bytes are removed before the blank test, so a name made only of zero
+                    ' bytes keeps the loaded label.
+                    If Not String.IsNullOrWhiteSpace(sensLabel1.Replace(Chr(0), "")) Then
                         s.RowLabel1 = sensLabel1.Replace(Chr(0), "").Trim
                     End If
-                    If Not String.IsNullOrWhiteSpace(sensLabel2) Then
+                    If Not String.IsNullOrWhiteSpace(sensLabel2.Replace(Chr(0), "")) Then
                         s.RowLabel2 = sensLabel2.Replace(Chr(0), "").Trim
                     End If
-                    If Not String.IsNullOrWhiteSpace(sensLabel3) Then
+                    If Not String.IsNullOrWhiteSpace(sensLabel3.Replace(Chr(0), "")) Then
                         s.RowLabel3 = sensLabel3.Replace(Chr(0), "").Trim
                     End If
-                    If Not String.IsNullOrWhiteSpace(sensLabel4) Then
+                    If Not String.IsNullOrWhiteSpace(sensLabel4.Replace(Chr(0), "")) Then
                         s.RowLabel4 = sensLabel4.Replace(Chr(0), "").Trim
                     End If
                     pressCurveSize = _device.PressSensorTableLenCfg
@@ -182,16 +182,16 @@ Partial Public Class BaseViewModel
                             sensLabel4 &= If(sensorNames(nameIdx) = 255, "", Chr(sensorNames(nameIdx)))
                         End If
                     Next
-                    If Not String.IsNullOrWhiteSpace(sensLabel1) Then
+                    If Not String.IsNullOrWhiteSpace(sensLabel1.Replace(Chr(0), "")) Then
                         s.RowLabel1 = sensLabel1.Replace(Chr(0), "").Trim
                     End If
-                    If Not String.IsNullOrWhiteSpace(sensLabel2) Then
+                    If Not String.IsNullOrWhiteSpace(sensLabel2.Replace(Chr(0), "")) Then
                         s.RowLabel2 = sensLabel2.Replace(Chr(0), "").Trim
                     End If
-                    If Not String.IsNullOrWhiteSpace(sensLabel3) Then
+                    If Not String.IsNullOrWhiteSpace(sensLabel3.Replace(Chr(0), "")) Then
                         s.RowLabel3 = sensLabel3.Replace(Chr(0), "").Trim
                     End If
-                    If Not String.IsNullOrWhiteSpace(sensLabel4) Then
+                    If Not String.IsNullOrWhiteSpace(sensLabel4.Replace(Chr(0), "")) Then
                         s.RowLabel4 = sensLabel4.Replace(Chr(0), "").Trim
                     End If
                     ' Curve tables also follow in a fixed order at 128 values each: Temp starts at
@@ -234,16 +234,16 @@ Partial Public Class BaseViewModel
                             sensLabel4 &= If(sensorNames(nameIdx) = 255, "", Chr(sensorNames(nameIdx)))
                         End If
                     Next
-                    If Not String.IsNullOrWhiteSpace(sensLabel1) Then
+                    If Not String.IsNullOrWhiteSpace(sensLabel1.Replace(Chr(0), "")) Then
                         s.RowLabel1 = sensLabel1.Replace(Chr(0), "").Trim
                     End If
-                    If Not String.IsNullOrWhiteSpace(sensLabel2) Then
+                    If Not String.IsNullOrWhiteSpace(sensLabel2.Replace(Chr(0), "")) Then
                         s.RowLabel2 = sensLabel2.Replace(Chr(0), "").Trim
                     End If
-                    If Not String.IsNullOrWhiteSpace(sensLabel3) Then
+                    If Not String.IsNullOrWhiteSpace(sensLabel3.Replace(Chr(0), "")) Then
                         s.RowLabel3 = sensLabel3.Replace(Chr(0), "").Trim
                     End If
-                    If Not String.IsNullOrWhiteSpace(sensLabel4) Then
+                    If Not String.IsNullOrWhiteSpace(sensLabel4.Replace(Chr(0), "")) Then
                         s.RowLabel4 = sensLabel4.Replace(Chr(0), "").Trim
                     End If
                     Dim sensorStartRow1 As Integer = 256
@@ -283,16 +283,16 @@ Partial Public Class BaseViewModel
                             sensLabel4 &= If(sensorNames(nameIdx) = 255, "", Chr(sensorNames(nameIdx)))
                         End If
                     Next
-                    If Not String.IsNullOrWhiteSpace(sensLabel1) Then
+                    If Not String.IsNullOrWhiteSpace(sensLabel1.Replace(Chr(0), "")) Then
                         s.RowLabel1 = sensLabel1.Replace(Chr(0), "").Trim
                     End If
-                    If Not String.IsNullOrWhiteSpace(sensLabel2) Then
+                    If Not String.IsNullOrWhiteSpace(sensLabel2.Replace(Chr(0), "")) Then
                         s.RowLabel2 = sensLabel2.Replace(Chr(0), "").Trim
                     End If
-                    If Not String.IsNullOrWhiteSpace(sensLabel3) Then
+                    If Not String.IsNullOrWhiteSpace(sensLabel3.Replace(Chr(0), "")) Then
                         s.RowLabel3 = sensLabel3.Replace(Chr(0), "").Trim
                     End If
-                    If Not String.IsNullOrWhiteSpace(sensLabel4) Then
+                    If Not String.IsNullOrWhiteSpace(sensLabel4.Replace(Chr(0), "")) Then
                         s.RowLabel4 = sensLabel4.Replace(Chr(0), "").Trim
                     End If
                     Dim sensorStartRow1 As Integer = 384
@@ -332,16 +332,16 @@ Partial Public Class BaseViewModel
                             sensLabel4 &= If(sensorNames(nameIdx) = 255, "", Chr(sensorNames(nameIdx)))
                         End If
                     Next
-                    If Not String.IsNullOrWhiteSpace(sensLabel1) Then
+                    If Not String.IsNullOrWhiteSpace(sensLabel1.Replace(Chr(0), "")) Then
                         s.RowLabel1 = sensLabel1.Replace(Chr(0), "").Trim
                     End If
-                    If Not String.IsNullOrWhiteSpace(sensLabel2) Then
+                    If Not String.IsNullOrWhiteSpace(sensLabel2.Replace(Chr(0), "")) Then
                         s.RowLabel2 = sensLabel2.Replace(Chr(0), "").Trim
                     End If
-                    If Not String.IsNullOrWhiteSpace(sensLabel3) Then
+                    If Not String.IsNullOrWhiteSpace(sensLabel3.Replace(Chr(0), "")) Then
                         s.RowLabel3 = sensLabel3.Replace(Chr(0), "").Trim
                     End If
-                    If Not String.IsNullOrWhiteSpace(sensLabel4) Then
+                    If Not String.IsNullOrWhiteSpace(sensLabel4.Replace(Chr(0), "")) Then
                         s.RowLabel4 = sensLabel4.Replace(Chr(0), "").Trim
                     End If
                     Dim sensorStartRow1 As Integer = 512
