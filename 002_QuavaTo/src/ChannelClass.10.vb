@@ -407,7 +407,6 @@ Partial Public Class ChannelClass
                                 End If
 
 
-                            End If
 
                             message.RequestP = requestModbus
                             message.IdDevice = CInt(_device.IdDispositivo)
@@ -428,6 +427,7 @@ Partial Public Class ChannelClass
                                 End If
                             End If
                             _messages.Add(message)
+                            End If
                         End If
                     Next
                 End If
