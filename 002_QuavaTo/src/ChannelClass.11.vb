@@ -92,6 +92,7 @@ Partial Public Class ChannelClass
 
                         ElseIf (parameter_algo = PARAMETER_ALGORITHM.SYNERGY_MODEM) Then
 
+                            data = Nothing
                             Try
                                 If (parameter.Formato = "STR") Or
                                     (parameter.Formato = "STROFF") Then
@@ -139,7 +140,7 @@ Partial Public Class ChannelClass
                                 ' parameter written.
                                 _numAttempts = 1
                             Catch ex As Exception
-
+                                Throw
                             End Try
                             ' The register count is half the buffer's byte length. Example: 12
                             ' bytes gives 6 registers.
@@ -226,7 +227,7 @@ Partial Public Class ChannelClass
                                 Array.ConstrainedCopy(data, CInt(data.Length - (parameter.Lunghezza * 2)), dataShort, 0, CInt(parameter.Lunghezza * 2))
 
                                 If (parameter.FunzioneScrittura = 0) Then
-                                    If (parameter.Lunghezza <= 2) Then
+                                    If (parameter.Lunghezza < 2) Then
                                         request.create06_buffer(_device.Nodo, Convert.ToInt32(parameter.IndirizzoModbus, 16), dataShort)
                                     Else
                                         request.create16_buffer(_device.Nodo, Convert.ToInt32(parameter.IndirizzoModbus, 16), CInt(dataShort.Count / 2), dataShort)
@@ -375,6 +376,7 @@ Partial Public Class ChannelClass
                 ' Each read covers at most 32 registers. Example: 70 registers are read as 32, 32
                 ' and 6.
                 quantity = CInt(IIf(countObjRegs <= 32, countObjRegs, 32))
+                quantity = Math.Min(quantity, dataSingleObjRegsLength - countRegs)
                 countObjRegs -= quantity
 
                 message = New Message()
