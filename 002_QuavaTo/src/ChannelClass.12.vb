@@ -74,6 +74,10 @@ Partial Public Class ChannelClass
                 ' modbusAddress 8190 gives 2, so the chunk becomes 4 bytes even though 32 are
                 ' left.
                 chunkMessageCount = 8192 - (modbusAddress Mod 8192)
+                ' A chunk also stops at the end of the current object.
+                If chunkLength > offsetChunk AndAlso chunkMessageCount > chunkLength - offsetChunk Then
+                    chunkMessageCount = chunkLength - offsetChunk
+                End If
 
                 ' Each data write carries at most 32 bytes (16 registers), or whatever is left if
                 ' that is less.
