@@ -101,7 +101,7 @@ Partial Public Class ChannelClass
 #End Region
 
 #Region "Variables"
-
+    Private _lastMessageIndex As Byte
 #End Region
 
     ''' <summary>
@@ -212,6 +212,7 @@ Partial Public Class ChannelClass
             _messageIndex = 1
             result = _messageIndex
         End Try
+        _lastMessageIndex = result
         Return result
     End Function
 
@@ -252,7 +253,7 @@ Partial Public Class ChannelClass
     End Function
 
     ''' <summary>
-    ''' Blocks the caller for up to secToSleep seconds while a 15 ms timer posts progress items to
+    ''' Blocks the caller for up to secToSleep seconds while a 25 ms timer posts progress items to
     ''' _answerQueue.
     ''' </summary>
     Private Sub DoingAThreadSleep(ByVal secToSleep As Decimal)
@@ -267,7 +268,7 @@ Partial Public Class ChannelClass
 
             _log.Info($"{Common.Utility.whoIAm(System.Reflection.MethodBase.GetCurrentMethod())} Waiting {secToSleep} seconds for CX01 connection")
 
-            waitTimer = New Timer(stateTimer, aq, 15, 15)
+            waitTimer = New Timer(stateTimer, aq, 25, 25)
             aq.WaitOne(secToSleep * 1000, False)
             ' Disposed once the wait ends, so no more progress items are queued afterwards.
             waitTimer.Dispose()
@@ -278,9 +279,9 @@ Partial Public Class ChannelClass
 
     Private Sub OnReport(report As HidReport)
         If _hidDevice IsNot Nothing AndAlso _hidDevice.IsConnected Then
-            ' Compares with _messageIndex - 1 because getNextMessageIndex advances after handing
-            ' out an index.
-            If report.ReadStatus = HidDeviceData.ReadStatus.Success AndAlso report.Data(2) = _messageIndex - 1 Then
+            ' Compares with the index last handed out by getNextMessageIndex, which advances
+            ' after handing out an index.
+            If report.ReadStatus = HidDeviceData.ReadStatus.Success AndAlso report.Data(2) = _lastMessageIndex Then
                 SyncLock _lockThis
                     _inputUsbBuffer.AddRange(report.Data)
                     'If the received message has the more bit at 0x01 an ACK needs to be sent to the target

@@ -217,6 +217,17 @@ Public Class ChannelTests
     End Sub
 
     <Fact>
+    Public Sub TheWaitForTheCx01LastsTheSecondsAskedFor()
+        ' openConnection waits 4 s after a CX01 reset and 1.5 s after its timing commands.
+        Dim channel As New ChannelClass() With {.Channel = New Channel(), .AnswerQueue = New ObservableQueue()}
+        Dim watch As Stopwatch = Stopwatch.StartNew()
+
+        GetType(ChannelClass).GetMethod("DoingAThreadSleep", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(channel, {2D})
+
+        Assert.InRange(watch.ElapsedMilliseconds, 1900L, 6000L)
+    End Sub
+
+    <Fact>
     Public Sub AWaveformBlockReadIsDrawnOnePointPerSample()
         ' J37: loadWaveFormRead reads each line's block with Format BUFFER; manageWaveFormRead
         ' keeps the answer's data as OndaL1Points and plots UpdateLineSeriesFromValues of it.
