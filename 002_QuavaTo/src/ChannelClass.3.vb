@@ -296,6 +296,8 @@ READ:                           iBytesRead = _serialPort.BytesToRead
                                         End If
                                     Else
                                         isOpened = False
+                                        _serialPort.Close()
+                                        _serialPort = Nothing
                                         answerItem = New QueueItem(QueueItem.ITEM_TYPE.COMMUNICATION_STATUS_CHANGE)
                                         answerItem.CommunicationStatus = Common.Constants.COMMUNICATION_STATUS.DISCONNECTED
                                         _answerQueue.enqueue(answerItem)
@@ -336,7 +338,7 @@ READ:                           iBytesRead = _serialPort.BytesToRead
                         countUsbAdapterConnected = HidDevices.Enumerate(Constants.CX01VID, {Constants.CX01PID}).Count()
                         If countUsbAdapterConnected > 1 Then
                             'We have found to many usb adapter connected to computer, we need that user select the desired one
-                            _log.Warn(Utility.whoIAm(System.Reflection.MethodBase.GetCurrentMethod()) + "[" & _channel.IdCanale.ToString & "] Found {0} Usb Adapters connected to computer, can choose which adapter select" + countUsbAdapterConnected.ToString)
+                            _log.Warn(Utility.whoIAm(System.Reflection.MethodBase.GetCurrentMethod()) + "[" & _channel.IdCanale.ToString & "] Found " & countUsbAdapterConnected.ToString & " Usb Adapters connected to computer, can choose which adapter select")
                             ' _hidDevice stays Nothing here, so the next call enumerates the
                             ' adapters again. Exit Try skips the IsHIDConnected check, and the
                             ' call returns False.
@@ -435,6 +437,7 @@ READ:                           iBytesRead = _serialPort.BytesToRead
                                 ' rejected open does not leave a half-sent request behind for the
                                 ' next attempt.
                                 _requestQueueItem = Nothing
+                                _hidDevice.IsHIDConnected = False
                                 _hidDevice.CloseDevice()
                                 closeConnection(False)
                                 answerItem = New QueueItem(QueueItem.ITEM_TYPE.COMMUNICATION_STATUS_CHANGE)
@@ -502,6 +505,10 @@ READ:                           iBytesRead = _serialPort.BytesToRead
                         Catch ex As Exception
                             ' On failure, the read status is queued as UNDEFINED before
                             ' DISCONNECTED, so consumers see the status reset first.
+                            If _hidDevice IsNot Nothing Then
+                                _hidDevice.IsHIDConnected = False
+                                _hidDevice.CloseDevice()
+                            End If
                             answerItem = New QueueItem(QueueItem.ITEM_TYPE.READ_STATUS)
                             answerItem.ReadStatus = Common.Constants.STATUS.UNDEFINED
                             _answerQueue.enqueue(answerItem)
@@ -514,8 +521,8 @@ READ:                           iBytesRead = _serialPort.BytesToRead
 
                     End If
 
-                    ' The returned value is taken from IsHIDConnected, and it overrides any False
-                    ' assigned inside the inner Try.
+                    ' The returned value is taken from IsHIDConnected, which the failure paths
+                    ' above leave False.
                     If _hidDevice IsNot Nothing AndAlso _hidDevice.IsHIDConnected Then
                         isOpened = True
                     End If
