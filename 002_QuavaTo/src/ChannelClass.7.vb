@@ -35,8 +35,8 @@ Partial Public Class ChannelClass
                     Next
                 Else
                     ' The last slot depends on NumMeasures: with 2 measures, 8388604 / (4 + 4 * 2)
-                    ' = 699050.33, which CInt rounds to 699050.
-                    For i As Int32 = queueItem.Index1 To CInt(8388604 / (4 + (4 * queueItem.NumMeasures)))
+                    ' = 699050.33, which integer division truncates to 699050.
+                    For i As Int32 = queueItem.Index1 To CInt(8388604 \ (4 + (4 * queueItem.NumMeasures)))
                         msg = New Message
                         requestP = New ProtocolModbus(_channel.ProtocolloModbus)
                         requestP.create23(_device.Nodo, queueItem.NumMeasures, i)
@@ -426,6 +426,7 @@ Partial Public Class ChannelClass
             ' Column x of band b lands at 1 + 2 * (b * 128 + x).
             Dim idxBytes As Int32 = 1
             bmp = New Bitmap(queueItem.FileName)
+            Try
             While idxBytes < bytes.Length
                 byteW = String.Empty
                 ' Each byte packs 8 vertical pixels of one column. The loop runs bottom up, so row
@@ -446,6 +447,9 @@ Partial Public Class ChannelClass
                     x += 1
                 End If
             End While
+            Finally
+                bmp.Dispose()
+            End Try
 
             _messages = loadWriteEeprom(Convert.ToInt32(_device.LogoModbusAddressCfg, 16), bytes, 0, 1)
             _interval = 0
