@@ -37,7 +37,7 @@ Partial Public Class Constants
         Public Const JAPAN As String = "JAPAN"
         Public Const OFF_Desc As String = "Off"
         Public Const UK_ENGLISH_Desc As String = "English UK"
-        Public Const TURKISH_Desc As String = "English"
+        Public Const TURKISH_Desc As String = "Turkish"
         Public Const US_ENGLISH_Desc As String = "English US"
         Public Const JAPAN_Desc As String = "Japanese"
     End Class
