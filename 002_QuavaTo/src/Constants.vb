@@ -105,7 +105,7 @@ Public Class Constants
 
             ' TryParse does not throw on a missing or malformed value, so these getters never fail
             ' on bad config.
-            Integer.TryParse(ConfigurationManager.AppSettings("serialPortReadTimeout"), timeout)
+            If Not Integer.TryParse(ConfigurationManager.AppSettings("serialPortReadTimeout"), timeout) Then timeout = 500
 
             SerialPortReadTimeout = timeout
         End Get
@@ -117,7 +117,7 @@ Public Class Constants
 
             refreshAppSettings()
 
-            Integer.TryParse(ConfigurationManager.AppSettings("serialPortWriteTimeout"), timeout)
+            If Not Integer.TryParse(ConfigurationManager.AppSettings("serialPortWriteTimeout"), timeout) Then timeout = 500
 
             SerialPortWriteTimeout = timeout
         End Get
@@ -129,7 +129,7 @@ Public Class Constants
 
             refreshAppSettings()
 
-            Integer.TryParse(ConfigurationManager.AppSettings("socketReceiveTimeout"), timeout)
+            If Not Integer.TryParse(ConfigurationManager.AppSettings("socketReceiveTimeout"), timeout) Then timeout = 500
 
             SocketReceiveTimeout = timeout
         End Get
@@ -141,7 +141,7 @@ Public Class Constants
 
             refreshAppSettings()
 
-            Integer.TryParse(ConfigurationManager.AppSettings("socketSendTimeout"), timeout)
+            If Not Integer.TryParse(ConfigurationManager.AppSettings("socketSendTimeout"), timeout) Then timeout = 500
 
             SocketSendTimeout = timeout
         End Get
@@ -153,7 +153,7 @@ Public Class Constants
 
             refreshAppSettings()
 
-            Integer.TryParse(ConfigurationManager.AppSettings("listenerMaxWaitTime"), time)
+            If Not Integer.TryParse(ConfigurationManager.AppSettings("listenerMaxWaitTime"), time) Then time = 60
 
             ListenerMaxWaitTime = time
         End Get
@@ -194,7 +194,7 @@ Public Class Constants
 
             refreshAppSettings()
 
-            Int64.TryParse(ConfigurationManager.AppSettings("cx01ReceiveTimeout"), timeout)
+            If Not Int64.TryParse(ConfigurationManager.AppSettings("cx01ReceiveTimeout"), timeout) Then timeout = 1000
 
             CX01ReceiveTimeout = timeout
         End Get
@@ -207,7 +207,7 @@ Public Class Constants
 
             refreshAppSettings()
 
-            Int64.TryParse(ConfigurationManager.AppSettings("cx01IntercharInterval"), interval)
+            If Not Int64.TryParse(ConfigurationManager.AppSettings("cx01IntercharInterval"), interval) Then interval = 1
 
             CX01IntercharInterval = interval
         End Get
@@ -238,7 +238,7 @@ Public Class Constants
 
             refreshAppSettings()
 
-            Int64.TryParse(ConfigurationManager.AppSettings("cx01HighReceiveTimeout"), timeout)
+            If Not Int64.TryParse(ConfigurationManager.AppSettings("cx01HighReceiveTimeout"), timeout) Then timeout = 1000
 
             CX01HighReceiveTimeout = timeout
         End Get
@@ -250,7 +250,7 @@ Public Class Constants
 
             refreshAppSettings()
 
-            Int64.TryParse(ConfigurationManager.AppSettings("cx01HighIntercharInterval"), interval)
+            If Not Int64.TryParse(ConfigurationManager.AppSettings("cx01HighIntercharInterval"), interval) Then interval = 20
 
             CX01HighIntercharInterval = interval
         End Get
@@ -325,7 +325,7 @@ Public Class Constants
 
             refreshAppSettings()
 
-            Integer.TryParse(ConfigurationManager.AppSettings("ioInterval"), interval)
+            If Not Integer.TryParse(ConfigurationManager.AppSettings("ioInterval"), interval) Then interval = 50
 
             IoInterval = interval
         End Get
@@ -337,7 +337,7 @@ Public Class Constants
 
             refreshAppSettings()
 
-            Integer.TryParse(ConfigurationManager.AppSettings("idMenuAlarms"), id)
+            If Not Integer.TryParse(ConfigurationManager.AppSettings("idMenuAlarms"), id) Then id = 19
 
             IdMenuAlarms = id
         End Get
@@ -353,7 +353,7 @@ Public Class Constants
 
             refreshAppSettings()
 
-            Int64.TryParse(ConfigurationManager.AppSettings("defaultV_NV"), value)
+            If Not Int64.TryParse(ConfigurationManager.AppSettings("defaultV_NV"), value) Then value = 400
 
             DefaultV_NV = value
         End Get
@@ -365,7 +365,7 @@ Public Class Constants
 
             refreshAppSettings()
 
-            Int64.TryParse(ConfigurationManager.AppSettings("defaultV_Max"), value)
+            If Not Int64.TryParse(ConfigurationManager.AppSettings("defaultV_Max"), value) Then value = 500
 
             DefaultV_Max = value
         End Get
@@ -377,7 +377,7 @@ Public Class Constants
 
             refreshAppSettings()
 
-            Int64.TryParse(ConfigurationManager.AppSettings("defaultA_NV"), value)
+            If Not Int64.TryParse(ConfigurationManager.AppSettings("defaultA_NV"), value) Then value = 400
 
             DefaultA_NV = value
         End Get
@@ -389,7 +389,7 @@ Public Class Constants
 
             refreshAppSettings()
 
-            Int64.TryParse(ConfigurationManager.AppSettings("defaultA_Max"), value)
+            If Not Int64.TryParse(ConfigurationManager.AppSettings("defaultA_Max"), value) Then value = 500
 
             DefaultA_Max = value
         End Get
@@ -401,7 +401,7 @@ Public Class Constants
 
             refreshAppSettings()
 
-            Int64.TryParse(ConfigurationManager.AppSettings("defaultW_NV"), value)
+            If Not Int64.TryParse(ConfigurationManager.AppSettings("defaultW_NV"), value) Then value = 240
 
             DefaultW_NV = value
         End Get
@@ -413,7 +413,7 @@ Public Class Constants
 
             refreshAppSettings()
 
-            Int64.TryParse(ConfigurationManager.AppSettings("defaultW_Max"), value)
+            If Not Int64.TryParse(ConfigurationManager.AppSettings("defaultW_Max"), value) Then value = 300
 
             DefaultW_Max = value
         End Get
@@ -425,7 +425,7 @@ Public Class Constants
 
             refreshAppSettings()
 
-            Int64.TryParse(ConfigurationManager.AppSettings("defaultkVA_NV"), value)
+            If Not Int64.TryParse(ConfigurationManager.AppSettings("defaultkVA_NV"), value) Then value = 350
 
             DefaultkVA_NV = value
         End Get
@@ -437,7 +437,7 @@ Public Class Constants
 
             refreshAppSettings()
 
-            Int64.TryParse(ConfigurationManager.AppSettings("defaultkVA_Max"), value)
+            If Not Int64.TryParse(ConfigurationManager.AppSettings("defaultkVA_Max"), value) Then value = 400
 
             DefaultkVA_Max = value
         End Get
@@ -449,7 +449,7 @@ Public Class Constants
 
             refreshAppSettings()
 
-            Int64.TryParse(ConfigurationManager.AppSettings("defaultkVAr_NV"), value)
+            If Not Int64.TryParse(ConfigurationManager.AppSettings("defaultkVAr_NV"), value) Then value = 250
 
             DefaultkVAr_NV = value
         End Get
@@ -461,7 +461,7 @@ Public Class Constants
 
             refreshAppSettings()
 
-            Int64.TryParse(ConfigurationManager.AppSettings("defaultkVAr_Max"), value)
+            If Not Int64.TryParse(ConfigurationManager.AppSettings("defaultkVAr_Max"), value) Then value = 300
 
             DefaultkVAr_Max = value
         End Get
