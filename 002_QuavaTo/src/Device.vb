@@ -1707,6 +1707,6 @@ Public Class Device
         ' Nothing. VB string comparison treats Nothing and an empty string as equal, so a change
         ' between the two is not reported for CodiceModello or Descrizione.
         Return Me.IdCanale <> dtemp.IdCanale OrElse Me.IdDispositivo <> dtemp.IdDispositivo OrElse Me.CodiceModello <> dtemp.CodiceModello OrElse _
-            Me.Descrizione <> dtemp.Descrizione OrElse Me.Nodo <> dtemp.Nodo OrElse Me.NumeroRevisione <> dtemp.NumeroRevisione
+            Me.Descrizione <> dtemp.Descrizione OrElse Not Nullable.Equals(Me.Nodo, dtemp.Nodo) OrElse Me.NumeroRevisione <> dtemp.NumeroRevisione
     End Function
 End Class
