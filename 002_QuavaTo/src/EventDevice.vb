@@ -99,6 +99,6 @@ Public Class EventDevice
 
     Public Overrides Function ToString() As String
         ' Written as id;code;date;description, and the extended detail is appended only when set.
-        Return String.Format("{0};{1};{2};{3}{4}", Id.ToString(), _code, _date.ToString(), _description, If(String.IsNullOrEmpty(_extendedEvent), "", ";" & _extendedEvent))
+        Return String.Format("{0};{1};{2};{3}{4}", Id.ToString(), _code, _date, _description, If(String.IsNullOrEmpty(_extendedEvent), "", ";" & _extendedEvent))
     End Function
 End Class
