@@ -117,10 +117,10 @@ Public Class Indicator
                     Return K & u
                 End If
             ElseIf Math.Abs(v) < 10 ^ 9 Then
-                ' The search and the result both use the upper-cased unit, so this branch returns
-                ' u entirely in capitals.
-                If u.ToUpper().Contains(M) Then
-                    Return u.ToUpper().Replace(M, G)
+                ' A unit that already holds "M" is moved up to "G" instead of getting a second
+                ' prefix.
+                If u.Contains(M) Then
+                    Return u.Replace(M, G)
                 Else
                     Return M & u
                 End If
@@ -172,27 +172,28 @@ Public Class Indicator
     Friend Function getValue(scalable As Boolean, v As Double) As String
 
         If scalable Then
-            ' This test is not on the absolute value, so every negative v lands here and gets 3
-            ' decimals without scaling.
-            If v < 10 ^ 1 Then
+            ' The tests are on the absolute value, as in getUnit, so negative values scale too.
+            If Math.Abs(v) < 10 ^ 1 Then
                 Return String.Format("{0:f3}", v).Replace(",", ".")
-            ElseIf v < 10 ^ 2 Then
+            ElseIf Math.Abs(v) < 10 ^ 2 Then
                 Return String.Format("{0:f2}", v).Replace(",", ".")
-            ElseIf v < 10 ^ 3 Then
+            ElseIf Math.Abs(v) < 10 ^ 3 Then
                 Return String.Format("{0:f1}", v).Replace(",", ".")
-            ElseIf v < 10 ^ 4 Then
+            ElseIf Math.Abs(v) < 10 ^ 4 Then
                 Return String.Format("{0:f0}", v).Replace(",", ".")
-            ElseIf v < 10 ^ 6 Then
+            ElseIf Math.Abs(v) < 10 ^ 6 Then
                 Return getValue(scalable, v / 1000)
-            ElseIf v < 10 ^ 9 Then
+            ElseIf Math.Abs(v) < 10 ^ 9 Then
                 Return getValue(scalable, v / 1000000)
-            ElseIf v < 10 ^ 12 Then
+            ElseIf Math.Abs(v) < 10 ^ 12 Then
                 Return getValue(scalable, v / 1000000000)
+            ElseIf Math.Abs(v) >= 10 ^ 12 Then
+                Return String.Format("{0:f0}", v / 1000000000).Replace(",", ".")
             End If
         Else
             Return v.ToString().Replace(",", ".")
         End If
-        ' Reached for v of 10^12 or more, or NaN, since none of the branches above matched.
+        ' Reached for NaN, since none of the branches above matched.
         Return Nothing
 
     End Function
