@@ -575,8 +575,8 @@ Public Class InteractionLayer
                     ' correct model is closed and requested again with the default-with-reset
                     ' setting.
                     If _currentMainWindow IsNot Nothing AndAlso _currentMainWindow.Equals(GetType(ViewCommand)) Then
-                        _channelClass.Cx01ConnectionSettings = ChannelClass.CX01_CONNECTION_SETTING.DEFAULT_CONNECTION_WITH_RESET
                         If _channelClass IsNot Nothing Then
+                            _channelClass.Cx01ConnectionSettings = ChannelClass.CX01_CONNECTION_SETTING.DEFAULT_CONNECTION_WITH_RESET
                             If _device IsNot Nothing AndAlso _device.IsChannelOpen AndAlso _device.IsModelCorrect Then
                                 ' The close reason is set before closeConnection so the closing
                                 ' code sees it as a window switch, not a user or error close.
@@ -977,6 +977,7 @@ Public Class InteractionLayer
         Dim win As Window = Nothing
         If type = GetType(ViewDevice) Then
             _forceWindowReopen = True
+            Try
             ' With _forceWindowReopen set, openWindow builds a second window of the same type
             ' instead of showing the existing one. closeOthersWindows spares windows of that type,
             ' so the old window stays open until the explicit Close below.
@@ -1001,6 +1002,9 @@ Public Class InteractionLayer
             Else
                 _forceWindowReopen = False
             End If
+            Finally
+                _forceWindowReopen = False
+            End Try
         End If
     End Sub
 
