@@ -41,7 +41,7 @@ Public Class Measure
         Set(ByVal _param As String)
             _indicatoreDefault = _param
 
-            If _indicatoreDefault.Contains(",") Then
+            If _indicatoreDefault IsNot Nothing AndAlso _indicatoreDefault.Contains(",") Then
                 Dim s = _indicatoreDefault.Split(","c)
                 ' With four or more parts, none of the three derived fields is changed and they
                 ' keep their previous values.

@@ -196,6 +196,15 @@ Public Class ModelTests
     End Sub
 
     <Fact>
+    Public Sub MeasuresOfAMenuAreReadAlsoWithoutADefaultIndicator()
+        AddMeasures()
+        Sql("UPDATE Misura SET IdMenuMisura = 3; UPDATE Misura SET IndicatoreDefault = '2,BAR,N' WHERE IdMisura = 5")
+
+        Dim measures As ObservableCollection(Of Measure) = Model.selectMisuraMenu(1, 3, "en")
+        Assert.Equal({"5 BAR", "6 ", "7 "}, measures.OrderBy(Function(m) m.IdMisura).Select(Function(m) $"{m.IdMisura} {m.IndicatoreTipo}").ToArray())
+    End Sub
+
+    <Fact>
     Public Sub ProjectItemsComeFromTheModelAndProjectFilesAreSavedOncePerItem()
         ' J43-J45: the project window's items and the file saved for each; a second save of the
         ' same item fails on the key and updates the name.
