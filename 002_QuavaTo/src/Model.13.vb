@@ -206,7 +206,7 @@ Partial Public Class Model
                                              "			LEFT JOIN (SELECT * FROM Parametro WHERE IdFamiglia IS NULL AND IdModello IS NULL) AS P2 ON MD.CodiceModello=P2.CodiceModello AND P.IdParametro=P2.IdParametro AND P.CodiceParametro=P2.CodiceParametro " & vbCrLf &
                                              "			LEFT JOIN (SELECT * FROM Parametro WHERE CodiceModello IS NULL AND IdModello IS NULL) AS P3 ON MD.IdFamiglia=P3.IdFamiglia AND P.IdParametro=P3.IdParametro AND P.CodiceParametro=P3.CodiceParametro " & vbCrLf &
                                              "		 WHERE D.IdDispositivo={1} AND P.CodiceParametro=@codiceParametro " & vbCrLf &
-                                             "		 ORDER BY CodiceParametro", culture, idDispositivo.ToString())
+                                             "		 ORDER BY CodiceParametro, CASE WHEN P1.IdParametro IS NOT NULL THEN 1 WHEN P2.IdParametro IS NOT NULL THEN 2 ELSE 3 END", culture, idDispositivo.ToString())
             ' The only value bound as a real parameter is the code. The same name is used three
             ' times in the UNION and once in the outer WHERE.
             comm.Parameters.AddWithValue("@codiceParametro", codiceParametro)
