@@ -49,7 +49,7 @@ Partial Public Class Model
 
     ''' <summary>
     ''' Copies a typed row into a Device. Nullable columns are checked with their Is...Null flag and
-    ''' keep the Device defaults when null. Any exception here returns Nothing without logging.
+    ''' keep the Device defaults when null. Any exception here is logged and returns Nothing.
     ''' </summary>
     Private Shared Function getDevice(r As DataSet.Dispositivo_CRUDRow) As Device
         Dim res As Device = Nothing
@@ -118,6 +118,7 @@ Partial Public Class Model
             End If
         Catch ex As Exception
             res = Nothing
+            _log.Error(String.Format("{0} {1}{2}{3}", Utility.whoIAm(System.Reflection.MethodBase.GetCurrentMethod), ex.Message, vbCrLf, ex.StackTrace))
         End Try
 
         Return res
