@@ -133,8 +133,9 @@ Partial Public Class Model
             chVm = Nothing
 
         Catch ex As Exception
-            ' Failures are only logged, so the caller cannot tell whether the save happened.
+            ' Failures are logged and then passed on to the caller.
             _log.Error($"{whoIAm(System.Reflection.MethodBase.GetCurrentMethod())} {ex.Message}{vbCrLf}{ex.StackTrace}")
+            Throw
         Finally
             If Not ta Is Nothing Then ta.Dispose()
             ta = Nothing
