@@ -187,9 +187,8 @@ Partial Public Class Model
     Public Shared Function getColor(ByVal colors As List(Of String), ByVal index As Integer) As String
         Dim color As String = "#F15A22"
         Try
-            ' In Visual Basic, Mod binds tighter than subtraction, so this reads as (index Mod
-            ' colors.Count) - 1.
-            color = colors(index Mod colors.Count - 1)
+            ' The index wraps around the palette, so every entry is used in turn.
+            color = colors(index Mod colors.Count)
         Catch ex As Exception
         End Try
         Return color

@@ -205,6 +205,14 @@ Public Class ModelTests
     End Sub
 
     <Fact>
+    Public Sub LoggedMeasuresTakeThePaletteColoursInTurn()
+        ' ShowChart colours each logged measure by its index.
+        Dim colors As List(Of String) = Model.selectColors()
+        Assert.Equal({colors(0), colors(1), colors(colors.Count - 1), colors(0)},
+                     {0, 1, colors.Count - 1, colors.Count}.Select(Function(i) Model.getColor(colors, i)).ToArray())
+    End Sub
+
+    <Fact>
     Public Sub ProjectItemsComeFromTheModelAndProjectFilesAreSavedOncePerItem()
         ' J43-J45: the project window's items and the file saved for each; a second save of the
         ' same item fails on the key and updates the name.
