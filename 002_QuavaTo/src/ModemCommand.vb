@@ -138,15 +138,16 @@ Public Class InfoPage
                     ' without a line break. A CR at that point ends the row without adding an
                     ' extra empty row.
                     If value(i) <> ControlChars.Cr Then
-                        rows(index) += value(i)
                         index += 1
+                        rows(index) += value(i)
+                        length = 0
                     Else
                         If (i + 1) < value.Length AndAlso value(i + 1) = ControlChars.Lf Then
                             i += 1
                         End If
                         index += 1
+                        length = -1
                     End If
-                    length = -1
                 End If
                 length += 1
             Next

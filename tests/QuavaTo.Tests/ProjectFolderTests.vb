@@ -114,4 +114,15 @@ Public Class ProjectFolderTests
         Assert.Equal(320, cut.Buffer.Length)
     End Sub
 
+    <Fact>
+    Public Sub InfoPageTextTypedPastTwentyCharactersGoesOnInTheNextRow()
+        Dim typed As New InfoPage()
+        typed.AllRows = "ABCDEFGHIJKLMNOPQRSTUV" & vbCrLf & "NEXT"
+
+        Assert.Equal({"ABCDEFGHIJKLMNOPQRST", "UV", "NEXT"}, {typed.Row1, typed.Row2, typed.Row3})
+        Dim buffer As Byte() = typed.Buffer
+        Assert.Equal(320, buffer.Length)
+        Assert.Equal(AscW("U"c), buffer(41))
+    End Sub
+
 End Class
