@@ -43,7 +43,7 @@ Public Class ObjectForScriptingHelper
 
                     commandToExec = Model.selectComandoByIdComando(vm.Device.IdDispositivo, indicator, vm.User.Culture)
                     If commandToExec Is Nothing Then
-                        _log.Error(String.Format("{0} {1}{2}", Utility.whoIAm(MethodBase.GetCurrentMethod), "No command to exec for indicator: ", areaIndex))
+                        _log.Error(String.Format("{0} {1}{2}", Utility.whoIAm(MethodBase.GetCurrentMethod), "No command to exec for indicator: ", indicator))
                     Else
                         ' The device command is looked up by indicator only. Every error is logged
                         ' here and never reaches the page script.
