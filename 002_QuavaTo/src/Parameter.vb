@@ -423,7 +423,7 @@ Public Class Parameter
                     End If
 
                     If valueDefault = ValoreMax Then
-                        Return "ON"
+                        Return "OFF"
                     Else
                         Return If(ValoreDefaultDouble IsNot Nothing, ValoreDefaultDouble.ToString(), Me.ValoreDefault)
                     End If
