@@ -477,8 +477,8 @@ Public Class Sensors
             'Scrittura 1° riga
             streamWriter.WriteLine(String.Format("{0}{1}{2}{3}{4}{5}{6}{7}{8}",
                                                  sensor.TableId.PadRight(14, Space(1)),
-                                                 sensor.XLabel.PadRight(5, Space(1)), sensor.XMin.ToString.PadLeft(3, "0").PadRight(5, Space(1)),
-                                                 sensor.XMax.ToString.PadLeft(3, "0").PadRight(5, Space(1)), sensor.NumSamples.ToString.PadRight(5, Space(1)),
+                                                 sensor.XLabel.PadRight(5, Space(1)), sensor.XMin.ToString("000").PadRight(5, Space(1)),
+                                                 sensor.XMax.ToString("000").PadRight(5, Space(1)), sensor.NumSamples.ToString.PadRight(5, Space(1)),
                                                  sensor.ToIgnore1.PadRight(5, Space(1)), sensor.ToIgnore2.PadRight(5, Space(1)),
                                                  sensor.ToIgnore3.PadRight(5, Space(1)), sensor.XLabelExt))
 

@@ -81,4 +81,23 @@ Public Class SensorTests
         Assert.Equal("0300 0200 0100 ", sensor.Row1ToString)
         Assert.Equal("12345 0000 0007 ", sensor.Row4ToString)
     End Sub
+
+    <Fact>
+    Public Sub ATableStartingBelowZeroGetsAHeaderTheLoaderReads()
+        Dim sensor As Sensor = Table(-5, 100, 4, {900, 700, 500, 300, 100}, {1, 2, 3, 4, 5}, {1, 2, 3, 4, 5}, {1, 2, 3, 4, 5})
+        sensor.TableId = "[TEMP]" : sensor.XLabel = "C" : sensor.ToIgnore1 = "0" : sensor.XLabelExt = "EXT"
+        Dim fileName As String = IO.Path.GetTempFileName()
+        Try
+            Using writer As New IO.StreamWriter(fileName)
+                GetType(Sensors).GetMethod("write", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(New Sensors(Nothing), {writer, sensor})
+            End Using
+            Dim header As String = IO.File.ReadLines(fileName).First()
+            ' Sensors.load reads the header as single-space separated fields and keeps from column 49 on.
+            Assert.Equal("EXT", header.Substring(49))
+            Dim fields As String() = Common.Utility.replaceDoubleSpaces(header).Split(" "c)
+            Assert.Equal({-5, 100, 4}, {Int32.Parse(fields(2)), Int32.Parse(fields(3)), Int32.Parse(fields(4))})
+        Finally
+            IO.File.Delete(fileName)
+        End Try
+    End Sub
 End Class
