@@ -12,7 +12,7 @@ Public Class Uploader
     ''' </summary>
     Public Shared Sub uploadLogOfflineXls(fileName As String, culture As String, ByRef device As Device, ByRef dateFrom As DateTime, ByRef dateTo As DateTime, ByRef measureOffline As ObjectModel.ObservableCollection(Of MeasureOffline), ByRef tmpDataSet As DataSet)
 
-        Dim xlsPkg As OfficeOpenXml.ExcelPackage
+        Dim xlsPkg As OfficeOpenXml.ExcelPackage = Nothing
         Dim xlsSheet As OfficeOpenXml.ExcelWorksheet
         Dim row As Integer
         Dim cell As Integer
@@ -82,6 +82,8 @@ Public Class Uploader
             End If
         Catch ex As Exception
             _log.Error(String.Format("{0} {1}{2}{3}", Utility.whoIAm(System.Reflection.MethodBase.GetCurrentMethod), ex.Message, vbCrLf, ex.StackTrace))
+        Finally
+            If xlsPkg IsNot Nothing Then xlsPkg.Dispose()
         End Try
     End Sub
 
