@@ -246,10 +246,11 @@ Public Class ViewChannel
         _viewModel.Channel.NumeroTelefono = Nothing
 
         ComboBoxKeepAlive.Visibility = Visibility.Visible
-        ' Keep-alive is forced on every call, not just for new channels, so an existing channel's
-        ' stored value is replaced as soon as the dialog loads it. It is 1 for both network kinds
-        ' and CX02, and 0 for CX01, serial and modem.
-        _viewModel.Channel.KeepAlive = 1
+        ' Keep-alive defaults apply only to new channels, so an existing channel keeps its stored
+        ' value. The default is 1 for both network kinds and CX02, and 0 for CX01, serial and modem.
+        If (_viewModel.Channel.IsNew) Then
+            _viewModel.Channel.KeepAlive = 1
+        End If
 
         TextboxModemInitString.Visibility = Visibility.Collapsed
         _viewModel.Channel.StringaInitModem = String.Empty
@@ -294,7 +295,9 @@ Public Class ViewChannel
         _viewModel.Channel.NumeroTelefono = Nothing
 
         ComboBoxKeepAlive.Visibility = Visibility.Visible
-        _viewModel.Channel.KeepAlive = 1
+        If (_viewModel.Channel.IsNew) Then
+            _viewModel.Channel.KeepAlive = 1
+        End If
 
         TextboxModemInitString.Visibility = Visibility.Collapsed
         _viewModel.Channel.StringaInitModem = String.Empty
@@ -357,7 +360,9 @@ Public Class ViewChannel
         _viewModel.Channel.NumeroTelefono = Nothing
 
         ComboBoxKeepAlive.Visibility = Visibility.Visible
-        _viewModel.Channel.KeepAlive = 1
+        If (_viewModel.Channel.IsNew) Then
+            _viewModel.Channel.KeepAlive = 1
+        End If
 
         TextboxModemInitString.Visibility = Visibility.Collapsed
         _viewModel.Channel.StringaInitModem = String.Empty
@@ -408,7 +413,9 @@ Public Class ViewChannel
         _viewModel.Channel.NumeroTelefono = Nothing
 
         ComboBoxKeepAlive.Visibility = Visibility.Visible
-        _viewModel.Channel.KeepAlive = 0
+        If (_viewModel.Channel.IsNew) Then
+            _viewModel.Channel.KeepAlive = 0
+        End If
 
         TextboxModemInitString.Visibility = Visibility.Collapsed
         _viewModel.Channel.StringaInitModem = String.Empty
@@ -475,7 +482,9 @@ Public Class ViewChannel
         _viewModel.Channel.NumeroTelefono = Nothing
 
         ComboBoxKeepAlive.Visibility = Visibility.Visible
-        _viewModel.Channel.KeepAlive = 0
+        If (_viewModel.Channel.IsNew) Then
+            _viewModel.Channel.KeepAlive = 0
+        End If
 
         TextboxModemInitString.Visibility = Visibility.Collapsed
         _viewModel.Channel.StringaInitModem = String.Empty
@@ -522,7 +531,9 @@ Public Class ViewChannel
         TextboxTelephoneNumber.Visibility = Visibility.Visible
 
         ComboBoxKeepAlive.Visibility = Visibility.Visible
-        _viewModel.Channel.KeepAlive = 0
+        If (_viewModel.Channel.IsNew) Then
+            _viewModel.Channel.KeepAlive = 0
+        End If
 
         TextboxModemInitString.Visibility = Visibility.Visible
 
