@@ -89,6 +89,7 @@ Public Class ViewModelCommand
                 ' A device without passwords counts as already read, and a KEEP_ALIVE is queued
                 ' instead.
                 If _device.IsPswAvailable Then
+                    _device.IsPswReadingFromDeviceComplete = False
                     requestQueueItem = New QueueItem(QueueItem.ITEM_TYPE.READ_DEVICE_PASSWORDS)
                     _requestQueue.enqueue(requestQueueItem)
                 Else
@@ -112,6 +113,10 @@ Public Class ViewModelCommand
             ' _channelClass are set. Commands run only after a SUCCESS read.
             If _device Is Nothing Or _channelClass Is Nothing OrElse _device.EsitoUltimaLettura <> Common.Constants.COMMUNICATION_STATUS.SUCCESS Then
                 MessageBox.Show(Application.InteractionLayer.getResource("20035"), Application.InteractionLayer.ApplicationTitle, MessageBoxButton.OK, MessageBoxImage.Exclamation)
+                Exit Sub
+            End If
+
+            If _commandSelected Is Nothing Then
                 Exit Sub
             End If
 

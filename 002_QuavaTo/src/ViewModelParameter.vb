@@ -275,6 +275,7 @@ Public Class ViewModelParameter
                     connect(QuavaTo.ChannelClass.CX01_CONNECTION_SETTING.DEFAULT_CONNECTION, True)
 
                     If _device.IsPswAvailable Then
+                        _device.IsPswReadingFromDeviceComplete = False
                         request = New QueueItem(QueueItem.ITEM_TYPE.READ_DEVICE_PASSWORDS)
                         _requestQueue.enqueue(request)
                     Else
