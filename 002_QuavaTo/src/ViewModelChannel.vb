@@ -208,6 +208,9 @@ Public Class ViewModelChannel
 
     Public Sub New()
         MyBase.New("ViewModelChannel", Application.InteractionLayer.getResource("1065"))
+        ' Commands are created first, so Save and Cancel have a command even if a load below throws.
+        _channelCancel = New DelegateCommand(AddressOf ChannelCancel_Execute, AddressOf ChannelCancel_CanExecute)
+        _channelSave = New DelegateCommand(AddressOf ChannelSave_Execute, AddressOf ChannelSave_CanExecute)
         Try
             ' A channel with no serial port passes String.Empty, so selectCOM is never given
             ' Nothing.
@@ -229,12 +232,9 @@ Public Class ViewModelChannel
             _modbusProtocolCX01 = Model.selectElenco(Me.User.Culture, "ModbusProtocolCX01")
             _bool = Model.selectElenco(Me.User.Culture, "Boolean")
 
-            ' Commands are created last. If any load above throws, this is skipped and Save and
-            ' Cancel stay without a command.
-            _channelCancel = New DelegateCommand(AddressOf ChannelCancel_Execute, AddressOf ChannelCancel_CanExecute)
-            _channelSave = New DelegateCommand(AddressOf ChannelSave_Execute, AddressOf ChannelSave_CanExecute)
         Catch ex As Exception
             _log.Error(String.Format("{0} {1}{2}{3}", Utility.whoIAm(System.Reflection.MethodBase.GetCurrentMethod), ex.Message, vbNewLine, ex.StackTrace))
+            MessageBox.Show(ex.Message, Application.InteractionLayer.ApplicationTitle, MessageBoxButton.OK, MessageBoxImage.Error)
         End Try
     End Sub
 
@@ -266,11 +266,12 @@ Public Class ViewModelChannel
                 If dr = MessageBoxResult.Yes Then
                     Model.saveCanale(Me)
                     ' The window closes only after saveCanale returns. If saving throws, the
-                    ' window stays open and the error is only logged.
+                    ' window stays open and the error is logged and shown.
                     Application.InteractionLayer.closeWindows(GetType(ViewChannel))
                 End If
             Catch ex As Exception
                 _log.Error(String.Format("{0} {1}{2}{3}", Utility.whoIAm(System.Reflection.MethodBase.GetCurrentMethod), ex.Message, vbNewLine, ex.StackTrace))
+                MessageBox.Show(ex.Message, Application.InteractionLayer.ApplicationTitle, MessageBoxButton.OK, MessageBoxImage.Error)
             End Try
         End If
     End Sub
@@ -299,8 +300,8 @@ Public Class ViewModelChannel
                     New ValidationItemSingleValue(Me.Channel.IndirizzoIp, ValidationItemSingleValue.eValidationType.VALID_IP_ADDRESS, _
                                             Nothing, Application.InteractionLayer.getResource("1080"), Application.InteractionLayer.getResource("177")),
                     New ValidationItemSingleValue(Me.Channel.Porta, ValidationItemSingleValue.eValidationType.INTEGER_RANGE, _
-                                           New Dictionary(Of ValidationItemSingleValue.eExtraParam, Object) From {{ValidationItemSingleValue.eExtraParam.MIN_VALUE, 1}, {ValidationItemSingleValue.eExtraParam.MAX_VALUE, 65536}}, _
-                                           String.Format(Application.InteractionLayer.getResource("1078"), 1, 65536), Application.InteractionLayer.getResource("178")),
+                                           New Dictionary(Of ValidationItemSingleValue.eExtraParam, Object) From {{ValidationItemSingleValue.eExtraParam.MIN_VALUE, 1}, {ValidationItemSingleValue.eExtraParam.MAX_VALUE, 65535}}, _
+                                           String.Format(Application.InteractionLayer.getResource("1078"), 1, 65535), Application.InteractionLayer.getResource("178")),
                     New ValidationItemSingleValue(Me.Channel.ProtocolloModbus, ValidationItemSingleValue.eValidationType.STRING_NOT_NULL, _
                                            Nothing, Application.InteractionLayer.getResource("1081"), Application.InteractionLayer.getResource("185")),
                      New ValidationItemSingleValue(Me.Channel.KeepAlive, ValidationItemSingleValue.eValidationType.STRING_NOT_NULL, _
@@ -309,14 +310,14 @@ Public Class ViewModelChannel
                                     )
             ElseIf _channel.Type = Channel.CHANNEL_TYPE.ETHERNET_SERVER Then
                 ' Server checks everything the client does except the IP address. The port bounds
-                ' 1 and 65536 are again shared between the rule and message 1078.
+                ' 1 and 65535 are again shared between the rule and message 1078.
                 ValidationManager = New ValidationHandler(New IValidationItem() {
                     New ValidationItemSingleValue(Me.Channel.Descrizione, ValidationItemSingleValue.eValidationType.STRING_LENGTH, _
                                            New Dictionary(Of ValidationItemSingleValue.eExtraParam, Object) From {{ValidationItemSingleValue.eExtraParam.MIN_VALUE, DescriptionMinLength}, {ValidationItemSingleValue.eExtraParam.MAX_VALUE, DescriptionMaxLength}}, _
                                            String.Format(Application.InteractionLayer.getResource("1078"), DescriptionMinLength, DescriptionMaxLength), Application.InteractionLayer.getResource("186")),
                     New ValidationItemSingleValue(Me.Channel.Porta, ValidationItemSingleValue.eValidationType.INTEGER_RANGE, _
-                                           New Dictionary(Of ValidationItemSingleValue.eExtraParam, Object) From {{ValidationItemSingleValue.eExtraParam.MIN_VALUE, 1}, {ValidationItemSingleValue.eExtraParam.MAX_VALUE, 65536}}, _
-                                           String.Format(Application.InteractionLayer.getResource("1078"), 1, 65536), Application.InteractionLayer.getResource("178")),
+                                           New Dictionary(Of ValidationItemSingleValue.eExtraParam, Object) From {{ValidationItemSingleValue.eExtraParam.MIN_VALUE, 1}, {ValidationItemSingleValue.eExtraParam.MAX_VALUE, 65535}}, _
+                                           String.Format(Application.InteractionLayer.getResource("1078"), 1, 65535), Application.InteractionLayer.getResource("178")),
                     New ValidationItemSingleValue(Me.Channel.ProtocolloModbus, ValidationItemSingleValue.eValidationType.STRING_NOT_NULL, _
                                            Nothing, Application.InteractionLayer.getResource("1081"), Application.InteractionLayer.getResource("185")),
                      New ValidationItemSingleValue(Me.Channel.KeepAlive, ValidationItemSingleValue.eValidationType.STRING_NOT_NULL, _
