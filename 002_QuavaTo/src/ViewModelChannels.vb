@@ -49,6 +49,10 @@ Public Class ViewModelChannels
 
     Public Sub New()
         MyBase.New("ViewModelChannels", Application.InteractionLayer.getResource("1059"))
+        ' Commands are created before loading, so the buttons get a command even if loading throws.
+        _channelNew = New DelegateCommand(AddressOf ChannelNew_Execute, AddressOf ChannelNew_CanExecute)
+        _channelDelete = New DelegateCommand(AddressOf ChannelDelete_Execute, AddressOf ChannelDelete_CanExecute)
+        _channelEdit = New DelegateCommand(AddressOf ChannelEdit_Execute, AddressOf ChannelEdit_CanExecute)
         Try
 
             _channels = Model.selectAllCanale()
@@ -59,11 +63,6 @@ Public Class ViewModelChannels
                 connect(ChannelClass.CX01_CONNECTION_SETTING.DEFAULT_CONNECTION, True)
             End If
 
-            ' Commands are created after loading. If loading throws, the catch leaves all three
-            ' Nothing and the buttons get no command.
-            _channelNew = New DelegateCommand(AddressOf ChannelNew_Execute, AddressOf ChannelNew_CanExecute)
-            _channelDelete = New DelegateCommand(AddressOf ChannelDelete_Execute, AddressOf ChannelDelete_CanExecute)
-            _channelEdit = New DelegateCommand(AddressOf ChannelEdit_Execute, AddressOf ChannelEdit_CanExecute)
 
         Catch ex As Exception
             _log.Error(String.Format("{0} {1}{2}{3}", Utility.whoIAm(System.Reflection.MethodBase.GetCurrentMethod), ex.Message, vbNewLine, ex.StackTrace))
@@ -96,6 +95,7 @@ Public Class ViewModelChannels
             If dr = MessageBoxResult.Yes Then
                 'Elimino il record
                 Model.deleteCanale(CInt(_channel.IdCanale))
+                If _channels IsNot Nothing Then _channels.Remove(_channel)
                 MessageBox.Show(Application.InteractionLayer.getResource("208"), Application.InteractionLayer.ApplicationTitle, _
                                 MessageBoxButton.OK, MessageBoxImage.Information)
             End If
