@@ -159,8 +159,12 @@ Public Class ViewModelChart
 
     Public Sub MeasureAdd_Execute()
         ' This needs at least one loaded measure with a non-null IdMisura, or Item(0) or .Value
-        ' throws here with no handler. The new row defaults to the first measure of the device.
-        ChartMeasures.Add(New ChartMeasure(_chart.IdGrafico, _chart.IdDispositivo, _measures.Item(0).IdMisura.Value, 0, 1, 0, "#F15A22", String.Empty, String.Empty))
+        ' throws and nothing is added. The new row defaults to the first measure of the device.
+        Try
+            ChartMeasures.Add(New ChartMeasure(_chart.IdGrafico, _chart.IdDispositivo, _measures.Item(0).IdMisura.Value, 0, 1, 0, "#F15A22", String.Empty, String.Empty))
+        Catch ex As Exception
+            _log.Error($"{Utility.whoIAm(System.Reflection.MethodBase.GetCurrentMethod())} {ex.Message}{vbCrLf}{ex.StackTrace}")
+        End Try
     End Sub
 
     Public Function MeasureDelete_CanExecute(sender As Object) As Boolean
@@ -214,7 +218,7 @@ Public Class ViewModelChart
 
     Private Sub loadMeasures()
         Try
-            _measures = Model.selectMisuraAll(_chart.IdDispositivo, _user.Culture)
+            Measures = Model.selectMisuraAll(_chart.IdDispositivo, _user.Culture)
         Catch ex As Exception
             _log.Error($"{Utility.whoIAm(System.Reflection.MethodBase.GetCurrentMethod())} {ex.Message}{vbCrLf}{ex.StackTrace}")
         End Try
