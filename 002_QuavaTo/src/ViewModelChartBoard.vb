@@ -241,6 +241,7 @@ Public Class ViewModelChartBoard
         Try
             chartScales = New List(Of ChartScale)
             For Each chartMeasure As ChartMeasure In chartMeasures
+                If chartMeasure Is Nothing Then Continue For
                 cp = False
                 'REM verifica se la scala è stata già inserita
                 For Each item In chartScales
