@@ -56,13 +56,12 @@ Public Class ViewModelCharts
     Public Sub New()
         MyBase.New("ViewModelCharts", Application.InteractionLayer.getResource("1062"))
         Try
-            ' If loading throws, the three commands below are never created and stay Nothing,
-            ' because they share this Try.
-            _charts = Model.selectAllGrafico()
-
+            ' The three commands are created before loading, so they exist even if loading throws.
             _chartNew = New DelegateCommand(Sub() ChartNew_Execute(), Function() ChartNew_CanExecute())
             _chartDelete = New DelegateCommand(Sub() ChartDelete_Execute(), Function() ChartDelete_CanExecute())
             _chartEdit = New DelegateCommand(Sub() ChartEdit_Execute(), Function() ChartEdit_CanExecute())
+
+            _charts = Model.selectAllGrafico()
         Catch ex As Exception
             _log.Error(Utility.whoIAm(Reflection.MethodBase.GetCurrentMethod()) + " " & ex.Message & vbNewLine & ex.StackTrace)
         End Try
@@ -89,16 +88,18 @@ Public Class ViewModelCharts
         Return True
     End Function
     ''' <summary>
-    ''' The chart row is deleted before its measure rows. If the second call throws, the first
+    ''' The measure rows are deleted before the chart row. If the second call throws, the first
     ''' delete has already run and the error is only logged. This relies on _chart having been
     ''' set elsewhere.
     ''' </summary>
     Public Sub ChartDelete_Execute()
+        If _chart Is Nothing Then Exit Sub
         Try
             If MessageBox.Show(Application.InteractionLayer.getResource("207"), Application.InteractionLayer.ApplicationTitle, MessageBoxButton.YesNo, MessageBoxImage.Question) = MessageBoxResult.Yes Then
                 'REM gestione della cancellazione fisica delle imposazioni del grafico all'interno del DB
-                Model.deleteGrafico(CInt(_chart.IdGrafico))
                 Model.deleteGraficoMisura(_chart.IdGrafico)
+                Model.deleteGrafico(CInt(_chart.IdGrafico))
+                Charts = Model.selectAllGrafico()
                 MessageBox.Show(Application.InteractionLayer.getResource("208"), Application.InteractionLayer.ApplicationTitle, MessageBoxButton.OK, MessageBoxImage.Information)
             End If
         Catch ex As Exception
