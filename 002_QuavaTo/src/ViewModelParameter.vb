@@ -336,12 +336,13 @@ Public Class ViewModelParameter
                     If _device.IdMMParAuth <> 0 Then
                         ' When the device names an authorisation measure, that measure is read
                         ' first with the parameters attached, and no write is queued directly. If
-                        ' the measure is not found, only a log line is written and nothing is
-                        ' queued.
+                        ' the measure is not found, a log line is written, nothing is queued and
+                        ' IsBusy is cleared.
                         Dim currentMeasureAuth As Measure = Model.selectMisuraByModelloMisura(_device.IdDispositivo, _device.IdMMParAuth, _user.Culture)
 
                         If currentMeasureAuth Is Nothing Then
                             _log.Error(String.Format("{0} {1}{2}{3}", Utility.whoIAm(System.Reflection.MethodBase.GetCurrentMethod()), "Error: no measure found with ModelMeasureID: ", _device.IdMMParAuth, " for checking parameter write authorization"))
+                            IsBusy = False
                         Else
 
                             request = New QueueItem(QueueItem.ITEM_TYPE.READ_PAR_AUTH)
@@ -418,6 +419,7 @@ Public Class ViewModelParameter
 
                         If currentMeasureAuth Is Nothing Then
                             _log.Error(String.Format("{0} {1}{2}{3}", Utility.whoIAm(System.Reflection.MethodBase.GetCurrentMethod()), "Error: no measure found with ModelMeasureID: ", _device.IdMMParAuth, " for checking parameter write authorization"))
+                            IsBusy = False
                         Else
                             request = New QueueItem(QueueItem.ITEM_TYPE.READ_PAR_AUTH)
                             request.IsSingleMenuParameterSent = False
@@ -656,6 +658,7 @@ Public Class ViewModelParameter
 
         Catch ex As Exception
             _log.Error(String.Format("{0} {1}{2}{3}", Utility.whoIAm(System.Reflection.MethodBase.GetCurrentMethod()), ex.Message, System.Environment.NewLine, ex.StackTrace))
+            If fileReader IsNot Nothing Then fileReader.Close()
         End Try
     End Sub
 
@@ -670,8 +673,8 @@ Public Class ViewModelParameter
     ''' </summary>
     Public Sub ParametersCompare_Execute()
         Try
-            _comparingRequest = True
             If _device IsNot Nothing AndAlso _device.IsConnected Then
+                _comparingRequest = True
                 ' Cleared so the comparison cannot use values from an earlier read.
                 _parametersAllFromDevice = Nothing
                 Dim request As QueueItem = New QueueItem(QueueItem.ITEM_TYPE.PARAMETER_READ_ALL)
@@ -1254,6 +1257,9 @@ Public Class ViewModelParameter
 
         Catch ex As Exception
             _log.Error(String.Format("{0} {1}{2}{3}", Utility.whoIAm(System.Reflection.MethodBase.GetCurrentMethod()), ex.Message, System.Environment.NewLine, ex.StackTrace))
+            If fileReader IsNot Nothing Then fileReader.Close()
+            MessageBox.Show(Application.InteractionLayer.getResource("20004"), Application.InteractionLayer.ApplicationTitle, MessageBoxButton.OK, MessageBoxImage.Warning)
+            Throw
         End Try
     End Sub
 
