@@ -892,6 +892,7 @@ Public Class ViewModelProject
                 ' displayed as 256x128.
                 ImageLogoWidth = imageLogo.Width * 2
                 ImageLogoHeight = imageLogo.Height * 2
+                imageLogo.Dispose()
             End If
 
         Catch ex As Exception
@@ -1223,7 +1224,7 @@ Public Class ViewModelProject
             End If
 
 
-            If askForSave Then
+            If askForSave AndAlso EditedTrdFilePath.Length > 0 Then
                 _log.Info(String.Format("Launch flash loader to write new translations file"))
                 RunFlashLoaderToWriteLanguages(EditedTrdFilePath)
             End If
@@ -1759,6 +1760,7 @@ Public Class ViewModelProject
                     imageLogo = System.Drawing.Image.FromFile(filePath)
                     ImageLogoWidth = imageLogo.Width * 2
                     ImageLogoHeight = imageLogo.Height * 2
+                    imageLogo.Dispose()
 
                     ' Only the file name is recorded. The picked file is not copied, and loadLogo
                     ' later looks for that name inside _projectFolder.
@@ -1774,7 +1776,7 @@ Public Class ViewModelProject
             End If
 
         Catch ex As Exception
-            ThermProtection = Nothing
+            _currentFilenameLOGO = String.Empty
             _log.Error(String.Format("{0} {1}{2}{3}", whoIAm(MethodInfo.GetCurrentMethod), ex.Message, vbCrLf, ex.StackTrace))
         End Try
     End Sub
