@@ -31,6 +31,7 @@ Partial Public Class ViewModelTrend
         Dim savedTrendSettingContainer As TrendSettingContainer = Nothing
 
         Dim dataFromZip As Boolean = False
+        Dim extractFolder As String = String.Empty
 
         Dim inputTrendDataStream As StreamReader = Nothing
         Dim line As String = String.Empty
@@ -70,25 +71,26 @@ Partial Public Class ViewModelTrend
                     dataFromZip = True
                     Try
                         Using zip As ZipFile = New ZipFile(savedFileName)
+                            extractFolder = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
                             Dim entry As ZipEntry
                             For Each entry In zip.Entries
-                                ' Entries whose resolved path would land outside the chosen folder
+                                ' Entries whose resolved path would land outside the extraction folder
                                 ' are skipped, so they are neither matched nor extracted.
-                                If Not IsPathInsideFolder(UserDefaultSaveFolder, entry.FileName) Then
+                                If Not IsPathInsideFolder(extractFolder, entry.FileName) Then
                                     Continue For
                                 End If
                                 ' The match is by case-insensitive suffix, so an entry in a
                                 ' subfolder also qualifies. If several entries match, the last one
                                 ' wins.
                                 If entry.FileName.ToLower.EndsWith("TrendData.dat".ToLower) Then
-                                    savedTrendDataFile = System.IO.Path.Combine(UserDefaultSaveFolder, entry.FileName)
+                                    savedTrendDataFile = System.IO.Path.Combine(extractFolder, entry.FileName)
                                 ElseIf entry.FileName.ToLower.EndsWith("TrendSettings.xml".ToLower) Then
-                                    savedTrendSettingsFile = System.IO.Path.Combine(UserDefaultSaveFolder, entry.FileName)
+                                    savedTrendSettingsFile = System.IO.Path.Combine(extractFolder, entry.FileName)
                                 End If
                                 ' Every entry that passed the folder check is extracted, not only
-                                ' the two trend files. An existing file with the same name in the
-                                ' user's folder is overwritten without a prompt.
-                                entry.Extract(UserDefaultSaveFolder, ExtractExistingFileAction.OverwriteSilently)
+                                ' the two trend files. They go to a new temporary folder, so no
+                                ' file in the user's folder is touched.
+                                entry.Extract(extractFolder, ExtractExistingFileAction.OverwriteSilently)
                             Next
 
                             zip.Dispose()
@@ -359,28 +361,24 @@ Partial Public Class ViewModelTrend
 
                 End If
 
-                ' Only the two trend files are deleted. Any other extracted entries stay in the
-                ' user's folder.
-                If dataFromZip Then
-                    'Delete temp files from disk
-                    Try
-                        If File.Exists(savedTrendDataFile) Then
-                            File.Delete(savedTrendDataFile)
-                        End If
-
-                        If File.Exists(savedTrendSettingsFile) Then
-                            File.Delete(savedTrendSettingsFile)
-                        End If
-                    Catch ex As Exception
-                        _log.Error($"{Utility.whoIAm(MethodBase.GetCurrentMethod())} File still in use by a process {ex.Message}")
-                    End Try
-                End If
-
             End If
         Catch ex As Exception
             ' A parse failure ends the load with only a log entry. Series added before the failure
             ' stay on the plot.
             _log.Error($"{Utility.whoIAm(MethodBase.GetCurrentMethod())} {ex.Message}{vbCrLf}{ex.StackTrace}")
+        Finally
+            If inputTrendDataStream IsNot Nothing Then
+                inputTrendDataStream.Dispose()
+            End If
+            ' The temporary folder and every entry extracted into it are removed on every path,
+            ' including the early returns.
+            If dataFromZip AndAlso Directory.Exists(extractFolder) Then
+                Try
+                    Directory.Delete(extractFolder, True)
+                Catch ex As Exception
+                    _log.Error($"{Utility.whoIAm(MethodBase.GetCurrentMethod())} File still in use by a process {ex.Message}")
+                End Try
+            End If
         End Try
 
     End Sub
@@ -463,6 +461,7 @@ Partial Public Class ViewModelTrend
             ' rescales.
             _currentYDataMin = Double.MaxValue
             _currentYDataMax = Double.MinValue
+            RemoveHandler _yAxis.TransformChanged, AddressOf AdjustYExtent
             AddHandler _yAxis.TransformChanged, New EventHandler(AddressOf AdjustYExtent)
 
         ElseIf _useAutoScale AndAlso (e.ChangeType = AxisChangeTypes.Zoom Or e.ChangeType = AxisChangeTypes.Pan) Then
@@ -517,6 +516,10 @@ Partial Public Class ViewModelTrend
                             End If
                         End If
                     Next
+
+                    If yMin > yMax Then
+                        Return
+                    End If
 
                     extFactor = (yMax - yMin)
 
