@@ -180,7 +180,7 @@ Partial Public Class ViewModelTrend
                                     ' match: for 0..100 on ids 12 and 15 the entry becomes
                                     ' "0;100;<colour>;12@15". A different range for that unit adds
                                     ' a separate entry and so a separate axis.
-                                    If (keyValue.Split(";")(0) + keyValue.Split(";")(1)).Equals(graphSettings.ValueRangeMin.ToString() + graphSettings.ValueRangeMax.ToString()) Then
+                                    If keyValue.Split(";")(0).Equals(graphSettings.ValueRangeMin.ToString()) AndAlso keyValue.Split(";")(1).Equals(graphSettings.ValueRangeMax.ToString()) Then
                                         keyValue += "@" & m.IdMisura
                                         _mDictScale(m.UM)(idx) = keyValue
                                         measureAlreadyInDict = True
@@ -214,7 +214,7 @@ Partial Public Class ViewModelTrend
                                     _yAxis.AxisTitleDistance = 5
                                     ' Field 3 carries every id sharing this range, so the axis key
                                     ' lists all of them and the series lookup below can find it by
-                                    ' substring.
+                                    ' any of those ids.
                                     _yAxis.Key = "yAxis_" & keyValues.Value(i).Split(";")(3) ' Id measure to set the axis key dynamically
                                     _yAxis.Minimum = keyValues.Value(i).Split(";")(0)
                                     _yAxis.Maximum = keyValues.Value(i).Split(";")(1)
@@ -267,9 +267,10 @@ Partial Public Class ViewModelTrend
 
                     If idxLine < 0 Then
                         If _mDictScale.Count > 0 Then
-                            ' This matches the series to the axis whose key contains this
-                            ' measure's id, as set up in the loop above.
-                            keyAxis = PlotModel.Axes.ToList().Where(Function(ax) ax.Key.Contains(shownMeasure.IdMisura.ToString())).FirstOrDefault().Key
+                            ' This matches the series to the axis whose key lists this
+                            ' measure's id, as set up in the loop above, else the main Y axis.
+                            Dim matchedAxis = PlotModel.Axes.ToList().Where(Function(ax) ax.Key IsNot Nothing AndAlso ax.Key.StartsWith("yAxis_") AndAlso Array.IndexOf(ax.Key.Substring(6).Split("@"c), shownMeasure.IdMisura.ToString()) >= 0).FirstOrDefault()
+                            keyAxis = If(matchedAxis IsNot Nothing, matchedAxis.Key, _yAxis.Key)
                         End If
 
                         ' Falls back to black when no colour is stored or the stored string is
