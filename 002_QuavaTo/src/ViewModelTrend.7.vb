@@ -106,7 +106,7 @@ Partial Public Class ViewModelTrend
                             Dim _dpMin As New DataPoint(Double.MaxValue, Double.MaxValue)
                             Dim _dpMax As New DataPoint(Double.MinValue, Double.MinValue)
 
-                            If _series.Points IsNot Nothing Then
+                            If _series.Points IsNot Nothing AndAlso _series.Points.Count > 0 Then
                                 For Each dp As DataPoint In _series.Points
                                     If dp.Y > _dpMax.Y Then
                                         _dpMax = New DataPoint(dp.X, dp.Y)
@@ -218,6 +218,7 @@ Partial Public Class ViewModelTrend
             Return ColorConverter.ConvertFromString(hexColor)
         Catch ex As Exception
             _log.Error($"{Utility.whoIAm(MethodBase.GetCurrentMethod)} {ex.Message}{vbCrLf}{ex.StackTrace}")
+            Return Colors.Black
         End Try
 
     End Function
