@@ -78,6 +78,7 @@ Public Class ViewModelUser
                 End If
             Catch ex As Exception
                 _log.Error($"{Utility.whoIAm(MethodInfo.GetCurrentMethod)} {ex.Message}{vbCrLf}{ex.StackTrace}")
+                MessageBox.Show(ex.Message, Application.InteractionLayer.ApplicationTitle, MessageBoxButton.OK, MessageBoxImage.Error)
             End Try
         End If
     End Sub
