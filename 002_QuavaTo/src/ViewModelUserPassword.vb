@@ -248,6 +248,7 @@ Public Class ViewModelUserPassword
 
         Catch ex As Exception
             _log.Error($"{Utility.whoIAm(MethodInfo.GetCurrentMethod)} {ex.Message}{vbCrLf}{ex.StackTrace}")
+            MessageBox.Show(ex.Message, Application.InteractionLayer.ApplicationTitle, MessageBoxButton.OK, MessageBoxImage.Error)
         Finally
             If _editUserPwdMode Then
                 Application.InteractionLayer.UserChangePassword = Common.Constants.USER_CHANGE_PASSWORD.NO
