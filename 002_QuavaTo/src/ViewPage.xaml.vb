@@ -65,7 +65,7 @@ Public Class ViewPage
         End Try
     End Sub
     Private Sub ButtonMinus_Click(sender As Object, e As EventArgs) Handles ButtonMinus.Click
-        _zoomValue -= 10
+        If _zoomValue > 10 Then _zoomValue -= 10
         zoom()
     End Sub
     Private Sub ButtonPlus_Click(sender As Object, e As EventArgs) Handles ButtonPlus.Click
