@@ -128,7 +128,8 @@ Public Class ViewProject
                         ' TextBoxes whose name starts with "Label" are excluded from highlighting.
                         ' Only other TextBoxes in the same row panel are coloured.
                         If Not txtbox.Name.StartsWith("Label") Then
-                            If CInt(txtbox.Text) > 0 Then 'marks a filled row
+                            Dim rowValue As Integer
+                            If Integer.TryParse(txtbox.Text, rowValue) AndAlso rowValue > 0 Then 'marks a filled row
                                 txtbox.Background = Brushes.LightGreen
                             End If
                         End If
@@ -211,7 +212,7 @@ Public Class ViewProject
             ' The default paste is cancelled, so the assignment below is the only change. It
             ' replaces the whole text rather than inserting at the caret.
             e.CancelCommand()
-            TextBoxInfoPage.Text = String.Join("", lines)
+            TextBoxInfoPage.Text = String.Join("", lines, 0, lastLine + 1)
         End If
     End Sub
 
