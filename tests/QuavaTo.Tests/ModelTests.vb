@@ -213,6 +213,32 @@ Public Class ModelTests
     End Sub
 
     <Fact>
+    Public Sub CommandsAreReadWithTheDeviceNodeProtocolAndAddress()
+        ' The command window lists the device's commands; the event and parameter windows find one by id.
+        DataSetAdapterTests.AddDevices()
+        Sql("UPDATE Dispositivo SET IndirizzoNodo=5 WHERE IdDispositivo=1;" &
+            "INSERT INTO Comando (IdModelloComando, IdModello, IdComando, IdIndirizzoComando, IndirizzoModbus, Valore, IdDizionario, Classe, it, en, Psw) VALUES " &
+            "(1, 10, 329, 1, '1A0F', 7, 'C', 'Comando', 'Azzera', 'Reset', 32)")
+        For Each c As Command In {Assert.Single(Model.selectComando(1, "en")), Model.selectComandoByIdComando(1, 329, "en")}
+            Assert.Equal("1 5 3 1A0F 7 Reset 32", $"{c.IdDispositivo} {c.IndirizzoNodo} {c.ProtocolloModbus} {c.IndirizzoModbus} {c.Valore} {c.Descrizione} {c.Psw}")
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub MeasuresOfAPageAndOfAModelMeasureAreReadIntoTheirFields()
+        ' The page poll reads its measures' node, address, length and read function; the parameter
+        ' write reads the authorisation measure.
+        AddMeasures()
+        Sql("UPDATE Modello SET FunzioneLettura=3; UPDATE Dispositivo SET IndirizzoNodo=5 WHERE IdDispositivo=1;" &
+            "UPDATE Misura SET IndirizzoModbus='1A00', Formato='U16', Accesso='R', Precisione=2 WHERE IdModelloMisura=1;" &
+            "INSERT INTO PaginaIndicatore (Id, IdScenario, IdModello, TipoIndicatore, IdPagina, IdMisura, Zorder) VALUES (1, 1, 10, 'Gauge', 4, 5, 0)")
+        For Each m As Measure In {Assert.Single(Model.SelectMisurePagina(1, 4, "en")), Model.selectMisuraByModelloMisura(1, 1, "en")}
+            Assert.Equal("5 3 1 5 1A00 2 U16 R 1 0 3 2 Voltage V",
+                         $"{m.IndirizzoNodo} {m.ProtocolloModbus} {m.IdIndirizzo} {m.IdMisura} {m.IndirizzoModbus} {m.Lunghezza} {m.Formato} {m.Accesso} {m.Scala} {m.Scalabile} {m.FunzioneLettura} {m.Precisione} {m.Descrizione} {m.UM}")
+        Next
+    End Sub
+
+    <Fact>
     Public Sub ProjectItemsComeFromTheModelAndProjectFilesAreSavedOncePerItem()
         ' J43-J45: the project window's items and the file saved for each; a second save of the
         ' same item fails on the key and updates the name.
