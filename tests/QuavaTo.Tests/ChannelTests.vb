@@ -76,7 +76,7 @@ Public Class ChannelTests
 
     <Fact>
     Public Sub AMeasureReadGoesOutOnTheLinkAndItsAnswerBecomesTheScaledMaskedRoundedValue()
-        ' J14, J18, J41, J13: page, alarm, trend and serial-number reads carry the measure's Scala,
+        ' Page, alarm, trend and serial-number reads carry the measure's Scala,
         ' Mask and Precisione; buildPage, manageAlarmsRead, manageTrendLoadMeasures and
         ' manageModelRead show Value. Each poll keeps the last value in PreviousValue.
         Dim channel As ChannelClass = OpenChannel(3)
@@ -145,7 +145,7 @@ Public Class ChannelTests
 
     <Fact>
     Public Sub AnAnsweredLogStepIsDoneAndNotSentAgain()
-        ' J31, J34: loadMessageReadLogOffline tags the two 0x21F7 reads LOG; sendMessages sends a
+        ' loadMessageReadLogOffline tags the two 0x21F7 reads LOG; sendMessages sends a
         ' message until it is answered and done, then goes on to the next one, so the read ends
         ' and its answer reaches manageLogOfflineReadConfiguration.
         Dim channel As ChannelClass = OpenChannel(3)
@@ -184,7 +184,7 @@ Public Class ChannelTests
 
     <Fact>
     Public Sub ReadAllAndWriteAllWalkTheDevicesProjectItemsInTheirOrder()
-        ' J43: ViewModelProject queues getFirstRead or getFirstWrite with NextItem, and each
+        ' ViewModelProject queues getFirstRead or getFirstWrite with NextItem, and each
         ' handler (manageLogoRead, manageSensRead, manageThermProtRead, manageLogoWrite, ...)
         ' queues NextItem with getNextItem(NextItem) and, for writes, getFileName.
         Dim items As ProjectItems
@@ -229,7 +229,7 @@ Public Class ChannelTests
 
     <Fact>
     Public Sub AWaveformBlockReadIsDrawnOnePointPerSample()
-        ' J37: loadWaveFormRead reads each line's block with Format BUFFER; manageWaveFormRead
+        ' loadWaveFormRead reads each line's block with Format BUFFER; manageWaveFormRead
         ' keeps the answer's data as OndaL1Points and plots UpdateLineSeriesFromValues of it.
         Dim block As New ProtocolModbus(New Byte() {NODE, 3, 4, 128, 200, 255, 0, &H13, &HFD}, ModbusProtocol.Constants.MODBUS_PROTOCOL.RTU, "BUFFER")
 

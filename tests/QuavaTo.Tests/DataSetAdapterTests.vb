@@ -43,8 +43,8 @@ Public Class DataSetAdapterTests
 
     <Fact>
     Public Sub DevicesAreSavedAndReadByTheQueriesOfTheDeviceList()
-        ' J13: the queries saveDispositivo runs: Insert2 and GetMaxIDDispositivo for a new device,
-        ' Update2 and UpdateIdModelloReale for an edit. J9: the device list
+        ' The queries saveDispositivo runs: Insert2 and GetMaxIDDispositivo for a new device,
+        ' Update2 and UpdateIdModelloReale for an edit. The device list
         ' (selectAllDispositivo, selectDispositivoByIdDispositivo) reads GetData or
         ' GetDataByIdDispositivo, copies each row with getDevice, whose unchecked columns must not be
         ' null, and takes each configuration address and length from Model.selectCfg.
@@ -71,8 +71,8 @@ Public Class DataSetAdapterTests
 
     <Fact>
     Public Sub TextsAndListsWrittenByTheImportsAreReadByTheStart()
-        ' J53 replaces the texts (Dizionario2 DeleteAll, Insert1) and every list but the cultures
-        ' (Elenco DeleteAllButCultura, Insert1); J52 adds a culture (Elenco Delete1, Insert1) and
+        ' The driver import replaces the texts (Dizionario2 DeleteAll, Insert1) and every list but the cultures
+        ' (Elenco DeleteAllButCultura, Insert1); the culture import adds a culture (Elenco Delete1, Insert1) and
         ' may be run again. The start and the windows read them through Model.
         Dim texts As New Dizionario2_TableAdapter()
         Dim t As String = "old"
@@ -98,7 +98,7 @@ Public Class DataSetAdapterTests
 
     <Fact>
     Public Sub DriverDatabaseIsReadAndOfflineMeasuresReplaced()
-        ' J53: every DRVEXPR adapter reads a device.db made from Driver.sql; the offline measures
+        ' Every DRVEXPR adapter reads a device.db made from Driver.sql; the offline measures
         ' step empties ModelloMisuraOffline and inserts the rows read.
         _db.CreateDriver()
         Execute(TestDatabase.DRIVER_CONNECTION,

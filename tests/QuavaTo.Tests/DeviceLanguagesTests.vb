@@ -3,7 +3,7 @@ Imports OfficeOpenXml
 Imports Xunit
 
 ''' <summary>
-''' J49: the device display languages. A translations workbook is loaded (EditLang), languages are
+''' The device display languages. A translations workbook is loaded (EditLang), languages are
 ''' chosen within the device's limits as ViewLanguageSelector's Add and OK do, and the edited grid
 ''' is saved to Excel and to the TRD file the flash loader writes (SaveLang), with a fonts folder.
 ''' </summary>

@@ -9,9 +9,9 @@ Imports OxyPlot.Series
 Imports Xunit
 
 ''' <summary>
-''' The exports of Downloader that load under Mono, on the inputs their callers build: J21 events
-''' to txt, J35 the data log to txt, J42 the trend series saved as a zip. The xls exports, the
-''' parameter exports (J25, J29), Uploader.uploadLogOfflineXls and the trend load wait for WPF
+''' The exports of Downloader that load under Mono, on the inputs their callers build: events
+''' to txt, the data log to txt, the trend series saved as a zip. The xls exports, the
+''' parameter exports, Uploader.uploadLogOfflineXls and the trend load wait for WPF
 ''' (QuavaTo.Application, Parameter, Device, ViewModelTrend) and are followed through the code.
 ''' </summary>
 Public Class DownloaderTests
@@ -43,7 +43,7 @@ Public Class DownloaderTests
 
     <Fact>
     Public Sub EventsAreExportedToTextOneLineEachOverAnOlderFile()
-        ' J21: manageEventRead builds each event from the device's texts, extended parts first.
+        ' manageEventRead builds each event from the device's texts, extended parts first.
         Dim withDetail As New EventDevice()
         withDetail.ExtendedEvent = "T=95C"
         withDetail.AddMainElement(12, "01/02/2024;10:11:12;E05,Over   temperature")
@@ -60,7 +60,7 @@ Public Class DownloaderTests
 
     <Fact>
     Public Sub LogIsExportedToTextWithoutTheHiddenMeasures()
-        ' J35: manageLogOfflineReading's table: a date column, then one text column per measure.
+        ' manageLogOfflineReading's table: a date column, then one text column per measure.
         Dim measures As New ObservableCollection(Of MeasureOffline) From {
             New MeasureOffline(1, 7, "V L1", 1, 1), New MeasureOffline(1, 9, "I L1", 2, 1), New MeasureOffline(1, 11, "P", 3, 1)}
         measures(1).Visibile = False
@@ -79,7 +79,7 @@ Public Class DownloaderTests
 
     <Fact>
     Public Sub TrendIsSavedAsAZipOfTheSeriesAndTheSettingsInTheFormTheLoadReads()
-        ' J42 SaveChartsData: ViewModelTrend's axes and series, bound to each other by the view's
+        ' SaveChartsData: ViewModelTrend's axes and series, bound to each other by the view's
         ' first render (Update).
         Dim plot As New PlotModel()
         plot.Axes.Add(New DateTimeAxis With {.Key = "xAxis", .Position = AxisPosition.Bottom})

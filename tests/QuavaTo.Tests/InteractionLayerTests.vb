@@ -1,7 +1,7 @@
 Imports Xunit
 
 ''' <summary>
-''' J1: the shared InteractionLayer as the start fills it. Application (a WPF Application) cannot
+''' The shared InteractionLayer as the start fills it. Application (a WPF Application) cannot
 ''' load under Mono, so Start does what Application_Startup does with the parts that load: the
 ''' user's culture, its Risorsa texts, the settings and the measure enumerators from Model, the
 ''' session's User, then the title and the run mode.
@@ -71,7 +71,7 @@ Public Class InteractionLayerTests
 
     <Fact>
     Public Sub TheSessionGetsTheSavedUserOrANewOneInTheStartsCulture()
-        ' J50: with no saved account every window works on one new User, whose password the
+        ' With no saved account every window works on one new User, whose password the
         ' password window sets for the user window's save.
         Dim layer As InteractionLayer = Start()
         Assert.Equal({String.Empty, String.Empty, "en"}, {layer.User.Username, layer.User.Password, layer.User.Culture})

@@ -105,7 +105,7 @@ Public Class ModbusProtocolTests
         Assert.Equal(-2.0, ProtocolModbus.getData(record.Buffer.Skip(4).ToArray(), 4, record.ModbusProtocol, "SL"))
     End Sub
 
-    ' A parameter-service answer (J22, J25, J27, the device passwords): the 8-byte code "P0102000",
+    ' A parameter-service answer (the parameters and the device passwords): the 8-byte code "P0102000",
     ' the value length 2, the value 300 and a padding byte, read with the parameter's format.
     ' getParameters reads the length at Buffer(8) and the value from Buffer(9) in every framing.
     <Theory>

@@ -32,7 +32,7 @@ Public Class ModelTests
 
     <Fact>
     Public Sub FreshDatabaseIsReadWithoutError()
-        ' Issue 6: the start and the first windows read the seed rows alone.
+        ' The start and the first windows read the seed rows alone.
         Dim settings As Dictionary(Of Integer, Setting) = Model.selectImpostazioni()
         Assert.Equal(6, settings.Count)
         Assert.False(settings(1).ValoreInt.HasValue)
@@ -49,7 +49,7 @@ Public Class ModelTests
     End Sub
 
     ''' <summary>
-    ''' J8: a new channel as saveCanale inserts it (Insert1); a serial or modem channel gets 9600 8N1.
+    ''' A new channel as saveCanale inserts it (Insert1); a serial or modem channel gets 9600 8N1.
     ''' </summary>
     Private Shared Sub AddChannel(description As String, ip As String, port As Long?, serial As String, phone As String, protocol As Long)
         Dim line As Long? = If(serial Is Nothing, New Long?(), 1)
@@ -60,7 +60,7 @@ Public Class ModelTests
 
     <Fact>
     Public Sub ChannelsOfEveryTypeAreSavedListedFoundAndDeleted()
-        ' J7, J8: a channel of each type; the type follows from the columns that are set.
+        ' A channel of each type; the type follows from the columns that are set.
         AddChannel("Adapter CX02", Constants.CX02IpAddress, Constants.CX02Port, Nothing, Nothing, 1)
         AddChannel("Plant", Constants.CX02IpAddress, Constants.CX02Port + 1, Nothing, Nothing, 3)
         AddChannel("Server", Nothing, 5020, Nothing, Nothing, 3)
@@ -90,7 +90,7 @@ Public Class ModelTests
 
     <Fact>
     Public Sub DeletingADeviceDeletesItsProjectFilesAndSelectsTheLastDeviceLeft()
-        ' J9: ViewDevices deletes the project files, then the device, then selects the device
+        ' ViewDevices deletes the project files, then the device, then selects the device
         ' with the highest id left; none is left after the last one.
         DataSetAdapterTests.AddDevices()
         Model.saveProjectFilesByDeviceAndPrjItem(1, ViewModelProject.PROJECT_ITEM.LOGO, "boiler.bmp")
@@ -105,7 +105,7 @@ Public Class ModelTests
 
     <Fact>
     Public Sub TheUserIsSavedOnceAndReadBack()
-        ' J50: the queries saveUtente runs: Insert1 for the first save, Update1 for the next.
+        ' The queries saveUtente runs: Insert1 for the first save, Update1 for the next.
         Dim ta As New Utente_CRUD_TableAdapter()
         Assert.Equal(0, ta.Update1("anna", "secret", "anna@example.org", "en"))
         Assert.Equal(1, ta.Insert1("anna", "secret", "anna@example.org", "en"))
@@ -131,7 +131,7 @@ Public Class ModelTests
 
     <Fact>
     Public Sub SavedChartsAreEditedListedAndDeleted()
-        ' J39, J40: the chart window saves the chart, then replaces its measures; the chart list
+        ' The chart window saves the chart, then replaces its measures; the chart list
         ' deletes a chart and its measures.
         AddMeasures()
         Dim idTrend As Long = Model.saveGrafico(New Chart(0, 1, "Trend", Nothing))
@@ -158,7 +158,7 @@ Public Class ModelTests
 
     <Fact>
     Public Sub TheLogChartIsMadeOnceThenKeptInStepWithTheLoggedMeasures()
-        ' J36: ShowChart makes the device's chart when it has none; later it removes the measures
+        ' ShowChart makes the device's chart when it has none; later it removes the measures
         ' no longer logged and adds the new ones. The chart board reads them by device.
         AddMeasures()
         Assert.Null(Model.selectGraficoByIdDispositivo(1))
@@ -177,7 +177,7 @@ Public Class ModelTests
 
     <Fact>
     Public Sub OfflineMeasuresAreFoundByTypeOnEveryLevelOfTheModel()
-        ' J30 reads the built-in logger's measures, J37 the waveform's; a maximum gets " (MAX)".
+        ' The built-in logger's measures and the waveform's are read by type; a maximum gets " (MAX)".
         AddMeasures()
         Sql("INSERT INTO ModelloMisuraOffline (IdModello, IdMisura, IndiceMisura, Tipo) VALUES (10, 5, 0, 4), (10, 6, 1, 4), (10, 7, 0, 5), (10, 5, 3, 2)")
 
@@ -240,7 +240,7 @@ Public Class ModelTests
 
     <Fact>
     Public Sub ProjectItemsComeFromTheModelAndProjectFilesAreSavedOncePerItem()
-        ' J43-J45: the project window's items and the file saved for each; a second save of the
+        ' The project window's items and the file saved for each; a second save of the
         ' same item fails on the key and updates the name.
         DataSetAdapterTests.AddDevices()
         Sql("INSERT INTO TabellaConfigurazione (IdTabellaConfigurazione, IdConfigurazione, Len, IndirizzoModbus) VALUES " &

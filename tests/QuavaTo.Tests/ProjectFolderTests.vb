@@ -3,9 +3,9 @@ Imports Ionic.Zip
 Imports Xunit
 
 ''' <summary>
-''' J44: the project folder zipped as ViewModelProject.SavePrjFolder_Execute zips it, then listed and
+''' The project folder zipped as ViewModelProject.SavePrjFolder_Execute zips it, then listed and
 ''' partly extracted through FileSelector as ImportPrjFolder and OKFileSelector use it.
-''' J45: the info page text saved and loaded (InfoPage, as SaveInfoPage/ImportInfoPage and the
+''' The info page text saved and loaded (InfoPage, as SaveInfoPage/ImportInfoPage and the
 ''' INFO_TEXT_WRITE buffer use it). The file names a device keeps for its logo and info page are
 ''' in ModelTests.
 ''' </summary>

@@ -2,7 +2,7 @@ Imports System.IO
 Imports Xunit
 
 ''' <summary>
-''' J47: a thermal protection file imported, saved and imported again (ViewModelProject's
+''' A thermal protection file imported, saved and imported again (ViewModelProject's
 ''' Import/SaveThermProtections), and the buffer the device write builds from that file
 ''' (ChannelClass THERM_PROT_WRITE).
 ''' </summary>

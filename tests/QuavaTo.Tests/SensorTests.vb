@@ -1,7 +1,7 @@
 Imports Xunit
 
 ''' <summary>
-''' J46: analog sensor curves. Sensors.load/save and DeleteRow cannot run here (they read Device, and
+''' Analog sensor curves. Sensors.load/save and DeleteRow cannot run here (they read Device, and
 ''' Sensor's cell and label setters reach Application), so each table is set up as Sensors.load sets
 ''' it, and the unit conversion, the row interpolation and the device write buffer run on it.
 ''' </summary>
