@@ -430,7 +430,6 @@ Public Class Sensor
         End Get
     End Property
 
-    'Bug 14444
     Public ReadOnly Property Rows As Byte()
         Get
 
@@ -537,7 +536,6 @@ Public Class Sensor
             Return toReturn
         End Get
     End Property
-    'Bug 14444
 
     Public ReadOnly Property Buffer As Byte()
         Get
