@@ -52,9 +52,9 @@ Partial Public Class ViewModelTrend
         Try
             Dim measuresSplitted = axesList.Item(j).Split(";"c)(3).Split("@"c)
             For Each trendMeasure In measuresSplitted.ToList
-                Dim lsereis = DirectCast(PlotModel.Series.FirstOrDefault(Function(ls) ls.Tag = trendMeasure), LineSeries)
-                If lsereis IsNot Nothing Then
-                    If lsereis.IsVisible Then
+                Dim lineSeries = DirectCast(PlotModel.Series.FirstOrDefault(Function(ls) ls.Tag = trendMeasure), LineSeries)
+                If lineSeries IsNot Nothing Then
+                    If lineSeries.IsVisible Then
                         visible = True
                     End If
                 Else
