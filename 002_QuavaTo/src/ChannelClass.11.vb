@@ -25,7 +25,7 @@ Partial Public Class ChannelClass
         Dim parameter_algo As PARAMETER_ALGORITHM
         Dim measure As Long
         Dim data As Byte() = Nothing
-        Dim baco As Integer = 0
+        Dim modemRunCount As Integer = 0
         Dim str As String = String.Empty
         Dim requestList As List(Of ProtocolModbus) = Nothing
 
@@ -38,12 +38,12 @@ Partial Public Class ChannelClass
                     ' A parameter with neither Value nor ValueStr is skipped and queues nothing.
                     If ((parameter.Value IsNot Nothing) Or (parameter.ValueStr IsNot Nothing)) Then
                         If parameter.Gruppo = 1 Then
-                            ' parameter_algo keeps its value from the previous parameter, so baco
+                            ' parameter_algo keeps its value from the previous parameter, so modemRunCount
                             ' is reset only when a Gruppo 1 parameter follows a parameter of
                             ' another kind. The enable and select writes are therefore queued once
                             ' per consecutive run of Gruppo 1 parameters, not once per parameter.
                             If (parameter_algo <> PARAMETER_ALGORITHM.MODEM_WITH_CHECKSUM) Then
-                                baco = 0
+                                modemRunCount = 0
                             End If
                             parameter_algo = PARAMETER_ALGORITHM.MODEM_WITH_CHECKSUM
                         Else
@@ -151,7 +151,7 @@ Partial Public Class ChannelClass
                             ' The first parameter of a run queues the two modem memory-area writes
                             ' ahead of its own request: enable first, then select. Each of these
                             ' messages uses its register address as MeasureId.
-                            If (baco = 0) Then
+                            If (modemRunCount = 0) Then
                                 messageaux = New Message()
                                 messageaux.ParameterAlgo = parameter_algo
                                 requestaux = New ProtocolModbus(CType(_channel.ProtocolloModbus, MODBUS_PROTOCOL))
@@ -168,7 +168,7 @@ Partial Public Class ChannelClass
                                 messageaux.MeasureId = Convert.ToInt64(parameter.IndirizzoSelezioneAreaMemoriaModem, 16)
                                 _messages.Add(messageaux)
                             End If
-                            baco += 1
+                            modemRunCount += 1
 
                             message = New Message()
                             message.ParameterAlgo = parameter_algo
