@@ -49,7 +49,7 @@ Partial Public Class ChannelClass
 
 
         Sub CheckStatus(ByVal stateInfo As Object)
-            Dim aedt As AutoResetEvent = DirectCast(stateInfo, AutoResetEvent)
+            Dim doneEvent As AutoResetEvent = DirectCast(stateInfo, AutoResetEvent)
             Dim qi As QueueItem
             Dim percInt As Integer
             invokeCount += 1
@@ -63,7 +63,7 @@ Partial Public Class ChannelClass
             ' its own timeout, whichever comes first.
             If invokeCount = maxCount Then
                 invokeCount = 0
-                aedt.Set()
+                doneEvent.Set()
             End If
         End Sub
     End Class
@@ -257,19 +257,19 @@ Partial Public Class ChannelClass
     ''' _answerQueue.
     ''' </summary>
     Private Sub DoingAThreadSleep(ByVal secToSleep As Decimal)
-        Dim aq As AutoResetEvent
+        Dim doneEvent As AutoResetEvent
         Dim sc As StatusChecker
         Dim stateTimer As TimerCallback
         Dim waitTimer As Timer
         Try
-            aq = New AutoResetEvent(False)
+            doneEvent = New AutoResetEvent(False)
             sc = New StatusChecker(secToSleep, _answerQueue)
             stateTimer = New TimerCallback(AddressOf sc.CheckStatus)
 
             _log.Info($"{Common.Utility.whoIAm(System.Reflection.MethodBase.GetCurrentMethod())} Waiting {secToSleep} seconds for CX01 connection")
 
-            waitTimer = New Timer(stateTimer, aq, 25, 25)
-            aq.WaitOne(secToSleep * 1000, False)
+            waitTimer = New Timer(stateTimer, doneEvent, 25, 25)
+            doneEvent.WaitOne(secToSleep * 1000, False)
             ' Disposed once the wait ends, so no more progress items are queued afterwards.
             waitTimer.Dispose()
         Catch ex As Exception
