@@ -37,14 +37,14 @@ Partial Public Class ChannelClass
         Private invokeCount As Decimal
         Private maxCount As Decimal
 
-        Dim aq As ObservableQueue
+        Dim answerQueue As ObservableQueue
 
-        Sub New(ByVal count As Integer, ByRef answq As ObservableQueue)
+        Sub New(ByVal count As Integer, ByRef answerQueue As ObservableQueue)
             ' Initialize counter
             Me.invokeCount = 0
             ' Allows 40 ticks per unit of count. For example, count 5 gives 200 ticks.
             Me.maxCount = Math.Floor(40 * count)
-            Me.aq = answq
+            Me.answerQueue = answerQueue
         End Sub
 
 
@@ -58,7 +58,7 @@ Partial Public Class ChannelClass
             ' Rounds up, so tick 1 of 200 reports 1 and tick 100 reports 50.
             percInt = Integer.Parse(Convert.ToDouble(Math.Ceiling(invokeCount / maxCount * 100)))
             qi.TaskPercentage = percInt
-            Me.aq.enqueue(qi)
+            Me.answerQueue.enqueue(qi)
             ' The counter resets and the event is signalled. The waiter wakes on this signal or on
             ' its own timeout, whichever comes first.
             If invokeCount = maxCount Then
