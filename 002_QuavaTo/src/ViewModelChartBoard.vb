@@ -236,25 +236,25 @@ Public Class ViewModelChartBoard
     End Function
     Private Function getChartScales(chartMeasures As ChartMeasure()) As List(Of ChartScale)
         Dim chartScales As List(Of ChartScale)
-        Dim cp As Boolean
+        Dim scaleListed As Boolean
         chartScales = Nothing
         Try
             chartScales = New List(Of ChartScale)
             For Each chartMeasure As ChartMeasure In chartMeasures
                 If chartMeasure Is Nothing Then Continue For
-                cp = False
+                scaleListed = False
                 'REM verifica se la scala è stata già inserita
                 For Each item In chartScales
                     ' Scales are unique by Min, Max and UM, kept in first-seen order. That
                     ' order numbers the y-axes.
                     If item.Min = chartMeasure.Min And item.Max = chartMeasure.Max And item.UM = chartMeasure.UM Then
-                        cp = True
+                        scaleListed = True
                         Exit For
                     End If
                 Next
 
                 'REM se la scala misura è nuova 
-                If cp = False Then
+                If scaleListed = False Then
                     'REM inserisce la scala nella lista delle scale
                     chartScales.Add(New ChartScale(chartMeasure.Min, chartMeasure.Max, chartMeasure.UM))
                 End If
