@@ -492,12 +492,12 @@ Partial Public Class ViewModelTrend
                 Dim lineSerie1 =
                         CType(PlotModel.Series.FirstOrDefault(
                         Function(s)
-                            ' switcher only receives the TryParse result.
-                            Dim switcher As Long = 0
+                            ' parsedTag only receives the TryParse result.
+                            Dim parsedTag As Long = 0
                             ' Series whose Tag is not numeric are skipped before CType, so they
                             ' cannot throw. This includes a Tag of Nothing, since CStr gives ""
                             ' for it.
-                            Return Long.TryParse(CStr(s.Tag), switcher) AndAlso CType(s.Tag, Long) = TrendingMeasure1Selected.IdMisura
+                            Return Long.TryParse(CStr(s.Tag), parsedTag) AndAlso CType(s.Tag, Long) = TrendingMeasure1Selected.IdMisura
                         End Function), LineSeries)
                 ' Without a matching series, only the stored IsLineVisible changes.
                 If lineSerie1 IsNot Nothing Then
