@@ -33,7 +33,7 @@ Partial Public Class BaseViewModel
         Dim fPosPayload As Byte = 0
         Dim language As String = "0"
         Dim listaModelli As List(Of DeviceModel)
-        Dim foundLanguageCompatible As Long? = Nothing
+        Dim matchedIdModello As Long? = Nothing
         Dim mismatchWithFamily As Boolean = False
         Dim mismatchWithCustomer As Boolean = False
         Dim existCustomerCode As Boolean = True
@@ -175,7 +175,7 @@ Partial Public Class BaseViewModel
                                    Not mismatchWithFamily AndAlso
                                     (((modello.FamilyCode Is Nothing And famigliaCliente Is Nothing) OrElse (modello.FamilyCode IsNot Nothing AndAlso famigliaCliente IsNot Nothing AndAlso modello.FamilyCode = famigliaCliente))) Then
 
-                                    foundLanguageCompatible = modello.IdModello
+                                    matchedIdModello = modello.IdModello
                                     language = modello.Font
                                     Exit For
                                 End If
@@ -208,15 +208,15 @@ Partial Public Class BaseViewModel
             End If
 
         Catch ex As Exception
-            foundLanguageCompatible = Nothing
+            matchedIdModello = Nothing
             _errorOnIdentificationDevice = True
             _log.Error($"{Utility.whoIAm(MethodBase.GetCurrentMethod())} {ex.Message}{vbNewLine}{ex.StackTrace}")
         End Try
 
-        ' The flag is recomputed from the result alone. After an exception foundLanguageCompatible
+        ' The flag is recomputed from the result alone. After an exception matchedIdModello
         ' is Nothing, so the flag ends True again.
         _errorOnIdentificationDevice = False
-        If foundLanguageCompatible Is Nothing Then
+        If matchedIdModello Is Nothing Then
             _errorOnIdentificationDevice = True
             ' Warnings are shown only for no messages or a single READ_DEVICE_IDENTIFICATION
             ' request. After an off-range read, the warning is skipped when Tag is "RECURSIVE".
@@ -243,11 +243,11 @@ Partial Public Class BaseViewModel
                     End If
                 End If
             ElseIf messages.Count > 1 AndAlso existCustomerCode Then
-                foundLanguageCompatible = Nothing
+                matchedIdModello = Nothing
             End If
         End If
 
-        Return foundLanguageCompatible
+        Return matchedIdModello
 
 
 
