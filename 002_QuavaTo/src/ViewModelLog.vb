@@ -379,30 +379,30 @@ Public Class ViewModelLog
             Return
         End If
 
-        Dim openFileDlg = New SaveFileDialog()
-        openFileDlg.InitialDirectory = UserDefaultSaveFolder
+        Dim saveFileDlg = New SaveFileDialog()
+        saveFileDlg.InitialDirectory = UserDefaultSaveFolder
         ' The default file name is the device description, an underscore and a 14-digit local
         ' timestamp in yyyyMMddHHmmss form.
-        openFileDlg.FileName = String.Format("{0}_{1}", Device.Descrizione,
+        saveFileDlg.FileName = String.Format("{0}_{1}", Device.Descrizione,
                                              String.Format("{0:yyyyMMddHHmmss}", DateTime.Now))
-        openFileDlg.DefaultExt = ".xlsx"
-        openFileDlg.Filter = "Excel files (*.xlsx,*.xls)|*.xlsx;*.xls|Text files (*.txt)|*.txt"
-        If openFileDlg.ShowDialog Then
-            UserDefaultSaveFolder = Path.GetDirectoryName(openFileDlg.FileName)
+        saveFileDlg.DefaultExt = ".xlsx"
+        saveFileDlg.Filter = "Excel files (*.xlsx,*.xls)|*.xlsx;*.xls|Text files (*.txt)|*.txt"
+        If saveFileDlg.ShowDialog Then
+            UserDefaultSaveFolder = Path.GetDirectoryName(saveFileDlg.FileName)
             ' Any extension containing "txt" goes to the text writer. .xlsx and .xls both take the
             ' Excel branch.
-            If (Path.GetExtension(openFileDlg.FileName).Contains("txt")) Then
-                Downloader.downloadLogOfflineTxt(_measuresOffline, DataLog.ToTable, openFileDlg.FileName)
+            If (Path.GetExtension(saveFileDlg.FileName).Contains("txt")) Then
+                Downloader.downloadLogOfflineTxt(_measuresOffline, DataLog.ToTable, saveFileDlg.FileName)
             Else
                 ' The export format follows the reading type stored in InteractionLayer, not the
                 ' local field. Only GetDataFromMemory and ShowChart_Execute copy it there. When it
                 ' is READ_NOTHING, no Excel file is written.
                 If (Application.InteractionLayer.MeasureOfflineLastReadingType = LAST_READING_TYPE.READ_BUILTIN_MEM) Then
-                    Downloader.downloadLogOfflineBuiltInMemXls(_device.IdDispositivo, _measuresOffline, DataLog.ToTable, openFileDlg.FileName)
+                    Downloader.downloadLogOfflineBuiltInMemXls(_device.IdDispositivo, _measuresOffline, DataLog.ToTable, saveFileDlg.FileName)
                 ElseIf (Application.InteractionLayer.MeasureOfflineLastReadingType = LAST_READING_TYPE.READ_EXP_MEM) Then
                     ' The expansion-memory export reads DateFrom and DateTo from InteractionLayer
                     ' with .Value, so both must have been published by an earlier read or chart.
-                    Downloader.downloadLogOfflineXls(_device.IdDispositivo, _measuresOffline, DataLog.ToTable, openFileDlg.FileName, Application.InteractionLayer.DateFrom.Value, Application.InteractionLayer.DateTo.Value)
+                    Downloader.downloadLogOfflineXls(_device.IdDispositivo, _measuresOffline, DataLog.ToTable, saveFileDlg.FileName, Application.InteractionLayer.DateFrom.Value, Application.InteractionLayer.DateTo.Value)
 
                 End If
             End If
