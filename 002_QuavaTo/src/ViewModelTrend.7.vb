@@ -317,8 +317,8 @@ Partial Public Class ViewModelTrend
 
             Dim serializer As New XmlSerializer(GetType(TrendSettingContainer))
 
-            Using writer As New StreamReader(xmlSettings)
-                Dim obj As TrendSettingContainer = serializer.Deserialize(writer)
+            Using reader As New StreamReader(xmlSettings)
+                Dim obj As TrendSettingContainer = serializer.Deserialize(reader)
                 Return obj
             End Using
         Catch ex As Exception
