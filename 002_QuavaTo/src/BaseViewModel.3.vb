@@ -408,7 +408,7 @@ Partial Public Class BaseViewModel
         End Try
     End Sub
 
-    Public Sub connect(Optional CxO1InitSettings As ChannelClass.CX01_CONNECTION_SETTING = ChannelClass.CX01_CONNECTION_SETTING.DEFAULT_CONNECTION, Optional getSerialFromDevice As Boolean = True)
+    Public Sub connect(Optional cx01InitSettings As ChannelClass.CX01_CONNECTION_SETTING = ChannelClass.CX01_CONNECTION_SETTING.DEFAULT_CONNECTION, Optional getSerialFromDevice As Boolean = True)
         Dim item As QueueItem
         Try
             ' These flags are reset on every attempt so that a cancel or adapter conflict from an
@@ -429,7 +429,7 @@ Partial Public Class BaseViewModel
                     .Cx01ConnectionSettings = ChannelClass.CX01_CONNECTION_SETTING.CONNECTION_WITH_HIGH_DELAYS
                 Else
                     ' otherwise we set it according to the USB Adapter
-                    .Cx01ConnectionSettings = CxO1InitSettings
+                    .Cx01ConnectionSettings = cx01InitSettings
                 End If
 
                 ' Start ChannelClass and establish a connection
