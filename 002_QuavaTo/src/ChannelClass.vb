@@ -223,13 +223,13 @@ Partial Public Class ChannelClass
     ''' Stores the references as given, with no checks. run dereferences _answerQueue and _channel,
     ''' so both must be set before it starts.
     ''' </summary>
-    Public Sub New(ByVal channel As Channel, ByVal device As Device, ByVal user As User, ByVal serialPort As SerialPort, ByVal socket As Socket, ByVal hdiDevice As HidDevice, ByVal requestQueue As ObservableQueue, ByVal answerQueue As ObservableQueue)
+    Public Sub New(ByVal channel As Channel, ByVal device As Device, ByVal user As User, ByVal serialPort As SerialPort, ByVal socket As Socket, ByVal hidDevice As HidDevice, ByVal requestQueue As ObservableQueue, ByVal answerQueue As ObservableQueue)
         _channel = channel
         _device = device
         _user = user
         Me.SerialPort = serialPort
         Me.Socket = socket
-        Me.HIDevice = hdiDevice
+        Me.HIDevice = hidDevice
         _requestQueue = requestQueue
         _answerQueue = answerQueue
 
