@@ -571,7 +571,7 @@ Partial Public Class BaseViewModel
             Return _serialPort
         End Get
         Set(ByVal value As SerialPort)
-            ' No change notification is raised, so bindings on SerialPort, Socket and HDIDevice do
+            ' No change notification is raised, so bindings on SerialPort, Socket and HIDevice do
             ' not refresh when they are replaced.
             _serialPort = value
         End Set
@@ -586,7 +586,7 @@ Partial Public Class BaseViewModel
         End Set
     End Property
 
-    Public Property HDIDevice() As HidDevice
+    Public Property HIDevice() As HidDevice
         Get
             Return _hidDevice
         End Get
