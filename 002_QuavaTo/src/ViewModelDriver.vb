@@ -388,7 +388,7 @@ Public Class ViewModelDriver
 
         ' Total number of steps shown in the status text as "n/17". It has to match the number of
         ' numbered steps below.
-        Dim _tot As String = "17"
+        Dim totalSteps As String = "17"
         Dim idFamiglia As Nullable(Of Long) = Nothing
         Dim codiceModello As String = Nothing
         Dim idModello As Nullable(Of Long) = Nothing
@@ -523,7 +523,7 @@ Public Class ViewModelDriver
 
             '1° ---------------------------------------------------
 
-            StatusDescription = String.Format("{0} {1}/{2}", Application.InteractionLayer.getResource("1025"), "1", _tot)
+            StatusDescription = String.Format("{0} {1}/{2}", Application.InteractionLayer.getResource("1025"), "1", totalSteps)
             indice = 0
             ' Progress restarts at 0 for every step. The bar shows progress within the current
             ' table, while the step number appears in StatusDescription as n/17.
@@ -636,7 +636,7 @@ Public Class ViewModelDriver
 
             '2° ---------------------------------------------------
 
-            StatusDescription = String.Format("{0} {1}/{2}", Application.InteractionLayer.getResource("1025"), "2", _tot)
+            StatusDescription = String.Format("{0} {1}/{2}", Application.InteractionLayer.getResource("1025"), "2", totalSteps)
             indice = 0
             _backgroundWorker.ReportProgress(0)
 
@@ -700,7 +700,7 @@ Public Class ViewModelDriver
             End If
 
             '3° ---------------------------------------------------
-            StatusDescription = String.Format("{0} {1}/{2}", Application.InteractionLayer.getResource("1025"), "3", _tot)
+            StatusDescription = String.Format("{0} {1}/{2}", Application.InteractionLayer.getResource("1025"), "3", totalSteps)
             indice = 0
             _backgroundWorker.ReportProgress(0)
 
@@ -809,7 +809,7 @@ Public Class ViewModelDriver
 
             '4° ---------------------------------------------------
 
-            StatusDescription = String.Format("{0} {1}/{2}", Application.InteractionLayer.getResource("1025"), "4", _tot)
+            StatusDescription = String.Format("{0} {1}/{2}", Application.InteractionLayer.getResource("1025"), "4", totalSteps)
             indice = 0
             _backgroundWorker.ReportProgress(0)
 
@@ -855,7 +855,7 @@ Public Class ViewModelDriver
 
             '5° ---------------------------------------------------
 
-            StatusDescription = String.Format("{0} {1}/{2}", Application.InteractionLayer.getResource("1025"), "5", _tot)
+            StatusDescription = String.Format("{0} {1}/{2}", Application.InteractionLayer.getResource("1025"), "5", totalSteps)
             indice = 0
             _backgroundWorker.ReportProgress(0)
 
@@ -920,7 +920,7 @@ Public Class ViewModelDriver
 
             '6° ---------------------------------------------------
 
-            StatusDescription = String.Format("{0} {1}/{2}", Application.InteractionLayer.getResource("1025"), "6", _tot)
+            StatusDescription = String.Format("{0} {1}/{2}", Application.InteractionLayer.getResource("1025"), "6", totalSteps)
             indice = 0
             _backgroundWorker.ReportProgress(0)
 
@@ -970,7 +970,7 @@ Public Class ViewModelDriver
             '7° ---------------------------------------------------
 
 
-            StatusDescription = String.Format("{0} {1}/{2}", Application.InteractionLayer.getResource("1025"), "7", _tot)
+            StatusDescription = String.Format("{0} {1}/{2}", Application.InteractionLayer.getResource("1025"), "7", totalSteps)
             indice = 0
             _backgroundWorker.ReportProgress(0)
 
@@ -1037,7 +1037,7 @@ Public Class ViewModelDriver
 
             '8° ---------------------------------------------------
 
-            StatusDescription = String.Format("{0} {1}/{2}", Application.InteractionLayer.getResource("1025"), "8", _tot)
+            StatusDescription = String.Format("{0} {1}/{2}", Application.InteractionLayer.getResource("1025"), "8", totalSteps)
             indice = 0
             _backgroundWorker.ReportProgress(0)
 
@@ -1177,7 +1177,7 @@ Public Class ViewModelDriver
 
             '9° ---------------------------------------------------
 
-            StatusDescription = String.Format("{0} {1}/{2}", Application.InteractionLayer.getResource("1025"), "9", _tot)
+            StatusDescription = String.Format("{0} {1}/{2}", Application.InteractionLayer.getResource("1025"), "9", totalSteps)
             indice = 0
             _backgroundWorker.ReportProgress(0)
 
@@ -1247,7 +1247,7 @@ Public Class ViewModelDriver
 
             '10° ---------------------------------------------------
 
-            StatusDescription = String.Format("{0} {1}/{2}", Application.InteractionLayer.getResource("1025"), "10", _tot)
+            StatusDescription = String.Format("{0} {1}/{2}", Application.InteractionLayer.getResource("1025"), "10", totalSteps)
             indice = 0
             _backgroundWorker.ReportProgress(0)
 
@@ -1369,7 +1369,7 @@ Public Class ViewModelDriver
             End If
 
             '11° ---------------------------------------------------
-            StatusDescription = String.Format("{0} {1}/{2}", Application.InteractionLayer.getResource("1025"), "11", _tot)
+            StatusDescription = String.Format("{0} {1}/{2}", Application.InteractionLayer.getResource("1025"), "11", totalSteps)
             indice = 0
             _backgroundWorker.ReportProgress(0)
 
@@ -1442,7 +1442,7 @@ Public Class ViewModelDriver
 
             '12° ---------------------------------------------------
 
-            StatusDescription = String.Format("{0} {1}/{2}", Application.InteractionLayer.getResource("1025"), "12", _tot)
+            StatusDescription = String.Format("{0} {1}/{2}", Application.InteractionLayer.getResource("1025"), "12", totalSteps)
             indice = 0
             _backgroundWorker.ReportProgress(0)
 
@@ -1552,7 +1552,7 @@ Public Class ViewModelDriver
             End If
 
             '13° ---------------------------------------------------
-            StatusDescription = String.Format("{0} {1}/{2}", Application.InteractionLayer.getResource("1025"), "13", _tot)
+            StatusDescription = String.Format("{0} {1}/{2}", Application.InteractionLayer.getResource("1025"), "13", totalSteps)
             indice = 0
             _backgroundWorker.ReportProgress(0)
 
@@ -1625,7 +1625,7 @@ Public Class ViewModelDriver
 
             '14° ---------------------------------------------------
 
-            StatusDescription = String.Format("{0} {1}/{2}", Application.InteractionLayer.getResource("1025"), "14", _tot)
+            StatusDescription = String.Format("{0} {1}/{2}", Application.InteractionLayer.getResource("1025"), "14", totalSteps)
 
             ' These are cleared before the step. The loop below also resets each of them for every
             ' row, so no value carries over between rows.
@@ -1943,7 +1943,7 @@ Public Class ViewModelDriver
             End If
 
             '15° ---------------------------------------------------
-            StatusDescription = String.Format("{0} {1}/{2}", Application.InteractionLayer.getResource("1025"), "15", _tot)
+            StatusDescription = String.Format("{0} {1}/{2}", Application.InteractionLayer.getResource("1025"), "15", totalSteps)
             indice = 0
             _backgroundWorker.ReportProgress(0)
 
@@ -1994,7 +1994,7 @@ Public Class ViewModelDriver
             End If
 
             '16° ---------------------------------------------------
-            StatusDescription = String.Format("{0} {1}/{2}", Application.InteractionLayer.getResource("1025"), "16", _tot)
+            StatusDescription = String.Format("{0} {1}/{2}", Application.InteractionLayer.getResource("1025"), "16", totalSteps)
             indice = 0
             _backgroundWorker.ReportProgress(0)
 
@@ -2047,7 +2047,7 @@ Public Class ViewModelDriver
 
             '17° ---------------------------------------------------
 
-            StatusDescription = String.Format("{0} {1}/{2}", Application.InteractionLayer.getResource("1025"), "17", _tot)
+            StatusDescription = String.Format("{0} {1}/{2}", Application.InteractionLayer.getResource("1025"), "17", totalSteps)
 
             ElencoTableAdapterLingua = New DataSetTableAdapters.Elenco_TableAdapter()
 
