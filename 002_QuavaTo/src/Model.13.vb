@@ -6,7 +6,7 @@ Imports Common.Utility
 
 Partial Public Class Model
 
-#Region "M0DEL PARAMS"
+#Region "MODEL PARAMS"
     ''' <summary>
     ''' Resolves one parameter for a device by its code, with text columns in the language named by
     ''' culture. Returns Nothing both when no row matches and when anything fails; the cause of a
@@ -434,7 +434,7 @@ Partial Public Class Model
 
 #End Region
 
-#Region "M0DEL PARAMS CFG2"
+#Region "MODEL PARAMS CFG2"
 
     ''' <summary>
     ''' Returns a two-element array: the configuration's Modbus address, and its length as text. For
