@@ -1,6 +1,6 @@
 Imports System.ComponentModel
 Imports Common
-Imports HidLibrary2
+Imports HidLibrary
 Imports log4net
 Imports ModbusProtocol
 Imports System.Windows.Threading
