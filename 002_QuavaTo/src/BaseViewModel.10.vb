@@ -272,7 +272,7 @@ Partial Public Class BaseViewModel
     End Function
 
     Protected Function GetEncodedString(stringToEncode As String, encAction As Constants.ENCODING_DIRECTION) As String
-        Dim originalEncoding As UInteger = "1252"
+        Dim originalEncoding As UInteger = 1252
         Dim originalLangID As Byte = 0
 
         ' Language code 0 means none was read. The application code page is used only if its
@@ -290,9 +290,9 @@ Partial Public Class BaseViewModel
         ' for byte; the other branch reverses this. With 1252 on both sides the string is
         ' unchanged. Empty or whitespace input returns Nothing, not the input.
         If encAction = Constants.ENCODING_DIRECTION.READ_FROM_DEVICE Then
-            Return If(String.IsNullOrWhiteSpace(stringToEncode), Nothing, Text.Encoding.GetEncoding(CInt(originalEncoding)).GetString(System.Text.Encoding.GetEncoding(CInt("1252")).GetBytes(stringToEncode)))
+            Return If(String.IsNullOrWhiteSpace(stringToEncode), Nothing, Text.Encoding.GetEncoding(CInt(originalEncoding)).GetString(System.Text.Encoding.GetEncoding(1252).GetBytes(stringToEncode)))
         Else
-            Return If(String.IsNullOrWhiteSpace(stringToEncode), Nothing, Text.Encoding.GetEncoding(CInt("1252")).GetString(System.Text.Encoding.GetEncoding(CInt(originalEncoding)).GetBytes(stringToEncode)))
+            Return If(String.IsNullOrWhiteSpace(stringToEncode), Nothing, Text.Encoding.GetEncoding(1252).GetString(System.Text.Encoding.GetEncoding(CInt(originalEncoding)).GetBytes(stringToEncode)))
         End If
     End Function
 

@@ -304,15 +304,15 @@ Public Class DeviceLanguages
         If dictLanguages.Count = 1 Then
           For Each fontType As String In listFontTypes
             ' Font files are read in the same 1252 code page used to write the whole file.
-            sb.Append(File.ReadAllText(getPathFileByFontCode("CY", fontType), Text.Encoding.GetEncoding(CInt("1252"))))
-            sb.Append(File.ReadAllText(getPathFileByFontCode("CE", fontType), Text.Encoding.GetEncoding(CInt("1252"))))
+            sb.Append(File.ReadAllText(getPathFileByFontCode("CY", fontType), Text.Encoding.GetEncoding(1252)))
+            sb.Append(File.ReadAllText(getPathFileByFontCode("CE", fontType), Text.Encoding.GetEncoding(1252)))
           Next fontType
         ElseIf dictLanguages.Count = 3 Then
           dictLanguages.Remove("WE")
 
           For Each fontType As String In listFontTypes
             For Each lang As KeyValuePair(Of String, Integer) In dictLanguages
-              sb.Append(File.ReadAllText(getPathFileByFontCode(lang.Key, fontType), Text.Encoding.GetEncoding(CInt("1252"))))
+              sb.Append(File.ReadAllText(getPathFileByFontCode(lang.Key, fontType), Text.Encoding.GetEncoding(1252)))
             Next lang
           Next fontType
         ElseIf dictLanguages.Count = 2 Then
@@ -324,10 +324,10 @@ Public Class DeviceLanguages
 
           For Each fontType As String In listFontTypes
             For Each lang As KeyValuePair(Of String, Integer) In dictLanguages
-              sb.Append(File.ReadAllText(getPathFileByFontCode(lang.Key, fontType), Text.Encoding.GetEncoding(CInt("1252"))))
+              sb.Append(File.ReadAllText(getPathFileByFontCode(lang.Key, fontType), Text.Encoding.GetEncoding(1252)))
             Next lang
 
-            sb.Append(File.ReadAllText(getPathFileByFontCode(listHexFonts(0), fontType), Text.Encoding.GetEncoding(CInt("1252"))))
+            sb.Append(File.ReadAllText(getPathFileByFontCode(listHexFonts(0), fontType), Text.Encoding.GetEncoding(1252)))
           Next fontType
         End If
 
@@ -337,7 +337,7 @@ Public Class DeviceLanguages
       End If
 
       ' Nothing is written if any earlier step throws, e.g. a missing font file.
-      File.WriteAllText(filename, sb.ToString(), Text.Encoding.GetEncoding(CInt("1252")))
+      File.WriteAllText(filename, sb.ToString(), Text.Encoding.GetEncoding(1252))
     Catch ex As Exception
       _log.Error($"{Utility.whoIAm(System.Reflection.MethodBase.GetCurrentMethod())} {ex.Message}{vbCrLf}{ex.StackTrace}")
     End Try
@@ -515,7 +515,7 @@ Public Class DeviceLanguages
       Select Case type
         Case "LANG"
         Case Else
-          strToChange = Encoding.GetEncoding(CInt("1252")).GetString(Encoding.GetEncoding(CInt(lang.EncodingCode)).GetBytes(testo))
+          strToChange = Encoding.GetEncoding(1252).GetString(Encoding.GetEncoding(CInt(lang.EncodingCode)).GetBytes(testo))
       End Select
     End If
     Return strToChange

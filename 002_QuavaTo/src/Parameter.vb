@@ -1646,7 +1646,7 @@ Public Class Parameter
     Private Function GetEncodedString(stringToEncode As String, encAction As ENCODING_DIRECTION) As String
         Dim returnValue As String
         ' Code page 1252 stays in use whenever none of the branches below picks another one.
-        Dim langCodePage As UInteger = "1252"
+        Dim langCodePage As UInteger = 1252
         Dim langID As Byte = 0
         Dim currentDevice As Device = Nothing
 
@@ -1673,9 +1673,9 @@ Public Class Parameter
                 ' page, and writing does the reverse. With page 1252 in both directions, text made
                 ' of 1252 chars comes back unchanged. Chars the target page lacks are replaced by
                 ' that encoding's fallback.
-                returnValue = If(String.IsNullOrWhiteSpace(stringToEncode), Nothing, Text.Encoding.GetEncoding(CInt(langCodePage)).GetString(Text.Encoding.GetEncoding(CInt("1252")).GetBytes(stringToEncode)))
+                returnValue = If(String.IsNullOrWhiteSpace(stringToEncode), Nothing, Text.Encoding.GetEncoding(CInt(langCodePage)).GetString(Text.Encoding.GetEncoding(1252).GetBytes(stringToEncode)))
             Else
-                returnValue = If(String.IsNullOrWhiteSpace(stringToEncode), Nothing, Text.Encoding.GetEncoding(CInt("1252")).GetString(Text.Encoding.GetEncoding(CInt(langCodePage)).GetBytes(stringToEncode)))
+                returnValue = If(String.IsNullOrWhiteSpace(stringToEncode), Nothing, Text.Encoding.GetEncoding(1252).GetString(Text.Encoding.GetEncoding(CInt(langCodePage)).GetBytes(stringToEncode)))
             End If
         End If
         Return returnValue
