@@ -40,8 +40,8 @@ Public Class DeviceModel
     ''' </summary>
     Public Property FPosPayLoad As Integer = Nothing
     ''' <summary>
-    ''' CByte(0).ToString gives "0", so Font is "0" unless the first constructor supplies one.
+    ''' Font is "0" unless the first constructor supplies one.
     ''' </summary>
-    Public Property Font As String = CByte(0).ToString
+    Public Property Font As String = "0"
 
 End Class
