@@ -318,8 +318,7 @@ Partial Public Class ViewModelTrend
             Dim serializer As New XmlSerializer(GetType(TrendSettingContainer))
 
             Using reader As New StreamReader(xmlSettings)
-                Dim obj As TrendSettingContainer = serializer.Deserialize(reader)
-                Return obj
+                Return serializer.Deserialize(reader)
             End Using
         Catch ex As Exception
             _log.Error($"{Utility.whoIAm(MethodBase.GetCurrentMethod)} {ex.Message}{vbCrLf}{ex.StackTrace}")
