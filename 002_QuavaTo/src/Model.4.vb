@@ -494,7 +494,6 @@ idModello.ToString)
 
         Dim subCodice As String = Nothing
         Dim nomeMenu As String = Nothing
-        Dim gruppo As Int64
         Dim sottoMenu As String = String.Empty
 
 
@@ -590,7 +589,6 @@ idDispositivo.ToString)
 
         Dim subCodice As String = Nothing
         Dim nomeMenu As String = Nothing
-        Dim gruppo As Int64
         Dim sottoMenu As String = String.Empty
 
 

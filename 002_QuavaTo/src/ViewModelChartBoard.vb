@@ -58,7 +58,7 @@ Public Class ViewModelChartBoard
         Dim chartYAxes As String = String.Empty
         Dim chartDatasets As String = String.Empty
         Dim measuresJsonArray As String = String.Empty
-        Dim measureValuesArray(), uniqueSerieName, uniqueSerieMask, result As String
+        Dim measureValuesArray(), uniqueSerieName, result As String
         Dim chartMeasures As ObservableCollection(Of ChartMeasure)
         Dim chartMeasure As ChartMeasure
         Dim chartMeasuresArray As ChartMeasure()
