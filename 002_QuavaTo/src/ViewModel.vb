@@ -75,9 +75,9 @@ Public Class ViewModelMessageBox
         MyBase.New("ViewModelMessageBox", "")
         Dim elenco As String = String.Empty
         Select Case (listType)
-            Case listType.DATA_LOG_TYPE
+            Case LIST_TYPE.DATA_LOG_TYPE
                 elenco = "LogType"
-            Case listType.DATA_LOG_START
+            Case LIST_TYPE.DATA_LOG_START
                 elenco = "LogStartType"
         End Select
         ' The entries are loaded for the current user's culture, so their labels follow the
