@@ -425,17 +425,17 @@ resumeProcess:
             '   Message to sent
             proto = currentMessage.RequestP
 
-            If _channel.ProtocolloModbus = 1 Then
+            If _channel.ProtocolloModbus = ModbusProtocol.Constants.MODBUS_PROTOCOL.RTU Then
                 If proto IsNot Nothing Then
                     messageString = proto.MessageRTU
                     messageBuffer = proto.BufferRTU
                 End If
-            ElseIf _channel.ProtocolloModbus = 2 Then
+            ElseIf _channel.ProtocolloModbus = ModbusProtocol.Constants.MODBUS_PROTOCOL.ASCII Then
                 If proto IsNot Nothing Then
                     messageString = proto.MessageASCII
                     messageBuffer = proto.BufferASCII
                 End If
-            ElseIf _channel.ProtocolloModbus = 3 Then
+            ElseIf _channel.ProtocolloModbus = ModbusProtocol.Constants.MODBUS_PROTOCOL.TCP Then
                 If proto IsNot Nothing Then
                     ' A new transaction identifier is taken on every call, so each retry of the
                     ' same message carries a different one.

@@ -39,7 +39,7 @@ Partial Public Class ChannelClass
             readLen = 0
 
             '' Ciclo di lettura velocizzata
-            If _channel.ProtocolloModbus = 1 Then
+            If _channel.ProtocolloModbus = ModbusProtocol.Constants.MODBUS_PROTOCOL.RTU Then
                 If _channel.Type = Channel.CHANNEL_TYPE.SERIAL Then
                     readLenTotal = 0
                     ReDim readBuffer(1023)
@@ -395,7 +395,7 @@ Partial Public Class ChannelClass
 
                 ElseIf _channel.Type = Channel.CHANNEL_TYPE.MODEM Then
                 End If
-            ElseIf _channel.ProtocolloModbus = 2 Then
+            ElseIf _channel.ProtocolloModbus = ModbusProtocol.Constants.MODBUS_PROTOCOL.ASCII Then
                 If _channel.Type = Channel.CHANNEL_TYPE.SERIAL Or _channel.Type = Channel.CHANNEL_TYPE.MODEM Then
                     readLenTotal = 0
                     ReDim readBuffer(1023)
@@ -463,7 +463,7 @@ Partial Public Class ChannelClass
                     End While
 
                 End If
-            ElseIf _channel.ProtocolloModbus = 3 Then
+            ElseIf _channel.ProtocolloModbus = ModbusProtocol.Constants.MODBUS_PROTOCOL.TCP Then
                 If _channel.Type = Channel.CHANNEL_TYPE.ETHERNET_CLIENT Or _channel.Type = Channel.CHANNEL_TYPE.ETHERNET_SERVER Or _channel.Type = Channel.CHANNEL_TYPE.CX02 Then
                     Dim j As Integer = 0
                     ' Setting j to Integer.MaxValue ends the retry loop on success, error or

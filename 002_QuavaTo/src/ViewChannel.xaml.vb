@@ -351,9 +351,9 @@ Public Class ViewChannel
         ComboBoxModbusProtocol.Visibility = Visibility.Visible
 
         If (_viewModel.Channel.IsNew) Then
-            ' New device-model channels start on Modbus protocol 1, and existing ones keep their
+            ' New device-model channels start on Modbus RTU, and existing ones keep their
             ' stored choice.
-            _viewModel.Channel.ProtocolloModbus = 1
+            _viewModel.Channel.ProtocolloModbus = ModbusProtocol.Constants.MODBUS_PROTOCOL.RTU
         End If
 
         TextboxTelephoneNumber.Visibility = Visibility.Collapsed
@@ -406,7 +406,7 @@ Public Class ViewChannel
         ComboBoxModbusProtocol.Visibility = Visibility.Visible
 
         If (_viewModel.Channel.IsNew) Then
-            _viewModel.Channel.ProtocolloModbus = 1
+            _viewModel.Channel.ProtocolloModbus = ModbusProtocol.Constants.MODBUS_PROTOCOL.RTU
         End If
 
         TextboxTelephoneNumber.Visibility = Visibility.Collapsed
@@ -474,7 +474,7 @@ Public Class ViewChannel
         ComboBoxModbusProtocol.Visibility = Visibility.Visible
 
         If (_viewModel.Channel.IsNew) Then
-            _viewModel.Channel.ProtocolloModbus = 1
+            _viewModel.Channel.ProtocolloModbus = ModbusProtocol.Constants.MODBUS_PROTOCOL.RTU
         End If
 
 
@@ -524,8 +524,8 @@ Public Class ViewChannel
         ComboBoxModbusProtocol.Visibility = Visibility.Visible
 
         If (_viewModel.Channel.IsNew) Then
-            ' Modem is the only kind whose new-channel Modbus default is 2; the others use 1.
-            _viewModel.Channel.ProtocolloModbus = 2
+            ' Modem is the only kind whose new-channel Modbus default is ASCII; the others use RTU.
+            _viewModel.Channel.ProtocolloModbus = ModbusProtocol.Constants.MODBUS_PROTOCOL.ASCII
         End If
 
         TextboxTelephoneNumber.Visibility = Visibility.Visible
