@@ -278,29 +278,29 @@ Partial Public Class ChannelClass
             If Not parameters Is Nothing Then
                 If parameters.Count > 0 Then
                     For Each param In parameters
-                        ' Group 1 always takes algorithm 3, whatever address fields it has.
-                        ' Otherwise a non-empty IndirizzoModbusParametro selects algorithm 2, and
-                        ' none selects a direct read (algorithm 1).
+                        ' Group 1 always takes MODEM_WITH_CHECKSUM, whatever address fields it has.
+                        ' Otherwise a non-empty IndirizzoModbusParametro selects SYNERGY_MODEM, and
+                        ' none selects a direct read (SYNERGY).
                         If param.Gruppo = 1 Then
-                            parameterAlgo = 3
+                            parameterAlgo = ModbusProtocol.Constants.PARAMETER_ALGORITHM.MODEM_WITH_CHECKSUM
                         Else
                             If param.IndirizzoModbusParametro IsNot Nothing AndAlso Not param.IndirizzoModbusParametro = String.Empty Then
-                                parameterAlgo = 2
+                                parameterAlgo = ModbusProtocol.Constants.PARAMETER_ALGORITHM.SYNERGY_MODEM
                             Else
-                                parameterAlgo = 1
+                                parameterAlgo = ModbusProtocol.Constants.PARAMETER_ALGORITHM.SYNERGY
                             End If
                         End If
 
                         ' The Status parameter is still added on a single-parameter read. Only a
                         ' read of all parameters leaves out group 1.
-                        If Not (parameterAlgo = 3 And isAll = True) Then  ' Per modem skip the Status and accept the period
+                        If Not (parameterAlgo = ModbusProtocol.Constants.PARAMETER_ALGORITHM.MODEM_WITH_CHECKSUM And isAll = True) Then  ' Per modem skip the Status and accept the period
                             If param.IndirizzoModbus IsNot Nothing Then
                                 message = New ModbusProtocol.Message
                                 message.ParameterAlgo = parameterAlgo
 
                                 requestModbus = New ModbusProtocol.ProtocolModbus(CType(_channel.ProtocolloModbus, ModbusProtocol.Constants.MODBUS_PROTOCOL))
 
-                                If parameterAlgo = 1 Then
+                                If parameterAlgo = ModbusProtocol.Constants.PARAMETER_ALGORITHM.SYNERGY Then
                                     If param.FunzioneLettura = 3 Then
                                         requestModbus.create03(CInt(_device.Nodo),
                                               Convert.ToInt32(param.IndirizzoModbus, 16),
@@ -315,7 +315,7 @@ Partial Public Class ChannelClass
                                     ' algorithm of the last queued parameter sets the retries for
                                     ' the whole batch.
                                     _numAttempts = 3
-                                ElseIf parameterAlgo = 2 Then
+                                ElseIf parameterAlgo = ModbusProtocol.Constants.PARAMETER_ALGORITHM.SYNERGY_MODEM Then
                                     'invio comando di attivazione parametro
                                     If Not Common.Utility.getCurrentMenu(param.CodiceParametro) = tempMenuCode Or Not Common.Utility.compareFollowingParameters(tempParamCode, param.CodiceParametro) Then
                                         messageItem = New ModbusProtocol.Message
@@ -353,7 +353,7 @@ Partial Public Class ChannelClass
                                     _numAttempts = 1
 
                                     tempParamCode = param.CodiceParametro
-                                ElseIf parameterAlgo = 3 Then
+                                ElseIf parameterAlgo = ModbusProtocol.Constants.PARAMETER_ALGORITHM.MODEM_WITH_CHECKSUM Then
 
                                     ' cont is never reset inside the loop, so the memory-area
                                     ' enable and select writes are queued only once per call,
