@@ -323,11 +323,11 @@ Partial Public Class Model
                             ' matches no Case, and neither does any other value, so the
                             ' description stays as read.
                             Select Case tipo
-                                Case 1
+                                Case Enumerators.MeasureType.AVG
                                     descrizione += " (AVG)"
-                                Case 2
+                                Case Enumerators.MeasureType.MAX
                                     descrizione += " (MAX)"
-                                Case 3
+                                Case Enumerators.MeasureType.MIN
                                     descrizione += " (MIN)"
                             End Select
                         Else
@@ -336,11 +336,11 @@ Partial Public Class Model
                         If Not .IsDBNull(22) Then
                             descrizioneBreve = .GetString(22)
                             Select Case tipo
-                                Case 1
+                                Case Enumerators.MeasureType.AVG
                                     descrizioneBreve += " (AVG)"
-                                Case 2
+                                Case Enumerators.MeasureType.MAX
                                     descrizioneBreve += " (MAX)"
-                                Case 3
+                                Case Enumerators.MeasureType.MIN
                                     descrizioneBreve += " (MIN)"
                             End Select
                         Else

@@ -127,13 +127,13 @@ WHERE D.IdDispositivo={1} AND MMO.IdMisura={2} AND MMO.Tipo={3}", culture, idDis
                     If idTipoMisura IsNot Nothing AndAlso idTipoMisura.HasValue Then
                         Select Case idTipoMisura
                             Case 0
-                            Case 1
+                            Case Enumerators.MeasureType.AVG
                                 descrizione = descrizione & " (AVG)"
                                 descrizioneBreve = descrizioneBreve & " (AVG)"
-                            Case 2
+                            Case Enumerators.MeasureType.MAX
                                 descrizione = descrizione & " (MAX)"
                                 descrizioneBreve = descrizioneBreve & " (MAX)"
-                            Case 3
+                            Case Enumerators.MeasureType.MIN
                                 descrizione = descrizione & " (MIN)"
                                 descrizioneBreve = descrizioneBreve & " (MIN)"
                         End Select
@@ -308,13 +308,13 @@ WHERE D.IdDispositivo={1} AND MMO.Tipo={2}", culture, idDispositivo.ToString(), 
                     If tipo IsNot Nothing AndAlso tipo.HasValue Then
                         Select Case tipo
                             Case 0
-                            Case 1
+                            Case Enumerators.MeasureType.AVG
                                 descrizione = descrizione & " (AVG)"
                                 descrizioneBreve = descrizioneBreve & " (AVG)"
-                            Case 2
+                            Case Enumerators.MeasureType.MAX
                                 descrizione = descrizione & " (MAX)"
                                 descrizioneBreve = descrizioneBreve & " (MAX)"
-                            Case 3
+                            Case Enumerators.MeasureType.MIN
                                 descrizione = descrizione & " (MIN)"
                                 descrizioneBreve = descrizioneBreve & " (MIN)"
                         End Select
