@@ -70,7 +70,7 @@ Partial Public Class Model
                 ' Without a menu code, characters 2 and 3 of the code (SQLite substr is 1-based)
                 ' are read as an integer and must be below 95. "P12..." gives 12 and is kept,
                 ' while "P95..." is dropped. A non-numeric pair casts to 0 in SQLite and is kept.
-                _whereMenuParameter = String.Format(" AND cast(substr(P.CodiceParametro,2,2) as integer) < {0}", (95).ToString())
+                _whereMenuParameter = String.Format(" AND cast(substr(P.CodiceParametro,2,2) as integer) < {0}", Constants.FIRST_MENU_MODEM)
             End If
 
             'INSTANTIATION

@@ -1127,7 +1127,7 @@ Public Class ViewModelParameter
             ' Holds the model's importable codes. Each code met in the file is removed, so
             ' whatever stays afterwards is filled with defaults and reported as missing from the
             ' file.
-            deviceParameterListCheck = (From p As Parameter In parameterList Where CInt(p.CodiceParametro.Substring(1, 2)) < 95 Select p.CodiceParametro).ToList
+            deviceParameterListCheck = (From p As Parameter In parameterList Where CInt(p.CodiceParametro.Substring(1, 2)) < Constants.FIRST_MENU_MODEM Select p.CodiceParametro).ToList
 
             ' Every file code is added here and removed again when it matches this model or is
             ' excluded by the 95 rule, so the leftovers are codes this model does not know.
@@ -1147,7 +1147,7 @@ Public Class ViewModelParameter
                     ' characters 2 and 3 are "12" passes, and one with "95" is skipped. A code
                     ' shorter than three characters, or with non-digits there, throws and aborts
                     ' the import through the outer Catch.
-                    If Integer.Parse(splittedLine(3).Substring(1, 2)) < 95 Then
+                    If Integer.Parse(splittedLine(3).Substring(1, 2)) < Constants.FIRST_MENU_MODEM Then
                         If (parameterIt.CodiceParametro = splittedLine(3)) Then
                             If Not (splittedLine(4) = String.Empty) Then
                                 'value is in numeric form
@@ -1186,7 +1186,7 @@ Public Class ViewModelParameter
                         deviceParameterListCheck.Remove(splittedLine(3))
                         fileParameterListCheck.Remove(splittedLine(3))
 
-                        _log.Debug(String.Format("'{0}' excluded. Only Pxx < {1} are imported", fileLine, 95))
+                        _log.Debug(String.Format("'{0}' excluded. Only Pxx < {1} are imported", fileLine, Constants.FIRST_MENU_MODEM))
                         Exit For
                     End If
                 Next
@@ -1414,7 +1414,7 @@ Public Class ViewModelParameter
                     splittedLine = fileLine.Split(";")
                     parameterFoundInfile = False
                     For Each parameterIt In parameterListFromDevice
-                        If Integer.Parse(splittedLine(3).Substring(1, 2)) < 95 Then
+                        If Integer.Parse(splittedLine(3).Substring(1, 2)) < Constants.FIRST_MENU_MODEM Then
                             If (parameterIt.CodiceParametro = splittedLine(3)) Then
                                 If Not (splittedLine(4) = String.Empty) Then
                                     'value is in numeric form
@@ -1444,7 +1444,7 @@ Public Class ViewModelParameter
                                 Exit For
                             End If
                         Else
-                            _log.Info(String.Format("{0} - '{1}' excluded. Only Pxx < {2} are imported", Utility.whoIAm(System.Reflection.MethodBase.GetCurrentMethod()), fileLine, 95))
+                            _log.Info(String.Format("{0} - '{1}' excluded. Only Pxx < {2} are imported", Utility.whoIAm(System.Reflection.MethodBase.GetCurrentMethod()), fileLine, Constants.FIRST_MENU_MODEM))
                             Exit For
                         End If
                     Next
