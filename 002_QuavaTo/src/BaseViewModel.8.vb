@@ -2,6 +2,7 @@ Imports System.ComponentModel
 Imports System.Reflection
 Imports System.Web.UI
 Imports ModbusProtocol
+Imports ModbusProtocol.PseudoFunction
 Imports Common.Utility
 Imports Xceed.Wpf.Toolkit
 Imports QuavaTo.InteractionLayer
@@ -55,26 +56,26 @@ Partial Public Class BaseViewModel
                                     ' Commands are joined with "§" and fields with "@". The page
                                     ' reads fields by position, so the order in each format must
                                     ' not change.
-                                    result += (IIf(result <> String.Empty, "§", String.Empty) + String.Format("rebuildLabel@{0}@{1}@{2}", msg.MeasureId.ToString(), Application.InteractionLayer.getEnumeratorDescription(msg.IdMeasureEnumerator.Value, CLng(msg.Value.Value)), msg.UM))
+                                    result += (IIf(result <> String.Empty, Character.Section, String.Empty) + String.Format("rebuildLabel@{0}@{1}@{2}", msg.MeasureId.ToString(), Application.InteractionLayer.getEnumeratorDescription(msg.IdMeasureEnumerator.Value, CLng(msg.Value.Value)), msg.UM))
                                 Case "L"
                                     ' Comma becomes dot so the page gets the same decimal
                                     ' separator whatever the culture.
-                                    result += (IIf(result <> String.Empty, "§", String.Empty) + String.Format("rebuildLabel@{0}@{1}@{2}", msg.MeasureId.ToString(), (msg.Value).ToString().Replace(",", "."), msg.UM))
+                                    result += (IIf(result <> String.Empty, Character.Section, String.Empty) + String.Format("rebuildLabel@{0}@{1}@{2}", msg.MeasureId.ToString(), (msg.Value).ToString().Replace(",", "."), msg.UM))
                                 Case "B"
-                                    result += (IIf(result <> String.Empty, "§", String.Empty) + String.Format("rebuildLabel@{0}@{1}@{2}", msg.MeasureId.ToString(), (msg.Value).ToString().Replace(",", "."), msg.UM))
+                                    result += (IIf(result <> String.Empty, Character.Section, String.Empty) + String.Format("rebuildLabel@{0}@{1}@{2}", msg.MeasureId.ToString(), (msg.Value).ToString().Replace(",", "."), msg.UM))
                                 Case "S"
-                                    result += (IIf(result <> String.Empty, "§", String.Empty) + String.Format("rebuildLabel@{0}@{1}@{2}", msg.MeasureId.ToString(), (msg.Value).ToString().Replace(",", "."), msg.UM))
+                                    result += (IIf(result <> String.Empty, Character.Section, String.Empty) + String.Format("rebuildLabel@{0}@{1}@{2}", msg.MeasureId.ToString(), (msg.Value).ToString().Replace(",", "."), msg.UM))
                                 Case "C"
-                                    result += (IIf(result <> String.Empty, "§", String.Empty) + String.Format("rebuildLabel@{0}@{1}@{2}", msg.MeasureId.ToString(), (msg.Value).ToString().Replace(",", "."), msg.UM))
+                                    result += (IIf(result <> String.Empty, Character.Section, String.Empty) + String.Format("rebuildLabel@{0}@{1}@{2}", msg.MeasureId.ToString(), (msg.Value).ToString().Replace(",", "."), msg.UM))
                                 Case "N"
-                                    result += (IIf(result <> String.Empty, "§", String.Empty) + String.Format("rebuildGaugeCircular@{0}@{1}@{2}@{3}@{4}@{5}@{6}", msg.MeasureId.ToString(), (msg.Value).ToString().Replace(",", "."), msg.UM, start.ToString(), finish.ToString(), min.ToString(), [step].ToString()))
+                                    result += (IIf(result <> String.Empty, Character.Section, String.Empty) + String.Format("rebuildGaugeCircular@{0}@{1}@{2}@{3}@{4}@{5}@{6}", msg.MeasureId.ToString(), (msg.Value).ToString().Replace(",", "."), msg.UM, start.ToString(), finish.ToString(), min.ToString(), [step].ToString()))
                                 Case "G"
-                                    result += (IIf(result <> String.Empty, "§", String.Empty) + String.Format("rebuildGaugeHalfCircular@{0}@{1}@{2}@{3}@{4}@{5}@{6}", msg.MeasureId.ToString(), (msg.Value).ToString().Replace(",", "."), msg.UM, start.ToString(), finish.ToString(), min.ToString(), [step].ToString()))
+                                    result += (IIf(result <> String.Empty, Character.Section, String.Empty) + String.Format("rebuildGaugeHalfCircular@{0}@{1}@{2}@{3}@{4}@{5}@{6}", msg.MeasureId.ToString(), (msg.Value).ToString().Replace(",", "."), msg.UM, start.ToString(), finish.ToString(), min.ToString(), [step].ToString()))
                                 Case "R"
-                                    result += (IIf(result <> String.Empty, "§", String.Empty) + String.Format("rebuildBarHorizontal@{0}@{1}@{2}@{3}@{4}@{5}", msg.MeasureId.ToString(), (msg.Value).ToString().Replace(",", "."), msg.UM, start.ToString(), finish.ToString(), min.ToString()))
+                                    result += (IIf(result <> String.Empty, Character.Section, String.Empty) + String.Format("rebuildBarHorizontal@{0}@{1}@{2}@{3}@{4}@{5}", msg.MeasureId.ToString(), (msg.Value).ToString().Replace(",", "."), msg.UM, start.ToString(), finish.ToString(), min.ToString()))
                                 Case "Z"
                                     ' This format puts the unit last, after finish and step.
-                                    result += (IIf(result <> String.Empty, "§", String.Empty) + String.Format("rebuildGaugeWithCentralZero@{0}@{1}@{2}@{3}@{4}", msg.MeasureId.ToString(), (msg.Value).ToString().Replace(",", "."), finish.ToString(), [step].ToString(), msg.UM))
+                                    result += (IIf(result <> String.Empty, Character.Section, String.Empty) + String.Format("rebuildGaugeWithCentralZero@{0}@{1}@{2}@{3}@{4}", msg.MeasureId.ToString(), (msg.Value).ToString().Replace(",", "."), finish.ToString(), [step].ToString(), msg.UM))
                                 Case "F"
                                     ' The 32-bit pattern is read as: the first char is the sign (0
                                     ' is plus), the second is the capacitive/inductive flag, and
@@ -83,9 +84,9 @@ Partial Public Class BaseViewModel
                                     Dim enumString As String = Convert.ToString(value, 2).PadLeft(32, "0"c)
                                     Dim positive As Boolean = If(enumString.Chars(1) = "0", True, False)
                                     Dim valueDouble As Double = Convert.ToDouble(Math.Round(CDec((IIf(enumString.Chars(0) = "0", 1, -1) * Convert.ToInt64(enumString.Substring(2, 30), 2)) / msg.ScaleFactor), msg.Precision.Value))
-                                    result += (IIf(result <> String.Empty, "§", String.Empty) + String.Format("rebuildGaugeCapacitiveInductive@{0}@{1}@{2}@{3}", msg.MeasureId.ToString(), (valueDouble).ToString().Replace(",", "."), (IIf(positive, 1, 0)).ToString(), 5))
+                                    result += (IIf(result <> String.Empty, Character.Section, String.Empty) + String.Format("rebuildGaugeCapacitiveInductive@{0}@{1}@{2}@{3}", msg.MeasureId.ToString(), (valueDouble).ToString().Replace(",", "."), (IIf(positive, 1, 0)).ToString(), 5))
                                 Case Else
-                                    result += (IIf(result <> String.Empty, "§", String.Empty) + String.Format("rebuildLabel@{0}@{1}@{2}", msg.MeasureId.ToString(), (msg.Value).ToString().Replace(",", "."), msg.UM))
+                                    result += (IIf(result <> String.Empty, Character.Section, String.Empty) + String.Format("rebuildLabel@{0}@{1}@{2}", msg.MeasureId.ToString(), (msg.Value).ToString().Replace(",", "."), msg.UM))
                             End Select
                         End If
                     End If
