@@ -277,7 +277,7 @@ Partial Public Class BaseViewModel
 
         ' Language code 0 means none was read. The application code page is used only if its
         ' language ID is in the device's compatible list; otherwise 1252 is kept.
-        If _device.CurrentLanguageCode = 0 Then
+        If _device.CurrentLanguageCode = Constants.LANGUAGE_VALUES_LIST.NO_INFO_AVAILABLE_ON_DEVICE Then
             originalLangID = Utility.GetLangIDFromCodePage(Application.InteractionLayer.LangCodePage)
             If originalLangID <> 0 AndAlso _device.ListLanguageCodesCompatible.Contains(originalLangID.ToString) Then
                 originalEncoding = Application.InteractionLayer.LangCodePage

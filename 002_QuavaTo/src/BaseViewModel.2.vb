@@ -337,10 +337,10 @@ Partial Public Class BaseViewModel
                         ' Codes are compared as strings. And/Or do not short-circuit, so
                         ' ListLanguageCodesCompatible must be non-null even when
                         ' CurrentLanguageCode is not 0.
-                        ParameterModifyEnabled = Not _parameterSelected.IsParameterReadOnly AndAlso Not (_device.CurrentLanguageCode = 0 And ((_device.ListLanguageCodesCompatible.Count = 1 AndAlso _device.ListLanguageCodesCompatible.Item(0) = 0.ToString()) Or Not _device.ListLanguageCodesCompatible.Contains(Utility.GetLangIDFromCodePage(Application.InteractionLayer.LangCodePage).ToString())))
+                        ParameterModifyEnabled = Not _parameterSelected.IsParameterReadOnly AndAlso Not (_device.CurrentLanguageCode = Constants.LANGUAGE_VALUES_LIST.NO_INFO_AVAILABLE_ON_DEVICE And ((_device.ListLanguageCodesCompatible.Count = 1 AndAlso _device.ListLanguageCodesCompatible.Item(0) = 0.ToString()) Or Not _device.ListLanguageCodesCompatible.Contains(Utility.GetLangIDFromCodePage(Application.InteractionLayer.LangCodePage).ToString())))
                     Case "STROFF"
                         ParameterSelectedStrVisibility = Visibility.Visible
-                        ParameterModifyEnabled = Not _parameterSelected.IsParameterReadOnly AndAlso Not (_device.CurrentLanguageCode = 0 And ((_device.ListLanguageCodesCompatible.Count = 1 AndAlso _device.ListLanguageCodesCompatible.Item(0) = 0.ToString()) Or Not _device.ListLanguageCodesCompatible.Contains(Utility.GetLangIDFromCodePage(Application.InteractionLayer.LangCodePage).ToString())))
+                        ParameterModifyEnabled = Not _parameterSelected.IsParameterReadOnly AndAlso Not (_device.CurrentLanguageCode = Constants.LANGUAGE_VALUES_LIST.NO_INFO_AVAILABLE_ON_DEVICE And ((_device.ListLanguageCodesCompatible.Count = 1 AndAlso _device.ListLanguageCodesCompatible.Item(0) = 0.ToString()) Or Not _device.ListLanguageCodesCompatible.Contains(Utility.GetLangIDFromCodePage(Application.InteractionLayer.LangCodePage).ToString())))
                     Case "IP"
                         ParameterSelectedIpVisibility = Visibility.Visible
                     Case "AUTL"

@@ -1659,7 +1659,7 @@ Public Class Parameter
         Else
             ' When the device language code is 0, the application code page is used only if its
             ' language id is nonzero and the device lists it as compatible.
-            If currentDevice.CurrentLanguageCode = 0 Then
+            If currentDevice.CurrentLanguageCode = LANGUAGE_VALUES_LIST.NO_INFO_AVAILABLE_ON_DEVICE Then
                 langID = Common.Utility.GetLangIDFromCodePage(Application.InteractionLayer.LangCodePage)
                 If langID <> 0 AndAlso currentDevice.ListLanguageCodesCompatible.Contains(langID.ToString()) Then
                     langCodePage = Application.InteractionLayer.LangCodePage
