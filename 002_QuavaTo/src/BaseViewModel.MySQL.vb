@@ -81,7 +81,7 @@ Partial Public Class BaseViewModel
             ' Both a curve reply and a name reply are needed; if either is missing the file is
             ' left as it is.
             If Not sensorCurveBuffer Is Nothing AndAlso Not sensorNamesBuffer Is Nothing Then
-                Dim pressCurveSize As Integer = 32
+                Dim pressCurveSize As Integer = Sensors.NUM_XVALUES_PER_ROW
                 Dim sensorLenBytes As Integer = 128
                 Dim sensorNameLen As Integer = 32
                 Dim sensorNames() As Byte = Nothing
@@ -140,7 +140,7 @@ Partial Public Class BaseViewModel
                     pressCurveSize = _device.PressSensorTableLenCfg
                     ' Rows are always 32 values apart, whatever the configured table length; the
                     ' press table takes values 0 to 127.
-                    pressCurveSize = 32
+                    pressCurveSize = Sensors.NUM_XVALUES_PER_ROW
                     ' Each row is reallocated with NumSamples + 1 elements, so the copies below
                     ' replace the loaded rows completely. NumSamples + 1 must not exceed 32, or a
                     ' row reads into the next one.
@@ -199,7 +199,7 @@ Partial Public Class BaseViewModel
                     ' 640 values.
                     Dim sensorStartRow1 As Integer = 128
                     pressCurveSize = _device.TempSensorTableLenCfg
-                    pressCurveSize = 32
+                    pressCurveSize = Sensors.NUM_XVALUES_PER_ROW
                     ReDim s.Row1(s.NumSamples)
                     ReDim s.Row2(s.NumSamples)
                     ReDim s.Row3(s.NumSamples)
@@ -248,7 +248,7 @@ Partial Public Class BaseViewModel
                     End If
                     Dim sensorStartRow1 As Integer = 256
                     pressCurveSize = _device.FuelSensorTableLenCfg
-                    pressCurveSize = 32
+                    pressCurveSize = Sensors.NUM_XVALUES_PER_ROW
                     ReDim s.Row1(s.NumSamples)
                     ReDim s.Row2(s.NumSamples)
                     ReDim s.Row3(s.NumSamples)
@@ -297,7 +297,7 @@ Partial Public Class BaseViewModel
                     End If
                     Dim sensorStartRow1 As Integer = 384
                     pressCurveSize = _device.AuxSensorTableLenCfg
-                    pressCurveSize = 32
+                    pressCurveSize = Sensors.NUM_XVALUES_PER_ROW
                     ReDim s.Row1(s.NumSamples)
                     ReDim s.Row2(s.NumSamples)
                     ReDim s.Row3(s.NumSamples)
@@ -346,7 +346,7 @@ Partial Public Class BaseViewModel
                     End If
                     Dim sensorStartRow1 As Integer = 512
                     pressCurveSize = _device.Aux2SensorTableLenCfg
-                    pressCurveSize = 32
+                    pressCurveSize = Sensors.NUM_XVALUES_PER_ROW
                     ReDim s.Row1(s.NumSamples)
                     ReDim s.Row2(s.NumSamples)
                     ReDim s.Row3(s.NumSamples)
