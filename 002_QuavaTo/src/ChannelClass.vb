@@ -121,7 +121,7 @@ Partial Public Class ChannelClass
     Private _cx01ReadRequest As Boolean = False
     Private _cx01ReadDataCorrectly As Boolean = False
 
-#If False Then ' The built copy of CX01_CONNECTION_SETTING is in ChannelClass.13.vb.
+#If False Then ' The built copy of CX01_CONNECTION_SETTING is in ChannelClass.TypesAndHelpers.vb.
     Public Enum CX01_CONNECTION_SETTING
         DEFAULT_CONNECTION
         USB_CONNECTION
