@@ -437,7 +437,6 @@ READ:                           iBytesRead = _serialPort.BytesToRead
                                 ' rejected open does not leave a half-sent request behind for the
                                 ' next attempt.
                                 _requestQueueItem = Nothing
-                                _hidDevice.IsHIDConnected = False
                                 _hidDevice.CloseDevice()
                                 closeConnection(False)
                                 answerItem = New QueueItem(QueueItem.ITEM_TYPE.COMMUNICATION_STATUS_CHANGE)
