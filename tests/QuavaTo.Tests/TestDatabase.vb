@@ -2,6 +2,10 @@ Imports System.Configuration
 Imports System.Data.SQLite
 Imports System.IO
 
+' Mono's test host can crash natively when test classes load types on several threads at once,
+' so the tests run one at a time.
+<Assembly: Xunit.CollectionBehavior(DisableTestParallelization:=True)>
+
 ''' <summary>
 ''' Makes the program's databases in a new temporary folder: points |DataDirectory| at it and runs
 ''' the scripts that ship with the program, through the connection strings the program reads.
