@@ -57,6 +57,8 @@ Public Class DataSetAdapterTests
         Assert.Equal(3, newId)
         Assert.Equal(1, ta.Update2(20, 1, 1, "Fan 2", 3, 500, 400, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, 1, 0, 0, 2, 333, newId))
         Assert.Equal(1, ta.UpdateIdModelloReale(Nothing, newId))
+        ' Update1 changes the one device it is given.
+        Assert.Equal(1, ta.Update1(20, 1, 1, "Fan 2", 3, 500, 400, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, 1, 0, 0, 2, 333, newId))
 
         Dim devices As DataSet.Dispositivo_CRUDDataTable = ta.GetData()
         Assert.Equal({"Fan 2", "Pump", "Boiler"}, devices.Select(Function(r) r.Descrizione).ToArray())

@@ -644,7 +644,7 @@ Namespace DataSetTableAdapters
                 "                         NumeroEventiDaScaricare = @NumeroEventiDaScaricare, Log = @Log, FormeOnda = @FormeOnda, DatalogIntegrato = @DatalogIntegrato, "&Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)& _ 
                 "                         NumeroRevisione = @NumeroRevisione,"&Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)& _ 
                 "                         NumeroSeriale = @NumeroSeriale"&Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)& _ 
-                "WHERE        (IdDispositivo = IdDispositivo)"
+                "WHERE        (IdDispositivo = @IdDispositivo)"
             Me._commandCollection(10).CommandType = Global.System.Data.CommandType.Text
             param2 = New Global.System.Data.SQLite.SQLiteParameter()
             param2.ParameterName = "@IdModello"
@@ -820,6 +820,14 @@ Namespace DataSetTableAdapters
             param26.Size = 8
             param26.SourceColumn = "NumeroSeriale"
             Me._commandCollection(10).Parameters.Add(param26)
+            Dim param27 As Global.System.Data.SQLite.SQLiteParameter = New Global.System.Data.SQLite.SQLiteParameter()
+            param27.ParameterName = "@IdDispositivo"
+            param27.DbType = Global.System.Data.DbType.Int64
+            param27.DbType = Global.System.Data.DbType.Int64
+            param27.Size = 8
+            param27.SourceColumn = "IdDispositivo"
+            param27.SourceVersion = Global.System.Data.DataRowVersion.Original
+            Me._commandCollection(10).Parameters.Add(param27)
             Me._commandCollection(11) = New Global.System.Data.SQLite.SQLiteCommand()
             Me._commandCollection(11).Connection = Me.Connection
             Me._commandCollection(11).CommandText = "UPDATE       Dispositivo"&Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)& _ 
@@ -967,7 +975,7 @@ Namespace DataSetTableAdapters
             param26.Size = 8
             param26.SourceColumn = "NumeroSeriale"
             Me._commandCollection(11).Parameters.Add(param26)
-            Dim param27 As Global.System.Data.SQLite.SQLiteParameter = New Global.System.Data.SQLite.SQLiteParameter()
+            param27 = New Global.System.Data.SQLite.SQLiteParameter()
             param27.ParameterName = "@IdDispositivo"
             param27.DbType = Global.System.Data.DbType.Int64
             param27.DbType = Global.System.Data.DbType.Int64
@@ -1467,7 +1475,8 @@ Namespace DataSetTableAdapters
                     ByVal FormeOnda As Long,  _
                     ByVal DatalogIntegrato As Long,  _
                     ByVal NumeroRevisione As Long,  _
-                    ByVal NumeroSeriale As Long) As Integer
+                    ByVal NumeroSeriale As Long,  _
+                    ByVal IdDispositivo As Long) As Integer
             Dim command As Global.System.Data.SQLite.SQLiteCommand = Me.CommandCollection(10)
             command.Parameters(0).Value = CType(IdModello,Long)
             command.Parameters(1).Value = CType(IdCanale,Long)
@@ -1558,6 +1567,7 @@ Namespace DataSetTableAdapters
             command.Parameters(22).Value = CType(DatalogIntegrato,Long)
             command.Parameters(23).Value = CType(NumeroRevisione,Long)
             command.Parameters(24).Value = CType(NumeroSeriale,Long)
+            command.Parameters(25).Value = CType(IdDispositivo,Long)
             Dim previousConnectionState As Global.System.Data.ConnectionState = command.Connection.State
             If ((command.Connection.State And Global.System.Data.ConnectionState.Open)  _
                         <> Global.System.Data.ConnectionState.Open) Then
