@@ -415,9 +415,10 @@ Public Class DeviceLanguages
 
       langIndex = 0
 
-      ' The n-th LANG row gets the n-th selected language's name in every language column. This
-      ' assumes one selected language per LANG row, in the same order.
+      ' The n-th LANG row gets the n-th selected language's name in every language column. Fewer
+      ' languages than LANG rows may be chosen; the LANG rows past them keep the sheet's texts.
       For Each keyId As Integer In _idLanguagesList
+        If langIndex >= _selectedLanguages.Count Then Exit For
         maxLen = 0
         row = table.Rows.Find(keyId)
         maxLen = row("MAXLEN")

@@ -90,6 +90,14 @@ Public Class DeviceLanguagesTests
         Assert.Equal(3, again.MaxDeviceLanguages)
         Assert.Equal("Prędk", again.DataTableAvailableLanguages.Table.Select("ID = 10")(0)("Polski - CE").ToString())
         Assert.Equal("    Polski", again.DataTableAvailableLanguages.Table.Select("ID = 3")(0)("English - WE").ToString())
+
+        ' Fewer languages than LANG rows: the LANG rows past them keep the sheet's texts.
+        Dim fewer As New DeviceLanguages(Path.Combine(_folder, "Fonts"))
+        Assert.True(fewer.loadLanguagesFromFile(Path.Combine(_folder, "Languages_Default.xlsx")))
+        Add(fewer, "Polski")
+        Assert.True(fewer.loadMeasureToDatagrid())
+        Assert.Equal("    Polski", Cell(fewer, 2, "English - WE"))
+        Assert.Equal("English", Cell(fewer, 3, "English - WE"))
     End Sub
 
     <Fact>
