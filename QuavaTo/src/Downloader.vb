@@ -161,6 +161,7 @@ Public Class Downloader
 
         Try
             If Not dt Is Nothing AndAlso dt.Rows.Count > 0 Then
+                If File.Exists(fileName) Then File.Delete(fileName)
                 Dim excelPackage = New ExcelPackage(New FileInfo(fileName))
                 Dim excelWorksheet As ExcelWorksheet = excelPackage.Workbook.Worksheets.Add(Application.InteractionLayer.getResource("161"))
 
@@ -193,12 +194,12 @@ Public Class Downloader
                         Dim valD As Double = New Double()
                         ' Double.TryParse uses the current culture, so what counts as a number
                         ' depends on the machine's decimal separator.
-                        If Double.TryParse(CStr(row(i)), valD) Then
+                        If Double.TryParse(row(i).ToString(), valD) Then
                             excelWorksheet.Cells(rowsDef, colsDef).Value = CDbl(row(i))
                             excelWorksheet.Cells(rowsDef, colsDef).Style.Numberformat.Format = GetNumberFormat(CDbl(row(i)))
                         Else
                             Dim valDate As DateTime = New DateTime()
-                            If DateTime.TryParseExact(CStr(row(i)), "dd/MM/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture, Globalization.DateTimeStyles.None, valDate) Then
+                            If DateTime.TryParseExact(row(i).ToString(), "dd/MM/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture, Globalization.DateTimeStyles.None, valDate) Then
                                 excelWorksheet.Cells(rowsDef, colsDef).Value = row(i).ToString()
                                 excelWorksheet.Cells(rowsDef, colsDef).Style.Numberformat.Format = "dd/MM/yyyy HH:mm:ss"
                             Else
@@ -254,6 +255,7 @@ Public Class Downloader
                 ' sheet.
                 lstMeasures = measuresOffline.OrderBy(Function(k) k.IndiceMisura).ToList()
 
+                If File.Exists(fileName) Then File.Delete(fileName)
                 Dim excelPackage = New ExcelPackage(New FileInfo(fileName))
                 Dim excelWorksheet As ExcelWorksheet = excelPackage.Workbook.Worksheets.Add(Application.InteractionLayer.getResource("161"))
 
@@ -282,12 +284,12 @@ Public Class Downloader
                     colsDef = 1
                     For i = 0 To row.ItemArray.Count - 1
                         Dim valD As Double = New Double()
-                        If Double.TryParse(CStr(row(i)), valD) Then
+                        If Double.TryParse(row(i).ToString(), valD) Then
                             excelWorksheet.Cells(rowsDef, colsDef).Value = CDbl(row(i))
                             excelWorksheet.Cells(rowsDef, colsDef).Style.Numberformat.Format = GetNumberFormat(CDbl(row(i)))
                         Else
                             Dim valDate As DateTime = New DateTime()
-                            If DateTime.TryParseExact(CStr(row(i)), "dd/MM/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture, Globalization.DateTimeStyles.None, valDate) Then
+                            If DateTime.TryParseExact(row(i).ToString(), "dd/MM/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture, Globalization.DateTimeStyles.None, valDate) Then
                                 excelWorksheet.Cells(rowsDef, colsDef).Value = row(i).ToString()
                                 excelWorksheet.Cells(rowsDef, colsDef).Style.Numberformat.Format = "dd/MM/yyyy HH:mm:ss"
                             Else
