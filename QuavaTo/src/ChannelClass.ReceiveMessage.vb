@@ -246,6 +246,8 @@ Partial Public Class ChannelClass
                                             ReDim Preserve readBuffer(readLenTotal - 1)
                                         End If
                                     Next
+                                    ' Reports that stop short of the frame leave the reply incomplete.
+                                    If readLenTotal <> packetLength Then readLen = -2
                                 End If
 
                             Catch ex As Exception

@@ -204,6 +204,9 @@ Partial Public Class ChannelClass
                     _lastTxSpecialDate = 0
 
                     For k = 0 To _messages.Count - 1
+                        ' The bound is read once, and ten missing replies below replace the list
+                        ' with the shorter keep-alive one.
+                        If k >= _messages.Count Then Exit For
                         If _messages(k).SpecialType = Message.SPECIAL_TYPE.USERINTERACTION OrElse
                             _messages(k).SpecialType = Message.SPECIAL_TYPE.RESET_USB OrElse
                             _messages(k).SpecialType = Message.SPECIAL_TYPE.CLOSE_CONNECTION_SLAVE OrElse
