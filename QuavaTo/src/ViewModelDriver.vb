@@ -2066,6 +2066,9 @@ Public Class ViewModelDriver
                 Using transaction As SQLiteTransaction = SQLiteConnection.BeginTransaction()
                     For Each ElencoRow As DataSet.ElencoRow In ElencoDataTable
                         Try
+                            ' A savepoint per language lets a failing language be undone alone.
+                            SQLiteCommand = New SQLiteCommand("SAVEPOINT language", SQLiteConnection, transaction)
+                            SQLiteCommand.ExecuteNonQuery()
 
                             ' Languages it, en, fr, pl, es, ru and vi are never back-filled here.
                             ' Only the other Cultura codes get their null columns copied from en.
@@ -2154,7 +2157,8 @@ Public Class ViewModelDriver
                             End If
 
                         Catch ex As Exception
-                            transaction.Rollback()
+                            SQLiteCommand = New SQLiteCommand("ROLLBACK TO language", SQLiteConnection, transaction)
+                            SQLiteCommand.ExecuteNonQuery()
                             _log.Error(String.Format("{0} {1}{2}{3}", Utility.whoIAm(MethodBase.GetCurrentMethod()), ex.Message, vbCrLf, ex.StackTrace))
                         End Try
 
