@@ -344,6 +344,13 @@ Public Class ViewModelLog
                                     DataLogOffline)
 
                 DataLog = DataLogOffline.Tables("DataLogTable").DefaultView
+                ' The imported log is exported again as it was written: a built-in log's measures
+                ' are of the built-in Tipo, and a range log's dates are now DateFrom and DateTo.
+                _lastMemoryReadingType = If(MeasuresOffline.Any(Function(m) m IsNot Nothing AndAlso m.Tipo.GetValueOrDefault() = MeasureOffline.MEASUREOFFLINE_SPECIAL_TYPES.BUILTIN_DATALOG_MEASURES),
+                                            LAST_READING_TYPE.READ_BUILTIN_MEM, LAST_READING_TYPE.READ_EXP_MEM)
+                Application.InteractionLayer.DateFrom = DateFrom
+                Application.InteractionLayer.DateTo = DateTo
+                Application.InteractionLayer.MeasureOfflineLastReadingType = _lastMemoryReadingType
                 ' Switches to the tab at index 1 once the imported data is bound.
                 DataLogSelectedTabIndex = 1
             End If
@@ -371,42 +378,46 @@ Public Class ViewModelLog
     End Function
 
     Public Sub DownloadXls_Execute()
-        ' With no data loaded yet, this only starts a memory read tagged DOWNLOAD_TXT_XLS and
-        ' returns. No file dialog is shown on that call.
-        If DataLog Is Nothing Then
-            'leggi i dati dalla memoria e poi scaricali
-            GetDataFromMemory(QueueItem.ACTION_TYPE.DOWNLOAD_TXT_XLS)
-            Return
-        End If
+        Try
+            ' With no data loaded yet, this only starts a memory read tagged DOWNLOAD_TXT_XLS and
+            ' returns. No file dialog is shown on that call.
+            If DataLog Is Nothing Then
+                'leggi i dati dalla memoria e poi scaricali
+                GetDataFromMemory(QueueItem.ACTION_TYPE.DOWNLOAD_TXT_XLS)
+                Return
+            End If
 
-        Dim saveFileDlg = New SaveFileDialog()
-        saveFileDlg.InitialDirectory = UserDefaultSaveFolder
-        ' The default file name is the device description, an underscore and a 14-digit local
-        ' timestamp in yyyyMMddHHmmss form.
-        saveFileDlg.FileName = String.Format("{0}_{1}", Device.Descrizione,
-                                             String.Format("{0:yyyyMMddHHmmss}", DateTime.Now))
-        saveFileDlg.DefaultExt = ".xlsx"
-        saveFileDlg.Filter = "Excel files (*.xlsx,*.xls)|*.xlsx;*.xls|Text files (*.txt)|*.txt"
-        If saveFileDlg.ShowDialog Then
-            UserDefaultSaveFolder = Path.GetDirectoryName(saveFileDlg.FileName)
-            ' Any extension containing "txt" goes to the text writer. .xlsx and .xls both take the
-            ' Excel branch.
-            If (Path.GetExtension(saveFileDlg.FileName).Contains("txt")) Then
-                Downloader.downloadLogOfflineTxt(_measuresOffline, DataLog.ToTable, saveFileDlg.FileName)
-            Else
-                ' The export format follows the reading type stored in InteractionLayer, not the
-                ' local field. Only GetDataFromMemory and ShowChart_Execute copy it there. When it
-                ' is READ_NOTHING, no Excel file is written.
-                If (Application.InteractionLayer.MeasureOfflineLastReadingType = LAST_READING_TYPE.READ_BUILTIN_MEM) Then
-                    Downloader.downloadLogOfflineBuiltInMemXls(_device.IdDispositivo, _measuresOffline, DataLog.ToTable, saveFileDlg.FileName)
-                ElseIf (Application.InteractionLayer.MeasureOfflineLastReadingType = LAST_READING_TYPE.READ_EXP_MEM) Then
-                    ' The expansion-memory export reads DateFrom and DateTo from InteractionLayer
-                    ' with .Value, so both must have been published by an earlier read or chart.
-                    Downloader.downloadLogOfflineXls(_device.IdDispositivo, _measuresOffline, DataLog.ToTable, saveFileDlg.FileName, Application.InteractionLayer.DateFrom.Value, Application.InteractionLayer.DateTo.Value)
+            Dim saveFileDlg = New SaveFileDialog()
+            saveFileDlg.InitialDirectory = UserDefaultSaveFolder
+            ' The default file name is the device description, an underscore and a 14-digit local
+            ' timestamp in yyyyMMddHHmmss form.
+            saveFileDlg.FileName = String.Format("{0}_{1}", Device.Descrizione,
+                                                 String.Format("{0:yyyyMMddHHmmss}", DateTime.Now))
+            saveFileDlg.DefaultExt = ".xlsx"
+            saveFileDlg.Filter = "Excel files (*.xlsx,*.xls)|*.xlsx;*.xls|Text files (*.txt)|*.txt"
+            If saveFileDlg.ShowDialog Then
+                UserDefaultSaveFolder = Path.GetDirectoryName(saveFileDlg.FileName)
+                ' Any extension containing "txt" goes to the text writer. .xlsx and .xls both take the
+                ' Excel branch.
+                If (Path.GetExtension(saveFileDlg.FileName).Contains("txt")) Then
+                    Downloader.downloadLogOfflineTxt(_measuresOffline, DataLog.ToTable, saveFileDlg.FileName)
+                Else
+                    ' The export format follows the reading type stored in InteractionLayer, not the
+                    ' local field. GetDataFromMemory, ImportXls_Execute and ShowChart_Execute copy it
+                    ' there.
+                    If (Application.InteractionLayer.MeasureOfflineLastReadingType = LAST_READING_TYPE.READ_BUILTIN_MEM) Then
+                        Downloader.downloadLogOfflineBuiltInMemXls(_device.IdDispositivo, _measuresOffline, DataLog.ToTable, saveFileDlg.FileName)
+                    ElseIf (Application.InteractionLayer.MeasureOfflineLastReadingType = LAST_READING_TYPE.READ_EXP_MEM) Then
+                        ' The expansion-memory export reads DateFrom and DateTo from InteractionLayer with
+                        ' .Value, so both must have been published by an earlier read, import or chart.
+                        Downloader.downloadLogOfflineXls(_device.IdDispositivo, _measuresOffline, DataLog.ToTable, saveFileDlg.FileName, Application.InteractionLayer.DateFrom.Value, Application.InteractionLayer.DateTo.Value)
 
+                    End If
                 End If
             End If
-        End If
+        Catch ex As Exception
+            _log.Error($"{Utility.whoIAm(System.Reflection.MethodBase.GetCurrentMethod())} {ex.Message}{vbCrLf}{ex.StackTrace}")
+        End Try
     End Sub
 
     ''' <summary>
